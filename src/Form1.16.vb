@@ -86,10 +86,10 @@ Partial Public Class Form1
 							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24, 40, 40)
 							' Rt1_2 moves these lower parts down (1.2 times) as well as outward
 							' (0.3 times).
-							g.DrawImage(PicSt1_Tfs0_1.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx), 40, 40)
-							g.DrawImage(PicSt1_Tfs0_1.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx), 40, 40)
-							g.DrawImage(PicSt1_Tfs0_2.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
-							g.DrawImage(PicSt1_Tfs0_2.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
+							g.DrawImage(PicSt1_Tfs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 40)
+							g.DrawImage(PicSt1_Tfs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 40)
+							g.DrawImage(PicSt1_Tfs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
+							g.DrawImage(PicSt1_Tfs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
 						End If
 						
 						If Bx >= 12 And Bx <= 14 Then
@@ -107,10 +107,10 @@ Partial Public Class Form1
 							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24, 40, 40)
 							g.DrawImage(PicSt1_Tfs0_2_Bkf00.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + ch_Teki1_1_Rt1_2(Bx) + 8, ch_Teki1_1_Py(Bx) - 5 - 24 + 5 - 9 * ch_Teki1_1_BkfCnt1_1(Bx), 24, 9 * ch_Teki1_1_BkfCnt1_1(Bx))
 							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24, 40, 40)
-							g.DrawImage(PicSt1_Tfs0_1.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx), 40, 40)
-							g.DrawImage(PicSt1_Tfs0_1.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx), 40, 40)
-							g.DrawImage(PicSt1_Tfs0_2.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
-							g.DrawImage(PicSt1_Tfs0_2.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
+							g.DrawImage(PicSt1_Tfs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 40)
+							g.DrawImage(PicSt1_Tfs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 40)
+							g.DrawImage(PicSt1_Tfs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
+							g.DrawImage(PicSt1_Tfs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
 						End If
 						
 						If Bx >= 15 And Bx <= 18 Then
@@ -140,19 +140,19 @@ Partial Public Class Form1
 							' Px + 5 with width 20 it is centred on Px + 15.
 							g.DrawImage(PicSt1_Tfs1_1_Bkf01.Image, ch_Teki1_1_Px(Bx) + 5, ch_Teki1_1_Py(Bx) - 5 + (25 + 8), 20, 5 * ch_Teki1_1_BkfCnt1_1(Bx))
 							g.DrawImage(PicSt1_Tfs0_1.Image, ch_Teki1_1_Px(Bx) - 5, ch_Teki1_1_Py(Bx) - 5, 40, 40)
-							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 26, 40, 40)
-							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 26, 40, 40)
+							g.DrawImage(PicSzak1_0.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26, 40, 40)
+							g.DrawImage(PicSzak1_0.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26, 40, 40)
 							' The offsets +26 on the left and +4 on the right, each 10 wide,
 							' mirror each other inside the two 40-wide pods.
-							g.DrawImage(PicSt1_Tfs1_1_Bkf02.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 0.8 * ch_Teki1_1_Rt1_2(Bx) + 15 + 11, ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8), 10, 6 * ch_Teki1_1_BkfCnt1_1(Bx))
-							g.DrawImage(PicSt1_Tfs0_1.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 0.8 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx), 40, 40)
-							g.DrawImage(PicSt1_Tfs1_1_Bkf02.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 0.8 * ch_Teki1_1_Rt1_2(Bx) + 15 - 11, ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8), 10, 6 * ch_Teki1_1_BkfCnt1_1(Bx))
-							g.DrawImage(PicSt1_Tfs0_1.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 0.8 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx), 40, 40)
+							g.DrawImage(PicSt1_Tfs1_1_Bkf02.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 0.8 * ch_Teki1_1_Rt1_2(Bx) + 15 + 11), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8)), 10, 6 * ch_Teki1_1_BkfCnt1_1(Bx))
+							g.DrawImage(PicSt1_Tfs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 0.8 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 40)
+							g.DrawImage(PicSt1_Tfs1_1_Bkf02.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.8 * ch_Teki1_1_Rt1_2(Bx) + 15 - 11), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8)), 10, 6 * ch_Teki1_1_BkfCnt1_1(Bx))
+							g.DrawImage(PicSt1_Tfs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.8 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 40)
 							
-							g.DrawImage(PicSt1_Tfs1_1_Bkf00.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx) + 3, ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 40 + 11), 34, 11 * ch_Teki1_1_BkfCnt1_1(Bx))
-							g.DrawImage(PicSt1_Tfs1_6.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx), 40, 80)
-							g.DrawImage(PicSt1_Tfs1_1_Bkf00.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx) + 3, ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 40 + 11), 34, 11 * ch_Teki1_1_BkfCnt1_1(Bx))
-							g.DrawImage(PicSt1_Tfs1_6.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx), 40, 80)
+							g.DrawImage(PicSt1_Tfs1_1_Bkf00.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx) + 3), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 40 + 11)), 34, 11 * ch_Teki1_1_BkfCnt1_1(Bx))
+							g.DrawImage(PicSt1_Tfs1_6.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 80)
+							g.DrawImage(PicSt1_Tfs1_1_Bkf00.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx) + 3), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 40 + 11)), 34, 11 * ch_Teki1_1_BkfCnt1_1(Bx))
+							g.DrawImage(PicSt1_Tfs1_6.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 80)
 						End If
 						
 						If Bx >= 25 And Bx <= 27 Then
@@ -166,17 +166,17 @@ Partial Public Class Form1
 							g.Transform = gm1
 							g.DrawImage(PicSt1_Tfs1_3.Image, ch_Teki1_1_Px(Bx) + 7, ch_Teki1_1_Py(Bx) - 5 - 41, 16, 54)
 							g.DrawImage(PicSt1_Tfs0_1.Image, ch_Teki1_1_Px(Bx) - 5, ch_Teki1_1_Py(Bx) - 5, 40, 40)
-							g.DrawImage(PicSt1_Tfs1_5.Image, ch_Teki1_1_Px(Bx) - 15 - 0.8 * ch_Teki1_1_Rt1_2(Bx) + 6, ch_Teki1_1_Py(Bx) - 5 - 26 - 60 - 134, 18, 144)
-							g.DrawImage(PicSt1_Tfs1_5.Image, ch_Teki1_1_Px(Bx) + 15 + 0.8 * ch_Teki1_1_Rt1_2(Bx) + 6, ch_Teki1_1_Py(Bx) - 5 - 26 - 60 - 134, 18, 144)
-							g.DrawImage(PicSt1_Tfs1_4.Image, ch_Teki1_1_Px(Bx) - 15 - 0.8 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 26 - 60, 30, 80)
-							g.DrawImage(PicSt1_Tfs1_4.Image, ch_Teki1_1_Px(Bx) + 15 + 0.8 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 26 - 60, 30, 80)
+							g.DrawImage(PicSt1_Tfs1_5.Image, CSng(ch_Teki1_1_Px(Bx) - 15 - 0.8 * ch_Teki1_1_Rt1_2(Bx) + 6), ch_Teki1_1_Py(Bx) - 5 - 26 - 60 - 134, 18, 144)
+							g.DrawImage(PicSt1_Tfs1_5.Image, CSng(ch_Teki1_1_Px(Bx) + 15 + 0.8 * ch_Teki1_1_Rt1_2(Bx) + 6), ch_Teki1_1_Py(Bx) - 5 - 26 - 60 - 134, 18, 144)
+							g.DrawImage(PicSt1_Tfs1_4.Image, CSng(ch_Teki1_1_Px(Bx) - 15 - 0.8 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26 - 60, 30, 80)
+							g.DrawImage(PicSt1_Tfs1_4.Image, CSng(ch_Teki1_1_Px(Bx) + 15 + 0.8 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26 - 60, 30, 80)
 							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 26, 40, 40)
 							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 26, 40, 40)
 							
-							g.DrawImage(PicSt1_Tfs1_1_Bkf00.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx) + 3, ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 12), 34, 11 * ch_Teki1_1_BkfCnt1_1(Bx))
-							g.DrawImage(PicSt1_Tfs0_1.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx), 40, 40)
-							g.DrawImage(PicSt1_Tfs1_1_Bkf00.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx) + 3, ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 12), 34, 11 * ch_Teki1_1_BkfCnt1_1(Bx))
-							g.DrawImage(PicSt1_Tfs0_1.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx), 40, 40)
+							g.DrawImage(PicSt1_Tfs1_1_Bkf00.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx) + 3), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 12)), 34, 11 * ch_Teki1_1_BkfCnt1_1(Bx))
+							g.DrawImage(PicSt1_Tfs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 40)
+							g.DrawImage(PicSt1_Tfs1_1_Bkf00.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx) + 3), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 12)), 34, 11 * ch_Teki1_1_BkfCnt1_1(Bx))
+							g.DrawImage(PicSt1_Tfs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 40)
 							' Separate Graphics objects carry the ±30-degree turns so the main
 							' transform of g stays unchanged for the parts drawn after.
 							Dim g2 As Graphics
@@ -188,18 +188,18 @@ Partial Public Class Form1
 							gm2.RotateAt(30, New Point(ch_Teki1_1_Px(Bx) - 5 - 20 - ch_Teki1_1_Rt1_2(Bx) - 2.5 * ch_Teki1_1_Rt1_3(Bx) + 6 + 14, ch_Teki1_1_Py(Bx) - 5 - 26 - 31 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 20 + 16)))
 							g2 = Graphics.FromImage(CanvasWork)
 							g2.Transform = gm2
-							g2.DrawImage(PicSt1_Tfs1_7.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - ch_Teki1_1_Rt1_2(Bx) - 2.5 * ch_Teki1_1_Rt1_3(Bx) + 6, ch_Teki1_1_Py(Bx) - 5 - 26 - 31 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 20 + 16), 28, 120)
+							g2.DrawImage(PicSt1_Tfs1_7.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - ch_Teki1_1_Rt1_2(Bx) - 2.5 * ch_Teki1_1_Rt1_3(Bx) + 6), CSng(ch_Teki1_1_Py(Bx) - 5 - 26 - 31 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 20 + 16)), 28, 120)
 							Dim g3 As Graphics
 							Dim gm3 As System.Drawing.Drawing2D.Matrix
 							gm3 = New System.Drawing.Drawing2D.Matrix()
 							gm3.RotateAt(-30, New Point(ch_Teki1_1_Px(Bx) - 5 + 20 + ch_Teki1_1_Rt1_2(Bx) + 2.5 * ch_Teki1_1_Rt1_3(Bx) + 6 + 14, ch_Teki1_1_Py(Bx) - 5 - 26 - 31 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 20 + 16)))
 							g3 = Graphics.FromImage(CanvasWork)
 							g3.Transform = gm3
-							g3.DrawImage(PicSt1_Tfs1_7.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + ch_Teki1_1_Rt1_2(Bx) + 2.5 * ch_Teki1_1_Rt1_3(Bx) + 6, ch_Teki1_1_Py(Bx) - 5 - 26 - 31 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 20 + 16), 28, 120)
+							g3.DrawImage(PicSt1_Tfs1_7.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + ch_Teki1_1_Rt1_2(Bx) + 2.5 * ch_Teki1_1_Rt1_3(Bx) + 6), CSng(ch_Teki1_1_Py(Bx) - 5 - 26 - 31 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 20 + 16)), 28, 120)
 							
 							' Drawn after the rotated arms so these pieces cover the arm roots.
-							g.DrawImage(PicSt1_Tfs1_6.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - ch_Teki1_1_Rt1_2(Bx) - 2.5 * ch_Teki1_1_Rt1_3(Bx), ch_Teki1_1_Py(Bx) - 5 - 26 - 31 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx), 40, 80)
-							g.DrawImage(PicSt1_Tfs1_6.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + ch_Teki1_1_Rt1_2(Bx) + 2.5 * ch_Teki1_1_Rt1_3(Bx), ch_Teki1_1_Py(Bx) - 5 - 26 - 31 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx), 40, 80)
+							g.DrawImage(PicSt1_Tfs1_6.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - ch_Teki1_1_Rt1_2(Bx) - 2.5 * ch_Teki1_1_Rt1_3(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 - 26 - 31 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 80)
+							g.DrawImage(PicSt1_Tfs1_6.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + ch_Teki1_1_Rt1_2(Bx) + 2.5 * ch_Teki1_1_Rt1_3(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 - 26 - 31 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 80)
 						End If
 						
 						' The 100x100 image at Px - 35, Py - 35 shares the centre Px + 15, Py + 15
@@ -225,10 +225,10 @@ Partial Public Class Form1
 							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24, 40, 40)
 							g.DrawImage(PicSt1_Tfs0_2_Bkf00.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + ch_Teki1_1_Rt1_2(Bx) + 8, ch_Teki1_1_Py(Bx) - 5 - 24 + 5 - 9 * ch_Teki1_1_BkfCnt1_1(Bx), 24, 9 * ch_Teki1_1_BkfCnt1_1(Bx))
 							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24, 40, 40)
-							g.DrawImage(PicSt1_Tfs0_1.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx), 40, 40)
-							g.DrawImage(PicSt1_Tfs0_1.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx), 40, 40)
-							g.DrawImage(PicSt1_Tfs0_2.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
-							g.DrawImage(PicSt1_Tfs0_2.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
+							g.DrawImage(PicSt1_Tfs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 40)
+							g.DrawImage(PicSt1_Tfs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 40)
+							g.DrawImage(PicSt1_Tfs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
+							g.DrawImage(PicSt1_Tfs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
 						End If
 						
 						If Bx >= 42 And Bx <= 47 Then
@@ -241,19 +241,19 @@ Partial Public Class Form1
 							g.Transform = gm1
 							g.DrawImage(PicSt1_Tfs4_1_Bkf00.Image, ch_Teki1_1_Px(Bx) + 5, ch_Teki1_1_Py(Bx) - 5 + (25 + 8), 20, 5 * ch_Teki1_1_BkfCnt1_1(Bx))
 							g.DrawImage(PicSt1_Tfs0_1.Image, ch_Teki1_1_Px(Bx) - 5, ch_Teki1_1_Py(Bx) - 5, 40, 40)
-							g.DrawImage(PicSt1_Tfs4_0.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx) + 6, ch_Teki1_1_Py(Bx) - 5 - 26 - 89, 28, 120)
-							g.DrawImage(PicSt1_Tfs4_0.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx) + 6, ch_Teki1_1_Py(Bx) - 5 - 26 - 89, 28, 120)
-							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 26, 40, 40)
-							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 26, 40, 40)
-							g.DrawImage(PicSt1_Tfs4_1_Bkf01.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 0.8 * ch_Teki1_1_Rt1_2(Bx) + 13 + 10, ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8), 14, 7 * ch_Teki1_1_BkfCnt1_1(Bx))
-							g.DrawImage(PicSt1_Tfs0_1.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 0.8 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx), 40, 40)
-							g.DrawImage(PicSt1_Tfs4_1_Bkf01.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 0.8 * ch_Teki1_1_Rt1_2(Bx) + 13 - 10, ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8), 14, 7 * ch_Teki1_1_BkfCnt1_1(Bx))
-							g.DrawImage(PicSt1_Tfs0_1.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 0.8 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx), 40, 40)
+							g.DrawImage(PicSt1_Tfs4_0.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx) + 6), ch_Teki1_1_Py(Bx) - 5 - 26 - 89, 28, 120)
+							g.DrawImage(PicSt1_Tfs4_0.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx) + 6), ch_Teki1_1_Py(Bx) - 5 - 26 - 89, 28, 120)
+							g.DrawImage(PicSzak1_0.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26, 40, 40)
+							g.DrawImage(PicSzak1_0.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26, 40, 40)
+							g.DrawImage(PicSt1_Tfs4_1_Bkf01.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 0.8 * ch_Teki1_1_Rt1_2(Bx) + 13 + 10), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8)), 14, 7 * ch_Teki1_1_BkfCnt1_1(Bx))
+							g.DrawImage(PicSt1_Tfs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 0.8 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 40)
+							g.DrawImage(PicSt1_Tfs4_1_Bkf01.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.8 * ch_Teki1_1_Rt1_2(Bx) + 13 - 10), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8)), 14, 7 * ch_Teki1_1_BkfCnt1_1(Bx))
+							g.DrawImage(PicSt1_Tfs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.8 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 40)
 							
-							g.DrawImage(PicSt1_Tfs4_1_Bkf02.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx) + 7, ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 40 + 11), 26, 11 * ch_Teki1_1_BkfCnt1_1(Bx))
-							g.DrawImage(PicSt1_Tfs1_6.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx), 40, 80)
-							g.DrawImage(PicSt1_Tfs4_1_Bkf02.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx) + 7, ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 40 + 11), 26, 11 * ch_Teki1_1_BkfCnt1_1(Bx))
-							g.DrawImage(PicSt1_Tfs1_6.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx), 40, 80)
+							g.DrawImage(PicSt1_Tfs4_1_Bkf02.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx) + 7), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 40 + 11)), 26, 11 * ch_Teki1_1_BkfCnt1_1(Bx))
+							g.DrawImage(PicSt1_Tfs1_6.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 80)
+							g.DrawImage(PicSt1_Tfs4_1_Bkf02.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx) + 7), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 40 + 11)), 26, 11 * ch_Teki1_1_BkfCnt1_1(Bx))
+							g.DrawImage(PicSt1_Tfs1_6.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 80)
 						End If
 						
 						If Bx >= 48 And Bx <= 50 Then
@@ -264,36 +264,36 @@ Partial Public Class Form1
 							' Each later segment sits lower, and its sideways offset takes a
 							' larger multiple of Rt1_10 (0.1 up to 4.3). A nonzero Rt1_10
 							' therefore bends the chain more toward its far end.
-							g.DrawImage(PicSt1_Tfs5_7.Image, ch_Teki1_1_Px(Bx) + 5 + 0.1 * ch_Teki1_1_Rt1_10(Bx), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28), 20, 30)
+							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 0.1 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28), 20, 30)
 							
 							g = Graphics.FromImage(CanvasWork)
-							g.DrawImage(PicSt1_Tfs5_7.Image, ch_Teki1_1_Px(Bx) + 5 + 0.3 * ch_Teki1_1_Rt1_10(Bx), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32, 20, 30)
+							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 0.3 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32, 20, 30)
 							
 							g = Graphics.FromImage(CanvasWork)
-							g.DrawImage(PicSt1_Tfs5_7.Image, ch_Teki1_1_Px(Bx) + 5 + 0.7 * ch_Teki1_1_Rt1_10(Bx), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 2, 20, 30)
+							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 0.7 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 2, 20, 30)
 							
 							g = Graphics.FromImage(CanvasWork)
-							g.DrawImage(PicSt1_Tfs5_7.Image, ch_Teki1_1_Px(Bx) + 5 + 1.3 * ch_Teki1_1_Rt1_10(Bx), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 3, 20, 30)
+							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 1.3 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 3, 20, 30)
 							
 							g = Graphics.FromImage(CanvasWork)
-							g.DrawImage(PicSt1_Tfs5_7.Image, ch_Teki1_1_Px(Bx) + 5 + 2.1 * ch_Teki1_1_Rt1_10(Bx), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 20, 30)
+							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 2.1 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 20, 30)
 							
 							g = Graphics.FromImage(CanvasWork)
-							g.DrawImage(PicSt1_Tfs5_7.Image, ch_Teki1_1_Px(Bx) + 5 + 3.1 * ch_Teki1_1_Rt1_10(Bx), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 5, 20, 30)
+							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 3.1 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 5, 20, 30)
 							
 							g = Graphics.FromImage(CanvasWork)
-							g.DrawImage(PicSt1_Tfs5_7.Image, ch_Teki1_1_Px(Bx) + 5 + 4.3 * ch_Teki1_1_Rt1_10(Bx), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 6, 20, 30)
+							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 4.3 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 6, 20, 30)
 							
 							g = Graphics.FromImage(CanvasWork)
 							' The end piece shares the seventh segment's height and shifts
 							' slightly further (4.6 times).
-							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5 + 4.6 * ch_Teki1_1_Rt1_10(Bx), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 6, 40, 40)
+							g.DrawImage(PicSzak1_0.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 4.6 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 6, 40, 40)
 							g.DrawImage(PicSt1_Tfs1_3.Image, ch_Teki1_1_Px(Bx) + 7, ch_Teki1_1_Py(Bx) - 5 - 41, 16, 54)
 							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5, ch_Teki1_1_Py(Bx) - 5, 40, 40)
-							g.DrawImage(PicSt1_Tfs5_0.Image, ch_Teki1_1_Px(Bx) + 1 - 14 - 0.9 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 50, 28, 72)
-							g.DrawImage(PicSt1_Tfs5_0.Image, ch_Teki1_1_Px(Bx) + 1 + 14 + 0.9 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 50, 28, 72)
-							g.DrawImage(PicSt1_Tfs4_0.Image, ch_Teki1_1_Px(Bx) + 1 - 14 - ch_Teki1_1_Rt1_2(Bx) - 1.7 * ch_Teki1_1_Rt1_3(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 96, 28, 120)
-							g.DrawImage(PicSt1_Tfs4_0.Image, ch_Teki1_1_Px(Bx) + 1 + 14 + ch_Teki1_1_Rt1_2(Bx) + 1.7 * ch_Teki1_1_Rt1_3(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 96, 28, 120)
+							g.DrawImage(PicSt1_Tfs5_0.Image, CSng(ch_Teki1_1_Px(Bx) + 1 - 14 - 0.9 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 50, 28, 72)
+							g.DrawImage(PicSt1_Tfs5_0.Image, CSng(ch_Teki1_1_Px(Bx) + 1 + 14 + 0.9 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 50, 28, 72)
+							g.DrawImage(PicSt1_Tfs4_0.Image, CSng(ch_Teki1_1_Px(Bx) + 1 - 14 - ch_Teki1_1_Rt1_2(Bx) - 1.7 * ch_Teki1_1_Rt1_3(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 96, 28, 120)
+							g.DrawImage(PicSt1_Tfs4_0.Image, CSng(ch_Teki1_1_Px(Bx) + 1 + 14 + ch_Teki1_1_Rt1_2(Bx) + 1.7 * ch_Teki1_1_Rt1_3(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 96, 28, 120)
 							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24, 40, 40)
 							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24, 40, 40)
 							Dim g2 As Graphics
@@ -304,34 +304,34 @@ Partial Public Class Form1
 							gm2.RotateAt(30, New Point(ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx) + 8 + 12, ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8)))
 							g2 = Graphics.FromImage(CanvasWork)
 							g2.Transform = gm2
-							g2.DrawImage(PicSt1_Tfs5_8_Bkf00.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx) + 8, ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8), 24, 10 * ch_Teki1_1_BkfCnt1_1(Bx))
-							g.DrawImage(PicSt1_Tfs5_8_Bkf00.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx) + 8, ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8), 24, 10 * ch_Teki1_1_BkfCnt1_1(Bx))
-							g.DrawImage(PicSt1_Tfs0_1.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx), 40, 40)
+							g2.DrawImage(PicSt1_Tfs5_8_Bkf00.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx) + 8), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8)), 24, 10 * ch_Teki1_1_BkfCnt1_1(Bx))
+							g.DrawImage(PicSt1_Tfs5_8_Bkf00.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx) + 8), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8)), 24, 10 * ch_Teki1_1_BkfCnt1_1(Bx))
+							g.DrawImage(PicSt1_Tfs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 40)
 							Dim g3 As Graphics
 							Dim gm3 As System.Drawing.Drawing2D.Matrix
 							gm3 = New System.Drawing.Drawing2D.Matrix()
 							gm3.RotateAt(-30, New Point(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx) + 8 + 12, ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8)))
 							g3 = Graphics.FromImage(CanvasWork)
 							g3.Transform = gm3
-							g3.DrawImage(PicSt1_Tfs5_8_Bkf00.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx) + 8, ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8), 24, 10 * ch_Teki1_1_BkfCnt1_1(Bx))
-							g.DrawImage(PicSt1_Tfs5_8_Bkf00.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx) + 8, ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8), 24, 10 * ch_Teki1_1_BkfCnt1_1(Bx))
-							g.DrawImage(PicSt1_Tfs0_1.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx), 40, 40)
+							g3.DrawImage(PicSt1_Tfs5_8_Bkf00.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx) + 8), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8)), 24, 10 * ch_Teki1_1_BkfCnt1_1(Bx))
+							g.DrawImage(PicSt1_Tfs5_8_Bkf00.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx) + 8), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx) + (25 + 8)), 24, 10 * ch_Teki1_1_BkfCnt1_1(Bx))
+							g.DrawImage(PicSt1_Tfs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 40)
 							
 							' Left starts at Px - 57 and right at Px + 15, both 72 wide. Their
 							' centres Px - 21 and Px + 51 are mirrored about Px + 15.
-							g.DrawImage(PicSt1_Tfs5_5.Image, ch_Teki1_1_Px(Bx) - 21 - 36 - 3.5 * ch_Teki1_1_Rt1_2(Bx) - 1.8 * ch_Teki1_1_Rt1_3(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21 + 20 + 23, 72, 112)
-							g.DrawImage(PicSt1_Tfs5_6.Image, ch_Teki1_1_Px(Bx) - 21 + 36 + 3.5 * ch_Teki1_1_Rt1_2(Bx) + 1.8 * ch_Teki1_1_Rt1_3(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21 + 20 + 23, 72, 112)
+							g.DrawImage(PicSt1_Tfs5_5.Image, CSng(ch_Teki1_1_Px(Bx) - 21 - 36 - 3.5 * ch_Teki1_1_Rt1_2(Bx) - 1.8 * ch_Teki1_1_Rt1_3(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21 + 20 + 23, 72, 112)
+							g.DrawImage(PicSt1_Tfs5_6.Image, CSng(ch_Teki1_1_Px(Bx) - 21 + 36 + 3.5 * ch_Teki1_1_Rt1_2(Bx) + 1.8 * ch_Teki1_1_Rt1_3(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21 + 20 + 23, 72, 112)
 							' Both x values reduce to Px - 44 ∓ ch_Teki1_1_C_V3_Val0_0_0_MAX ∓ the
 							' Rt terms. The 118-wide pieces therefore stay mirrored about Px + 15.
-							g.DrawImage(PicSt1_Tfs5_3.Image, ch_Teki1_1_Px(Bx) - (34 + ch_Teki1_1_C_V3_Val0_0_0_MAX) - 10 - 3.5 * ch_Teki1_1_Rt1_2(Bx) - 1.2 * ch_Teki1_1_Rt1_3(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21 + 20 + 14, 118, 54)
-							g.DrawImage(PicSt1_Tfs5_4.Image, ch_Teki1_1_Px(Bx) - 44 + ch_Teki1_1_C_V3_Val0_0_0_MAX + 3.5 * ch_Teki1_1_Rt1_2(Bx) + 1.2 * ch_Teki1_1_Rt1_3(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21 + 20 + 14, 118, 54)
+							g.DrawImage(PicSt1_Tfs5_3.Image, CSng(ch_Teki1_1_Px(Bx) - (34 + ch_Teki1_1_C_V3_Val0_0_0_MAX) - 10 - 3.5 * ch_Teki1_1_Rt1_2(Bx) - 1.2 * ch_Teki1_1_Rt1_3(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21 + 20 + 14, 118, 54)
+							g.DrawImage(PicSt1_Tfs5_4.Image, CSng(ch_Teki1_1_Px(Bx) - 44 + ch_Teki1_1_C_V3_Val0_0_0_MAX + 3.5 * ch_Teki1_1_Rt1_2(Bx) + 1.2 * ch_Teki1_1_Rt1_3(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21 + 20 + 14, 118, 54)
 							
 							' Centres are Px - 75 and Px + 105 for the 180-wide pieces, again
 							' mirrored about Px + 15.
-							g.DrawImage(PicSt1_Tfs5_1.Image, ch_Teki1_1_Px(Bx) - 75 - 90 - 3.5 * ch_Teki1_1_Rt1_2(Bx) - 3 * ch_Teki1_1_Rt1_3(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21, 180, 52)
-							g.DrawImage(PicSt1_Tfs5_2.Image, ch_Teki1_1_Px(Bx) - 75 + 90 + 3.5 * ch_Teki1_1_Rt1_2(Bx) + 3 * ch_Teki1_1_Rt1_3(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21, 180, 52)
-							g.DrawImage(PicSt1_Tfs0_2.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
-							g.DrawImage(PicSt1_Tfs0_2.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
+							g.DrawImage(PicSt1_Tfs5_1.Image, CSng(ch_Teki1_1_Px(Bx) - 75 - 90 - 3.5 * ch_Teki1_1_Rt1_2(Bx) - 3 * ch_Teki1_1_Rt1_3(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21, 180, 52)
+							g.DrawImage(PicSt1_Tfs5_2.Image, CSng(ch_Teki1_1_Px(Bx) - 75 + 90 + 3.5 * ch_Teki1_1_Rt1_2(Bx) + 3 * ch_Teki1_1_Rt1_3(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21, 180, 52)
+							g.DrawImage(PicSt1_Tfs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
+							g.DrawImage(PicSt1_Tfs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
 						End If
 						
 						If Bx >= 51 And Bx <= 55 Then
@@ -352,24 +352,24 @@ Partial Public Class Form1
 							' with width 6 it is centred on Px + 15.
 							g.DrawImage(PicSt1_Fbs0_0_Bkf00.Image, ch_Teki1_1_Px(Bx) + 12, ch_Teki1_1_Py(Bx) - 5 + 36 - 6 * ch_Teki1_1_BkfCnt1_1(Bx), 6, 6 * ch_Teki1_1_BkfCnt1_1(Bx))
 							g.DrawImage(PicSt1_Fbs0_0.Image, ch_Teki1_1_Px(Bx) - 5, ch_Teki1_1_Py(Bx) - 5, 40, 40)
-							g.DrawImage(PicSt1_Fbs0_0.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - 0.6 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 26, 40, 40)
-							g.DrawImage(PicSt1_Fbs0_0.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + 0.6 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 26, 40, 40)
+							g.DrawImage(PicSt1_Fbs0_0.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 0.6 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26, 40, 40)
+							g.DrawImage(PicSt1_Fbs0_0.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.6 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26, 40, 40)
 							
-							g.DrawImage(PicSt1_Fbs0_2.Image, ch_Teki1_1_Px(Bx) - 15 - 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 26 - (20 + 36) - 20, 30, 80)
-							g.DrawImage(PicSt1_Fbs0_2.Image, ch_Teki1_1_Px(Bx) + 15 + 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 26 - (20 + 36) - 20, 30, 80)
+							g.DrawImage(PicSt1_Fbs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 15 - 0.3 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26 - (20 + 36) - 20, 30, 80)
+							g.DrawImage(PicSt1_Fbs0_2.Image, CSng(ch_Teki1_1_Px(Bx) + 15 + 0.3 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26 - (20 + 36) - 20, 30, 80)
 							
-							g.DrawImage(PicSt1_Fbs0_2.Image, ch_Teki1_1_Px(Bx) - 15 - 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 26 - (20 + 36) - 20 - 50 - 19, 30, 80)
-							g.DrawImage(PicSt1_Fbs0_2.Image, ch_Teki1_1_Px(Bx) + 15 + 0.3 * ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 26 - (20 + 36) - 20 - 50 - 19, 30, 80)
+							g.DrawImage(PicSt1_Fbs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 15 - 0.3 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26 - (20 + 36) - 20 - 50 - 19, 30, 80)
+							g.DrawImage(PicSt1_Fbs0_2.Image, CSng(ch_Teki1_1_Px(Bx) + 15 + 0.3 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26 - (20 + 36) - 20 - 50 - 19, 30, 80)
 							
-							g.DrawImage(PicSt1_Fbs0_1.Image, ch_Teki1_1_Px(Bx) - 15 - 0.6 * ch_Teki1_1_Rt1_2(Bx) - 3.2 * ch_Teki1_1_Rt1_3(Bx), ch_Teki1_1_Py(Bx) - 5 - 26 - 20, 30, 80)
-							g.DrawImage(PicSt1_Fbs0_1.Image, ch_Teki1_1_Px(Bx) + 15 + 0.6 * ch_Teki1_1_Rt1_2(Bx) + 3.2 * ch_Teki1_1_Rt1_3(Bx), ch_Teki1_1_Py(Bx) - 5 - 26 - 20, 30, 80)
+							g.DrawImage(PicSt1_Fbs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 15 - 0.6 * ch_Teki1_1_Rt1_2(Bx) - 3.2 * ch_Teki1_1_Rt1_3(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26 - 20, 30, 80)
+							g.DrawImage(PicSt1_Fbs0_1.Image, CSng(ch_Teki1_1_Px(Bx) + 15 + 0.6 * ch_Teki1_1_Rt1_2(Bx) + 3.2 * ch_Teki1_1_Rt1_3(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26 - 20, 30, 80)
 							
-							g.DrawImage(PicSt1_Fbs0_3.Image, ch_Teki1_1_Px(Bx) - 25 - (20 + 20) - 0.6 * ch_Teki1_1_Rt1_2(Bx) - 3.2 * ch_Teki1_1_Rt1_3(Bx) - 2.8 * ch_Teki1_1_Rt1_4(Bx), ch_Teki1_1_Py(Bx) - 5 - 26 - 20 - (14 + 16 + 1), 80, 70)
-							g.DrawImage(PicSt1_Fbs0_4.Image, ch_Teki1_1_Px(Bx) - 25 + (20 + 20) + 0.6 * ch_Teki1_1_Rt1_2(Bx) + 3.2 * ch_Teki1_1_Rt1_3(Bx) + 2.8 * ch_Teki1_1_Rt1_4(Bx), ch_Teki1_1_Py(Bx) - 5 - 26 - 20 - (14 + 16 + 1), 80, 70)
+							g.DrawImage(PicSt1_Fbs0_3.Image, CSng(ch_Teki1_1_Px(Bx) - 25 - (20 + 20) - 0.6 * ch_Teki1_1_Rt1_2(Bx) - 3.2 * ch_Teki1_1_Rt1_3(Bx) - 2.8 * ch_Teki1_1_Rt1_4(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26 - 20 - (14 + 16 + 1), 80, 70)
+							g.DrawImage(PicSt1_Fbs0_4.Image, CSng(ch_Teki1_1_Px(Bx) - 25 + (20 + 20) + 0.6 * ch_Teki1_1_Rt1_2(Bx) + 3.2 * ch_Teki1_1_Rt1_3(Bx) + 2.8 * ch_Teki1_1_Rt1_4(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26 - 20 - (14 + 16 + 1), 80, 70)
 							' Slots 51 and 52 share this design but lack these two tall pieces.
 							If Bx >= 53 And Bx <= 55 Then
-								g.DrawImage(PicSt1_Fbs0_5.Image, ch_Teki1_1_Px(Bx) - 14 - 28 - 0.6 * ch_Teki1_1_Rt1_2(Bx) - 3.2 * ch_Teki1_1_Rt1_3(Bx) - 0.9 * ch_Teki1_1_Rt1_4(Bx), ch_Teki1_1_Py(Bx) - 5 - 26 - 20 - (14 + 16 + 1) - 229, 58, 238)
-								g.DrawImage(PicSt1_Fbs0_6.Image, ch_Teki1_1_Px(Bx) - 14 + 28 + 0.6 * ch_Teki1_1_Rt1_2(Bx) + 3.2 * ch_Teki1_1_Rt1_3(Bx) + 0.9 * ch_Teki1_1_Rt1_4(Bx), ch_Teki1_1_Py(Bx) - 5 - 26 - 20 - (14 + 16 + 1) - 229, 58, 238)
+								g.DrawImage(PicSt1_Fbs0_5.Image, CSng(ch_Teki1_1_Px(Bx) - 14 - 28 - 0.6 * ch_Teki1_1_Rt1_2(Bx) - 3.2 * ch_Teki1_1_Rt1_3(Bx) - 0.9 * ch_Teki1_1_Rt1_4(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26 - 20 - (14 + 16 + 1) - 229, 58, 238)
+								g.DrawImage(PicSt1_Fbs0_6.Image, CSng(ch_Teki1_1_Px(Bx) - 14 + 28 + 0.6 * ch_Teki1_1_Rt1_2(Bx) + 3.2 * ch_Teki1_1_Rt1_3(Bx) + 0.9 * ch_Teki1_1_Rt1_4(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26 - 20 - (14 + 16 + 1) - 229, 58, 238)
 							End If
 						End If
 						

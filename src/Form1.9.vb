@@ -37,10 +37,10 @@ Partial Public Class Form1
                         If i >= 0 And i <= ch_Teki1_1_C_V3_Val0_0_0_MAX Then
                             ' Subtracting half the width and height centres the sprite on the
                             ' shot, which is also the rotation centre.
-                            g.DrawImage(PicJ1_Shot00.Image, ch_Jiki1_1_Shot1_1_Px(i) - 20 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2, 20, 32)
+                            g.DrawImage(PicJ1_Shot00.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 20 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2), 20, 32)
                         End If
                         If i >= 60 And i <= ch_Jiki1_1_Shot1_1_MAX Then
-                            g.DrawImage(PicJ1_Shot01.Image, ch_Jiki1_1_Shot1_1_Px(i) - 8 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2, 8, 32)
+                            g.DrawImage(PicJ1_Shot01.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 8 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2), 8, 32)
                         End If
                         ' Stf is cleared right after its flash is drawn, so each flag gives one
                         ' frame of flash. The flag is only read while the shot is active.
@@ -54,10 +54,10 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 2 Or ch_Jiki1_1_Shot1_1_No = 7 Then
                         If i >= 0 And i <= ch_Teki1_1_C_V3_Val0_0_0_MAX Then
-                            g.DrawImage(PicJ1_Shot1_0.Image, ch_Jiki1_1_Shot1_1_Px(i) - 20 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2, 20, 32)
+                            g.DrawImage(PicJ1_Shot1_0.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 20 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2), 20, 32)
                         End If
                         If i >= 60 And i <= ch_Jiki1_1_Shot1_1_MAX Then
-                            g.DrawImage(PicJ1_Shot1_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 8 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2, 8, 32)
+                            g.DrawImage(PicJ1_Shot1_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 8 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2), 8, 32)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJ1_Shot1_0_Stf00.Image, ch_Jiki1_1_Px - 14 \ 2, ch_Jiki1_1_Py - 64 \ 2, 64, 8 * 5)
@@ -66,10 +66,10 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 3 Or ch_Jiki1_1_Shot1_1_No = 8 Then
                         If i >= 0 And i <= ch_Teki1_1_C_V3_Val0_0_0_MAX Then
-                            g.DrawImage(PicJ1_Shot2_0.Image, ch_Jiki1_1_Shot1_1_Px(i) - 20 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2, 20, 32)
+                            g.DrawImage(PicJ1_Shot2_0.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 20 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2), 20, 32)
                         End If
                         If i >= 60 And i <= ch_Jiki1_1_Shot1_1_MAX Then
-                            g.DrawImage(PicJ1_Shot2_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 8 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2, 8, 32)
+                            g.DrawImage(PicJ1_Shot2_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 8 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2), 8, 32)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJ1_Shot2_0_Stf00.Image, ch_Jiki1_1_Px - 14 \ 2, ch_Jiki1_1_Py - 64 \ 2, 64, 8 * 5)
@@ -78,10 +78,10 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 4 Then
                         If i >= 0 And i <= ch_Teki1_1_C_V3_Val0_0_0_MAX Then
-                            g.DrawImage(PicJ1_Shot3_0.Image, ch_Jiki1_1_Shot1_1_Px(i) - 20 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2, 20, 32)
+                            g.DrawImage(PicJ1_Shot3_0.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 20 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2), 20, 32)
                         End If
                         If i >= 60 And i <= ch_Jiki1_1_Shot1_1_MAX Then
-                            g.DrawImage(PicJ1_Shot3_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 8 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2, 8, 32)
+                            g.DrawImage(PicJ1_Shot3_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 8 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2), 8, 32)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJ1_Shot3_0_Stf00.Image, ch_Jiki1_1_Px - 14 \ 2, ch_Jiki1_1_Py - 64 \ 2, 64, 8 * 5)
@@ -90,10 +90,10 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 5 Then
                         If i >= 0 And i <= ch_Teki1_1_C_V3_Val0_0_0_MAX Then
-                            g.DrawImage(PicJ1_Shot4_0.Image, ch_Jiki1_1_Shot1_1_Px(i) - 20 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2, 20, 32)
+                            g.DrawImage(PicJ1_Shot4_0.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 20 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2), 20, 32)
                         End If
                         If i >= 60 And i <= ch_Jiki1_1_Shot1_1_MAX Then
-                            g.DrawImage(PicJ1_Shot4_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 8 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2, 8, 32)
+                            g.DrawImage(PicJ1_Shot4_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 8 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2), 8, 32)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJ1_Shot4_0_Stf00.Image, ch_Jiki1_1_Px - 14 \ 2, ch_Jiki1_1_Py - 64 \ 2, 64, 8 * 5)
@@ -114,12 +114,12 @@ Partial Public Class Form1
                             ' Twin sprites: 12 / 2 - 12 / 2 puts the left one at shot x - 12 and
                             ' the right one at shot x. The pair spans 24 pixels centred on the
                             ' shot.
-                            g.DrawImage(PicJ2_Shot01.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 - 12 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2, 12, 48)
-                            g.DrawImage(PicJ2_Shot01.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 + 12 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2, 12, 48)
+                            g.DrawImage(PicJ2_Shot01.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 - 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
+                            g.DrawImage(PicJ2_Shot01.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 + 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
                         End If
                         If i >= 60 And i <= ch_Jiki1_1_Shot1_1_MAX Then
                             ' Slots 60 and up get a single 12 by 48 sprite centred on the shot.
-                            g.DrawImage(PicJ2_Shot01.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2, 12, 48)
+                            g.DrawImage(PicJ2_Shot01.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                             ' The option flashes read option slots 0 and 1. Their x is option x -
@@ -137,11 +137,11 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 2 Or ch_Jiki1_1_Shot1_1_No = 7 Then
                         If i >= 0 And i <= ch_Teki1_1_C_V3_Val0_0_0_MAX Then
-                            g.DrawImage(PicJ2_Shot1_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 - 12 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2, 12, 48)
-                            g.DrawImage(PicJ2_Shot1_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 + 12 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2, 12, 48)
+                            g.DrawImage(PicJ2_Shot1_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 - 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
+                            g.DrawImage(PicJ2_Shot1_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 + 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
                         End If
                         If i >= 60 And i <= ch_Jiki1_1_Shot1_1_MAX Then
-                            g.DrawImage(PicJ2_Shot1_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2, 12, 48)
+                            g.DrawImage(PicJ2_Shot1_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJ2_Op0_Shot1_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 44 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 48, 17 * 2, 8 * 5)
@@ -152,11 +152,11 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 3 Or ch_Jiki1_1_Shot1_1_No = 8 Then
                         If i >= 0 And i <= ch_Teki1_1_C_V3_Val0_0_0_MAX Then
-                            g.DrawImage(PicJ2_Shot2_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 - 12 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2, 12, 48)
-                            g.DrawImage(PicJ2_Shot2_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 + 12 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2, 12, 48)
+                            g.DrawImage(PicJ2_Shot2_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 - 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
+                            g.DrawImage(PicJ2_Shot2_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 + 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
                         End If
                         If i >= 60 And i <= ch_Jiki1_1_Shot1_1_MAX Then
-                            g.DrawImage(PicJ2_Shot2_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2, 12, 48)
+                            g.DrawImage(PicJ2_Shot2_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJ2_Op0_Shot2_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 44 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 48, 17 * 2, 8 * 5)
@@ -167,11 +167,11 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 4 Then
                         If i >= 0 And i <= ch_Teki1_1_C_V3_Val0_0_0_MAX Then
-                            g.DrawImage(PicJ2_Shot3_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 - 12 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2, 12, 48)
-                            g.DrawImage(PicJ2_Shot3_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 + 12 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2, 12, 48)
+                            g.DrawImage(PicJ2_Shot3_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 - 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
+                            g.DrawImage(PicJ2_Shot3_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 + 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
                         End If
                         If i >= 60 And i <= ch_Jiki1_1_Shot1_1_MAX Then
-                            g.DrawImage(PicJ2_Shot3_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2, 12, 48)
+                            g.DrawImage(PicJ2_Shot3_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJ2_Op0_Shot3_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 44 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 48, 17 * 2, 8 * 5)
@@ -182,11 +182,11 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 5 Then
                         If i >= 0 And i <= ch_Teki1_1_C_V3_Val0_0_0_MAX Then
-                            g.DrawImage(PicJ2_Shot4_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 - 12 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2, 12, 48)
-                            g.DrawImage(PicJ2_Shot4_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 + 12 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2, 12, 48)
+                            g.DrawImage(PicJ2_Shot4_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 - 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
+                            g.DrawImage(PicJ2_Shot4_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2 + 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
                         End If
                         If i >= 60 And i <= ch_Jiki1_1_Shot1_1_MAX Then
-                            g.DrawImage(PicJ2_Shot4_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2, 12, 48)
+                            g.DrawImage(PicJ2_Shot4_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJ2_Op0_Shot4_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 44 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 48, 17 * 2, 8 * 5)
@@ -209,13 +209,13 @@ Partial Public Class Form1
                         ' Slots 20 to ch_Teki1_1_C_V5_Val0_0_0_MAX and slots 100 to MAX both get
                         ' the 18 by 40 sprite.
                         If i >= 0 And i <= 18 + 1 Then
-                            g.DrawImage(PicJ3_Shot00.Image, ch_Jiki1_1_Shot1_1_Px(i) - 36 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 46 / 2, 36, 46)
+                            g.DrawImage(PicJ3_Shot00.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 36 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 46 / 2), 36, 46)
                         End If
                         If i >= 20 And i <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
-                            g.DrawImage(PicJ3_Shot01.Image, ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2, 18, 40)
+                            g.DrawImage(PicJ3_Shot01.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2), 18, 40)
                         End If
                         If i >= 100 And i <= ch_Jiki1_1_Shot1_1_MAX Then
-                            g.DrawImage(PicJ3_Shot01.Image, ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2, 18, 40)
+                            g.DrawImage(PicJ3_Shot01.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2), 18, 40)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                             ' Four option flashes read option slots 0 to 3. Their y is option y -
@@ -233,13 +233,13 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 2 Or ch_Jiki1_1_Shot1_1_No = 7 Then
                         If i >= 0 And i <= 18 + 1 Then
-                            g.DrawImage(PicJ3_Shot1_0.Image, ch_Jiki1_1_Shot1_1_Px(i) - 36 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 46 / 2, 36, 46)
+                            g.DrawImage(PicJ3_Shot1_0.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 36 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 46 / 2), 36, 46)
                         End If
                         If i >= 20 And i <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
-                            g.DrawImage(PicJ3_Shot1_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2, 18, 40)
+                            g.DrawImage(PicJ3_Shot1_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2), 18, 40)
                         End If
                         If i >= 100 And i <= ch_Jiki1_1_Shot1_1_MAX Then
-                            g.DrawImage(PicJ3_Shot1_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2, 18, 40)
+                            g.DrawImage(PicJ3_Shot1_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2), 18, 40)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Op0_Shot1_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
@@ -252,13 +252,13 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 3 Or ch_Jiki1_1_Shot1_1_No = 8 Then
                         If i >= 0 And i <= 18 + 1 Then
-                            g.DrawImage(PicJ3_Shot2_0.Image, ch_Jiki1_1_Shot1_1_Px(i) - 36 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 46 / 2, 36, 46)
+                            g.DrawImage(PicJ3_Shot2_0.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 36 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 46 / 2), 36, 46)
                         End If
                         If i >= 20 And i <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
-                            g.DrawImage(PicJ3_Shot2_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2, 18, 40)
+                            g.DrawImage(PicJ3_Shot2_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2), 18, 40)
                         End If
                         If i >= 100 And i <= ch_Jiki1_1_Shot1_1_MAX Then
-                            g.DrawImage(PicJ3_Shot2_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2, 18, 40)
+                            g.DrawImage(PicJ3_Shot2_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2), 18, 40)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Op0_Shot2_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
@@ -271,13 +271,13 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 4 Then
                         If i >= 0 And i <= 18 + 1 Then
-                            g.DrawImage(PicJ3_Shot3_0.Image, ch_Jiki1_1_Shot1_1_Px(i) - 36 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 46 / 2, 36, 46)
+                            g.DrawImage(PicJ3_Shot3_0.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 36 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 46 / 2), 36, 46)
                         End If
                         If i >= 20 And i <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
-                            g.DrawImage(PicJ3_Shot3_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2, 18, 40)
+                            g.DrawImage(PicJ3_Shot3_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2), 18, 40)
                         End If
                         If i >= 100 And i <= ch_Jiki1_1_Shot1_1_MAX Then
-                            g.DrawImage(PicJ3_Shot3_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2, 18, 40)
+                            g.DrawImage(PicJ3_Shot3_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2), 18, 40)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Op0_Shot3_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
@@ -290,13 +290,13 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 5 Then
                         If i >= 0 And i <= 18 + 1 Then
-                            g.DrawImage(PicJ3_Shot4_0.Image, ch_Jiki1_1_Shot1_1_Px(i) - 36 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 46 / 2, 36, 46)
+                            g.DrawImage(PicJ3_Shot4_0.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 36 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 46 / 2), 36, 46)
                         End If
                         If i >= 20 And i <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
-                            g.DrawImage(PicJ3_Shot4_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2, 18, 40)
+                            g.DrawImage(PicJ3_Shot4_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2), 18, 40)
                         End If
                         If i >= 100 And i <= ch_Jiki1_1_Shot1_1_MAX Then
-                            g.DrawImage(PicJ3_Shot4_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2, 18, 40)
+                            g.DrawImage(PicJ3_Shot4_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2), 18, 40)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Op0_Shot4_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
@@ -336,13 +336,13 @@ Partial Public Class Form1
                                     ' \ binds tighter than +, so this pair of sparks sits at enemy
                                     ' y + 30, with x at shot x - 36 and shot x + 12. Each spark is
                                     ' 24 by 38.
-                                    g.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Shot1_1_Px(i) - 48 / 2 - 24 / 2, ch_Teki1_1_Py(j) + 60 \ 2, 12 * 2, 19 * 2)
-                                    g.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Shot1_1_Px(i) + 48 / 2 - 24 / 2, ch_Teki1_1_Py(j) + 60 \ 2, 12 * 2, 19 * 2)
+                                    g.DrawImage(PicMyshot1ygy.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 48 / 2 - 24 / 2), ch_Teki1_1_Py(j) + 60 \ 2, 12 * 2, 19 * 2)
+                                    g.DrawImage(PicMyshot1ygy.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) + 48 / 2 - 24 / 2), ch_Teki1_1_Py(j) + 60 \ 2, 12 * 2, 19 * 2)
 
                                     ' This second pair sits at enemy y + 20, with x at shot x - 24
                                     ' and at shot x itself.
-                                    g.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Shot1_1_Px(i) - 24 / 2 - 24 / 2, ch_Teki1_1_Py(j) + 40 \ 2, 12 * 2, 19 * 2)
-                                    g.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Shot1_1_Px(i) + 24 / 2 - 24 / 2, ch_Teki1_1_Py(j) + 40 \ 2, 12 * 2, 19 * 2)
+                                    g.DrawImage(PicMyshot1ygy.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 24 / 2 - 24 / 2), ch_Teki1_1_Py(j) + 40 \ 2, 12 * 2, 19 * 2)
+                                    g.DrawImage(PicMyshot1ygy.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) + 24 / 2 - 24 / 2), ch_Teki1_1_Py(j) + 40 \ 2, 12 * 2, 19 * 2)
                                     ' Clearing Active ends the shot, but the j loop keeps running.
                                     ' The same shot can therefore spark on more flagged enemies in
                                     ' this frame.

@@ -1,14 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    '雑魚クラスA
-    Public Const ch_Teki1_1_C_V3_Val0_0_0_MAX As Integer = 60 - 1
-
-    '雑魚キラー
-    Public Const ch_Teki1_1_C_V5_Val0_0_0_MAX As Integer = 100 - 1
-
-    Public Const ch_Teki1_1_CLR_V6_Val0_0_0_MAX As Integer = 120 - 1
-
     ''' <summary>
     ''' Fills slot [row, slot] only if it is free, so a live shot is never restarted. Position,
     ''' speed and start heading are set only on stage 1 for rows 48 to 50.

@@ -1,0 +1,3 @@
+Public Class Version1
+
+End Class
