@@ -70,10 +70,8 @@ Partial Public Class Form1
 
 					If m_Back_No = 2 Then
 
-						' And binds tighter than Or, so this means groups 36 to 38, or group 56.
-						' Group 56 also enters the 55-or-56 block below, which advances its
-						' counter a second time in the same frame.
-						If Group_No >= 36 And Group_No <= 38 Or Group_No = 56 Then
+						' Groups 36 to 38; group 56 is steered by the 55-or-56 block below.
+						If Group_No >= 36 And Group_No <= 38 Then
 							ch_Teki1_1_BW_V2_Val2_0_0_drt(Group_No, Char_No) += 1
 							If Char_No >= 0 And Char_No <= 19 Then
 								If ch_Teki1_1_BW_V2_Val2_0_0_drt(Group_No, Char_No) >= 1 And ch_Teki1_1_BW_V2_Val2_0_0_drt(Group_No, Char_No) <= 3 Then

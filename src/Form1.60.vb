@@ -421,10 +421,10 @@ Partial Public Class Form1
 
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then
 
-                        ' Px - -10 is Px + 10, so the right x is Px + 60 + 4.6 * Rt1_10. Both
+                        ' The right x is Px + 40 + 4.6 * Rt1_10, the pod's right edge. Both
                         ' sides add the same Rt1_10 term, so this pair shifts together rather than
                         ' spreading apart. y for both sides is Py - 325.
-                        ch_Teki1_1_BW_V2_Val3_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) - -10) + 4.6 * ch_Teki1_1_Rt1_10(Kazu0) + 50
+                        ch_Teki1_1_BW_V2_Val3_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) - 10) + 4.6 * ch_Teki1_1_Rt1_10(Kazu0) + 50
                         ch_Teki1_1_BW_V2_Val3_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 60 - 48 - 192 - 10
 
                     End If

@@ -320,7 +320,7 @@ Partial Public Class Form1
         '---------------------
         '円形ゲージ
         '---------------------
-        Dim YY As Integer = 30
+        Dim YY As Integer = 30 + m_Gage_Y
         Dim Pen1 As New Pen(Cl1, 2)
         '---------------
         Dim Gra2 As Graphics = Graphics.FromImage(CanvasWork)

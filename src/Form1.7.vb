@@ -27,7 +27,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Runs once per frame. While BonBon_Cnt is 10 to 40 and the ship's Active is 2 or more, every
+    ''' Runs once per frame. While BonBon_Cnt is 10 to 40 and the ship's Active is 1 or more, every
     ''' idle particle is relaunched from the ship, so retired particles rejoin the burst on a later
     ''' call. Outside that window, live particles finish their flight and no new ones start.
     ''' </summary>
@@ -35,7 +35,7 @@ Partial Public Class Form1
         Dim i As Integer
         For i = 0 To ch_Jiki1_1_Bakuhatuen1_1_0_MAX
             If 10 <= ch_Jiki1_1_BonBon_Cnt And ch_Jiki1_1_BonBon_Cnt <= 40 Then
-                If ch_Jiki1_1_Bakuhatuen1_1_0_active(i) = 0 And 2 <= ch_Jiki1_1_Active Then
+                If ch_Jiki1_1_Bakuhatuen1_1_0_active(i) = 0 And 1 <= ch_Jiki1_1_Active Then
                     ' The launch point is 25 right of and 30 below the ship's Px, Py.
                     ch_Jiki1_1_Bakuhatuen1_1_0_x(i) = ch_Jiki1_1_Px + 25
                     ch_Jiki1_1_Bakuhatuen1_1_0_y(i) = ch_Jiki1_1_Py + 30

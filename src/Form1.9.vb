@@ -324,9 +324,9 @@ Partial Public Class Form1
                             ' The shot x must lie within 30 of the enemy x on either side. An
                             ' enemy at x 200 is hit by shots from x 170 to x 230.
                             If ch_Jiki1_1_Shot1_1_Px(i) + 30 >= ch_Teki1_1_Px(j) And ch_Jiki1_1_Shot1_1_Px(i) <= ch_Teki1_1_Px(j) + 30 Then
-                                ' The shot y must lie 30 to 60 below the enemy y. For an enemy at
-                                ' y 100, shots from y 130 to y 160 count.
-                                If ch_Jiki1_1_Shot1_1_Py(i) - 30 >= ch_Teki1_1_Py(j) And ch_Jiki1_1_Shot1_1_Py(i) <= ch_Teki1_1_Py(j) + 60 Then
+                                ' The shot y must lie from 30 above to 60 below the enemy y. For an
+                                ' enemy at y 100, shots from y 70 to y 160 count.
+                                If ch_Jiki1_1_Shot1_1_Py(i) + 30 >= ch_Teki1_1_Py(j) And ch_Jiki1_1_Shot1_1_Py(i) <= ch_Teki1_1_Py(j) + 60 Then
                                     ' The sparks take the shot's rotation about its centre, so
                                     ' they tilt with a tilted shot.
                                     Dim matrix1 As New System.Drawing.Drawing2D.Matrix
