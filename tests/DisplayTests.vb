@@ -68,18 +68,12 @@ Public Class DisplayTests
             game.KeyDown(Keys.A)
             Assert.True(game.Timer.Enabled)
             Dim start = game.Int("m_GameTime")
-            Dim until = DateTime.Now.AddSeconds(10)
-            While game.Int("m_GameTime") = start And DateTime.Now < until
-                Application.DoEvents()
-            End While
+            game.Pump(Function() game.Int("m_GameTime") <> start, 10000)
             game.KeyDown(Keys.S)
             Assert.False(game.Timer.Enabled)
             Dim paused = game.Int("m_GameTime")
             Assert.NotEqual(start, paused)
-            until = DateTime.Now.AddMilliseconds(300)
-            While DateTime.Now < until
-                Application.DoEvents()
-            End While
+            game.Pump(Function() False, 300)
             Assert.Equal(paused, game.Int("m_GameTime"))
         End Using
     End Sub

@@ -72,6 +72,14 @@ Friend NotInheritable Class Game
         Assert.True(condition(), "not reached in " & maxTicks & " ticks")
     End Sub
 
+    ''' <summary>Lets the form's own message loop (and so Timer1) run until the condition holds or the time is up.</summary>
+    Public Sub Pump(condition As Func(Of Boolean), milliseconds As Integer)
+        Dim until = DateTime.Now.AddMilliseconds(milliseconds)
+        While Not condition() And DateTime.Now < until
+            Application.DoEvents()
+        End While
+    End Sub
+
     Public Sub KeyDown(key As Keys)
         Handle("Form1_KeyDown", New KeyEventArgs(key))
     End Sub

@@ -11,10 +11,7 @@ Public Class StartTests
             Assert.Equal("LASER VULCAN SF RETRO SHOOTING GAME VB2022 FENNEFEN GAME WORLD", game.Form.Text)
             Assert.Equal(-1200, game.Int("m_GameTime"))
             game.Timer.Enabled = True
-            Dim until = DateTime.Now.AddSeconds(10)
-            While game.Int("m_GameTime") < -1195 And DateTime.Now < until
-                Application.DoEvents()
-            End While
+            game.Pump(Function() game.Int("m_GameTime") >= -1195, 10000)
             Assert.True(game.Int("m_GameTime") >= -1195)
             Assert.Equal(0, game.Int("m_Back_No"))
         End Using
