@@ -120,7 +120,9 @@ Partial Public Class Form1
                         ' Shard JibakuShot1Cnt (0 to 7) draws its own 8x8 cell at x = 8 *
                         ' JibakuShot1Cnt, so PicHahenen_0_7.Image must be at least 64x8 pixels.
                         ' The -4 centres the cell on the shard position.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicHahenen_0_7.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Stb1_1_Shot1_1_Px(StbCnt, Shot1Cnt, JibakuShot1Cnt) - 4, ch_Jiki1_1_Stb1_1_Shot1_1_Py(StbCnt, Shot1Cnt, JibakuShot1Cnt) - 4), New System.Drawing.Size(8, 8)), New System.Drawing.Rectangle(New System.Drawing.Point(8 * JibakuShot1Cnt, 0), New System.Drawing.Size(8, 8)), System.Drawing.GraphicsUnit.Pixel)
+                        Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                            g.DrawImage(PicHahenen_0_7.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Stb1_1_Shot1_1_Px(StbCnt, Shot1Cnt, JibakuShot1Cnt) - 4, ch_Jiki1_1_Stb1_1_Shot1_1_Py(StbCnt, Shot1Cnt, JibakuShot1Cnt) - 4), New System.Drawing.Size(8, 8)), New System.Drawing.Rectangle(New System.Drawing.Point(8 * JibakuShot1Cnt, 0), New System.Drawing.Size(8, 8)), System.Drawing.GraphicsUnit.Pixel)
+                        End Using
                     End If
                 Next
             Next
