@@ -234,7 +234,7 @@ Partial Public Class Form1
                 ch_Teki1_1_Py(ti1_1) += ch_Teki1_1_Dy(ti1_1)
             End If
 
-            If ti1_1 >= 1660 And ti1_1 <= 1800 Then
+            If ti1_1 >= 166 And ti1_1 <= 180 Then
 
                 If m_Back_No >= 1 And m_Back_No <= 7 Then
 
@@ -1132,10 +1132,10 @@ Partial Public Class Form1
                     If ch_Teki1_1_Mrt1_1(ti1_1) >= 121 Then
                         ch_Teki1_1_Mrt1_1(ti1_1) = 0
                     End If
-                    If ch_Teki1_1_Mrt1_2(ti1_1) >= 0 And ch_Teki1_1_Mrt1_3(ti1_1) <= 121 Then
+                    If ch_Teki1_1_Mrt1_2(ti1_1) >= 0 And ch_Teki1_1_Mrt1_2(ti1_1) <= 121 Then
                         ch_Teki1_1_Mrt1_2(ti1_1) += 1
                     End If
-                    If ch_Teki1_1_Mrt1_2(ti1_1) >= 1 And ch_Teki1_1_Mrt1_3(ti1_1) <= 120 Then
+                    If ch_Teki1_1_Mrt1_2(ti1_1) >= 1 And ch_Teki1_1_Mrt1_2(ti1_1) <= 120 Then
                         ch_Teki1_1_Mr1_2(ti1_1) -= 3
                     End If
                     If ch_Teki1_1_Mrt1_2(ti1_1) >= 121 Then
@@ -1176,10 +1176,10 @@ Partial Public Class Form1
                     If ch_Teki1_1_Mrt1_1(ti1_1) >= 121 Then
                         ch_Teki1_1_Mrt1_1(ti1_1) = 0
                     End If
-                    If ch_Teki1_1_Mrt1_2(ti1_1) >= 0 And ch_Teki1_1_Mrt1_3(ti1_1) <= 121 Then
+                    If ch_Teki1_1_Mrt1_2(ti1_1) >= 0 And ch_Teki1_1_Mrt1_2(ti1_1) <= 121 Then
                         ch_Teki1_1_Mrt1_2(ti1_1) += 1
                     End If
-                    If ch_Teki1_1_Mrt1_2(ti1_1) >= 1 And ch_Teki1_1_Mrt1_3(ti1_1) <= 120 Then
+                    If ch_Teki1_1_Mrt1_2(ti1_1) >= 1 And ch_Teki1_1_Mrt1_2(ti1_1) <= 120 Then
                         ch_Teki1_1_Mr1_2(ti1_1) -= 3
                     End If
                     If ch_Teki1_1_Mrt1_2(ti1_1) >= 121 Then
@@ -1308,10 +1308,10 @@ Partial Public Class Form1
                     If ch_Teki1_1_Mrt1_1(ti1_1) >= 121 Then
                         ch_Teki1_1_Mrt1_1(ti1_1) = 0
                     End If
-                    If ch_Teki1_1_Mrt1_2(ti1_1) >= 0 And ch_Teki1_1_Mrt1_3(ti1_1) <= 121 Then
+                    If ch_Teki1_1_Mrt1_2(ti1_1) >= 0 And ch_Teki1_1_Mrt1_2(ti1_1) <= 121 Then
                         ch_Teki1_1_Mrt1_2(ti1_1) += 1
                     End If
-                    If ch_Teki1_1_Mrt1_2(ti1_1) >= 1 And ch_Teki1_1_Mrt1_3(ti1_1) <= 120 Then
+                    If ch_Teki1_1_Mrt1_2(ti1_1) >= 1 And ch_Teki1_1_Mrt1_2(ti1_1) <= 120 Then
                         ch_Teki1_1_Mr1_2(ti1_1) -= 3
                     End If
                     If ch_Teki1_1_Mrt1_2(ti1_1) >= 121 Then
@@ -1354,10 +1354,10 @@ Partial Public Class Form1
                         If ch_Teki1_1_Mrt1_1(ti1_1) >= 121 Then
                             ch_Teki1_1_Mrt1_1(ti1_1) = 0
                         End If
-                        If ch_Teki1_1_Mrt1_2(ti1_1) >= 0 And ch_Teki1_1_Mrt1_3(ti1_1) <= 121 Then
+                        If ch_Teki1_1_Mrt1_2(ti1_1) >= 0 And ch_Teki1_1_Mrt1_2(ti1_1) <= 121 Then
                             ch_Teki1_1_Mrt1_2(ti1_1) += 1
                         End If
-                        If ch_Teki1_1_Mrt1_2(ti1_1) >= 1 And ch_Teki1_1_Mrt1_3(ti1_1) <= 120 Then
+                        If ch_Teki1_1_Mrt1_2(ti1_1) >= 1 And ch_Teki1_1_Mrt1_2(ti1_1) <= 120 Then
                             ch_Teki1_1_Mr1_2(ti1_1) -= 3
                         End If
                         If ch_Teki1_1_Mrt1_2(ti1_1) >= 121 Then
