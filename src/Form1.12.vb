@@ -264,6 +264,8 @@ Partial Public Class Form1
         g.DrawImage(PicSt2_Sfs0_1.Image, CSng(ch_Teki1_1_Px(ti1_1) - 10 - 25 + 0 * ch_Teki1_1_Rt1_1(ti1_1) - 0 * ch_Teki1_1_Rt1_1(ti1_1) - 1.2 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 10 - 20, 50, 50)
         g.DrawImage(PicSt2_Sfs0_1_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0 * ch_Teki1_1_Rt1_1(ti1_1) + 0 * ch_Teki1_1_Rt1_1(ti1_1) + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) + 8), ch_Teki1_1_Py(ti1_1) - 10 - 20 + 8 - 9 * ch_Teki1_1_BkfCnt1_1(ti1_1), 34, 0 + 9 * ch_Teki1_1_BkfCnt1_1(ti1_1))
         g.DrawImage(PicSt2_Sfs0_1.Image, CSng(ch_Teki1_1_Px(ti1_1) - 10 + 25 - 0 * ch_Teki1_1_Rt1_1(ti1_1) + 0 * ch_Teki1_1_Rt1_1(ti1_1) + 1.2 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 10 - 20, 50, 50)
+        g.Dispose()
+        mt.Dispose()
     End Sub
 
     ' 敵パターン 33 38 No3 ---------------------------------------------
@@ -294,6 +296,8 @@ Partial Public Class Form1
         g.DrawImage(PicSzak3_0.Image, CSng(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 0 * ch_Teki1_1_Rt1_1(ti1_1) + 0 * ch_Teki1_1_Rt1_1(ti1_1) - 0.4 * ch_Teki1_1_Rt1_2(ti1_1)), CSng(ch_Teki1_1_Py(ti1_1) - 15 - 38 + 76 - 0 * ch_Teki1_1_Rt1_1(ti1_1) + 0 * ch_Teki1_1_Rt1_1(ti1_1) - 6.6 * ch_Teki1_1_Rt1_3(ti1_1)), 60, 60)
         g.DrawImage(PicSt3_Sfs0_1_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 0 * ch_Teki1_1_Rt1_1(ti1_1) + 0 * ch_Teki1_1_Rt1_1(ti1_1) + 0.4 * ch_Teki1_1_Rt1_2(ti1_1) + 6), CSng(ch_Teki1_1_Py(ti1_1) - 15 - 38 + 76 - 0 * ch_Teki1_1_Rt1_1(ti1_1) + 0 * ch_Teki1_1_Rt1_1(ti1_1) - 6.6 * ch_Teki1_1_Rt1_3(ti1_1) + 14 - 10 * ch_Teki1_1_BkfCnt1_1(ti1_1)), 48, 0 + 10 * ch_Teki1_1_BkfCnt1_1(ti1_1))
         g.DrawImage(PicSzak3_0.Image, CSng(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 0 * ch_Teki1_1_Rt1_1(ti1_1) + 0 * ch_Teki1_1_Rt1_1(ti1_1) + 0.4 * ch_Teki1_1_Rt1_2(ti1_1)), CSng(ch_Teki1_1_Py(ti1_1) - 15 - 38 + 76 - 0 * ch_Teki1_1_Rt1_1(ti1_1) + 0 * ch_Teki1_1_Rt1_1(ti1_1) - 6.6 * ch_Teki1_1_Rt1_3(ti1_1)), 60, 60)
+        g.Dispose()
+        mt.Dispose()
     End Sub
 
 End Class
