@@ -18,7 +18,9 @@ Partial Public Class Form1
                 If ch_Teki1_1_Active(j2) = 1 Then
                     If ch_Teki1_1_BonBon(j2) = 0 Then
                         If (j2 >= 0 And j2 <= 4) Or (j2 >= 10 And j2 <= 14) Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Obj0_0_0.Image, ch_Teki1_1_Px(j2) - 35, ch_Teki1_1_Py(j2) - 35, 100, 100)
+                            Using grHull As Graphics = Graphics.FromImage(CanvasWork)
+                                grHull.DrawImage(PicBack0_0_0_Obj0_0_0.Image, ch_Teki1_1_Px(j2) - 35, ch_Teki1_1_Py(j2) - 35, 100, 100)
+                            End Using
                             Dim gr1 As Graphics
                             Dim mx1 As New Matrix()
                             ' The pivot (Px + 15, Py + 15) is the centre shared by the 40x40
@@ -37,6 +39,7 @@ Partial Public Class Form1
                             ' height. With a count of 4, it is 20 px tall, from Py - 15 to Py + 5.
                             gr1.DrawImage(PicSzak1_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) - 1, ch_Teki1_1_Py(j2) + 5 - 5 * ch_Teki1_1_BkfCnt1_1(j2)), New Size(32, 5 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(32, 42)), GraphicsUnit.Pixel)
                             gr1.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(j2) - 5, ch_Teki1_1_Py(j2) - 5, 40, 40)
+                            gr1.Dispose()
                         End If
                         If (j2 >= 5 And j2 <= 9) Or (j2 >= 15 And j2 <= 19) Then
                             Call Teki1_1_Kaihei2_4(j2)
@@ -161,7 +164,7 @@ Partial Public Class Form1
                                 Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 0.3 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 32, 20, 30)
                                 Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 0.7 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 64, 20, 30)
                                 Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 1.3 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 96, 20, 30)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 2.1 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 20, 30)
+                                Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 2.1 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 128, 20, 30)
                                 Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 3.1 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 160, 20, 30)
                                 Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 4.3 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 192, 20, 30)
                                 ' The head is 40 wide at +4.6 * Rt1_10 - 5. That centres it on Px
