@@ -207,21 +207,23 @@ Partial Public Class Form1
                             ' 40 px, 32-47 are 60 px, and 48-64 are 80 px. Each is drawn from an
                             ' 80 x 80 cell of the sheet, and the offset is half the size so the
                             ' sprite is centred on the particle.
+                            Using g As Graphics = Graphics.FromImage(CanvasWork)
                             If j >= 0 And j <= 15 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - (80 \ 8), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - (80 \ 8)), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - (80 \ 8), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - (80 \ 8)), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                             End If
                             If j >= 16 And j <= 31 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - (80 \ 4), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - (80 \ 4)), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - (80 \ 4), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - (80 \ 4)), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                             End If
                             If j >= 32 And j <= 47 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - ((80 \ 8) * 3), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - ((80 \ 8) * 3)), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - ((80 \ 8) * 3), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - ((80 \ 8) * 3)), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                             End If
                             If j >= 48 And j <= 55 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - ((80 \ 4) * 2), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - ((80 \ 4) * 2)), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - ((80 \ 4) * 2), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - ((80 \ 4) * 2)), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                             End If
                             If j >= 56 And j <= 64 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - ((80 \ 4) * 2), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - ((80 \ 4) * 2)), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - ((80 \ 4) * 2), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - ((80 \ 4) * 2)), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                             End If
+                            End Using
                         End If
                         ' In frames 12 to 22 each size shrinks linearly with k = count - 12, and
                         ' the offset grows by k times half the shrink rate so the centre stays
