@@ -822,7 +822,7 @@ Partial Class Form1
         Me.PicSt1_Tfs0_2_Val02.Name = "PicSt1_Tfs0_2_Val02"
         Me.PicSt1_Tfs0_2_Val02.Size = New System.Drawing.Size(16, 15)
         Me.PicSt1_Tfs0_2_Val02.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PicSt1_Tfs0_2_Val02.TabIndex = ch_Teki1_1_C_V3_Val0_0_0_MAX
+        Me.PicSt1_Tfs0_2_Val02.TabIndex = 59
         Me.PicSt1_Tfs0_2_Val02.TabStop = False
         Me.PicSt1_Tfs0_2_Val02.Visible = False
         '
