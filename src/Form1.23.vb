@@ -209,6 +209,8 @@ Partial Public Class Form1
                             ' The destination rectangle is centred on the bullet: half the 18x38
                             ' sprite is subtracted from x and from y.
                             If i >= 0 And i <= 9 Or i >= 10 And i <= 19 Then grp.DrawImage(PicSt2_Hou0_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V1_Val0_0_1_x(i, j) - 9), CInt(ch_Teki1_1_C_V1_Val0_0_1_y(i, j) - 19)), New Size(18, 38)), New Rectangle(New Point(0, 0), New Size(18, 38)), GraphicsUnit.Pixel)
+                            grp.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_1_stf(i, j) = 10 Then ch_Teki1_1_C_V1_Val0_0_1_stf(i, j) = 0
                         End If
                     End If
@@ -224,6 +226,8 @@ Partial Public Class Form1
                             grp.Transform = mtx
                             If i >= 39 And i <= 42 Then grp.DrawImage(PicSt3_Sfs2_1_Hou01_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V1_Val0_0_1_x(i, j) - 9), CInt(ch_Teki1_1_C_V1_Val0_0_1_y(i, j) - 22)), New Size(18, 44)), New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
                             If i >= 43 And i <= 47 Then grp.DrawImage(PicSt3_Sfs3_1_Hou01_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V1_Val0_0_1_x(i, j) - 11), CInt(ch_Teki1_1_C_V1_Val0_0_1_y(i, j) - 26)), New Size(22, 52)), New Rectangle(New Point(0, 0), New Size(22, 52)), GraphicsUnit.Pixel)
+                            grp.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_1_stf(i, j) = 10 Then ch_Teki1_1_C_V1_Val0_0_1_stf(i, j) = 0
                         End If
                     End If
@@ -238,6 +242,8 @@ Partial Public Class Form1
                             grp = Graphics.FromImage(CanvasWork)
                             grp.Transform = mtx
                             grp.DrawImage(PicSt3_Fbs0_1_Hou01_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V1_Val0_0_1_x(i, j) - 11), CInt(ch_Teki1_1_C_V1_Val0_0_1_y(i, j) - 21)), New Size(22, 42)), New Rectangle(New Point(0, 0), New Size(22, 42)), GraphicsUnit.Pixel)
+                            grp.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_1_stf(i, j) = 10 Then ch_Teki1_1_C_V1_Val0_0_1_stf(i, j) = 0
                         End If
                     End If
@@ -254,6 +260,8 @@ Partial Public Class Form1
                             grp = Graphics.FromImage(CanvasWork)
                             grp.Transform = mtx
                             grp.DrawImage(PicSt4_Fbs0_12_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V1_Val0_0_1_x(i, j) - 7), CInt(ch_Teki1_1_C_V1_Val0_0_1_y(i, j) - 20)), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                            grp.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_1_stf(i, j) = 10 Then ch_Teki1_1_C_V1_Val0_0_1_stf(i, j) = 0
                         End If
                     End If
