@@ -206,6 +206,8 @@ Partial Public Class Form1
                                 ' offset -9,-19, drawn 1:1 with no scaling.
                                 myG.DrawImage(PicSt2_Hou0_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_2_x(i, j) - 9, ch_Teki1_1_C_V1_Val0_0_2_y(i, j) - 19), New Size(18, 38)), New Rectangle(New Point(0, 0), New Size(18, 38)), GraphicsUnit.Pixel)
                             End If
+                            myG.Dispose()
+                            myMatrix.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_2_stf(i, j) = 10 Then ch_Teki1_1_C_V1_Val0_0_2_stf(i, j) = 0
                         End If
                     End If
@@ -229,6 +231,8 @@ Partial Public Class Form1
                                 ' The 22x52 sprite is centred with offset -11,-26.
                                 myG.DrawImage(PicSt3_Sfs3_1_Hou01_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_2_x(i, j) - 11, ch_Teki1_1_C_V1_Val0_0_2_y(i, j) - 26), New Size(22, 52)), New Rectangle(New Point(0, 0), New Size(22, 52)), GraphicsUnit.Pixel)
                             End If
+                            myG.Dispose()
+                            myMatrix.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_2_stf(i, j) = 10 Then ch_Teki1_1_C_V1_Val0_0_2_stf(i, j) = 0
                         End If
                     End If
@@ -248,6 +252,8 @@ Partial Public Class Form1
                             myG0.Transform = myMatrix0
                             ' The 22x42 sprite is centred with offset -11,-21.
                             myG0.DrawImage(PicSt3_Fbs0_1_Hou01_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_2_x(i, j) - 11, ch_Teki1_1_C_V1_Val0_0_2_y(i, j) - 21), New Size(22, 42)), New Rectangle(New Point(0, 0), New Size(22, 42)), GraphicsUnit.Pixel)
+                            myG0.Dispose()
+                            myMatrix0.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_2_stf(i, j) = 10 Then ch_Teki1_1_C_V1_Val0_0_2_stf(i, j) = 0
                         End If
                     End If
@@ -269,6 +275,8 @@ Partial Public Class Form1
                             myG0.Transform = myMatrix0
                             ' The 14x40 sprite is centred with offset -7,-20.
                             myG0.DrawImage(PicSt4_Fbs0_12_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_2_x(i, j) - 7, ch_Teki1_1_C_V1_Val0_0_2_y(i, j) - 20), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                            myG0.Dispose()
+                            myMatrix0.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_2_stf(i, j) = 10 Then ch_Teki1_1_C_V1_Val0_0_2_stf(i, j) = 0
                         End If
                     End If
