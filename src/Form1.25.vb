@@ -192,6 +192,8 @@ Partial Public Class Form1
                             ' centred on the shot. The source and target rectangles match, so it
                             ' is drawn at 1:1.
                             grp.DrawImage(PicSt2_Fbs2_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val00_0_0_x(i, j) - 5), CInt(ch_Teki1_1_C_V2_Val00_0_0_y(i, j) - 8 * 2)), New Size(5 * 2, 8 * 4)), New Rectangle(New Point(0, 0), New Size(5 * 2, 8 * 4)), GraphicsUnit.Pixel)
+                            grp.Dispose()
+                            mtx.Dispose()
                             ' stf is not advanced in this method; it is only wrapped back to 0
                             ' when it reaches 10.
                             If (ch_Teki1_1_C_V2_Val00_0_0_stf(i, j) = 5 * 2) Then
@@ -220,6 +222,8 @@ Partial Public Class Form1
                             If (43 <= i And i <= 43 + 4) Then
                                 grp.DrawImage(PicSt3_Sfs3_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val00_0_0_x(i, j) - 7), CInt(ch_Teki1_1_C_V2_Val00_0_0_y(i, j) - 23)), New Size(14, 46)), New Rectangle(New Point(0, 0), New Size(14, 46)), GraphicsUnit.Pixel)
                             End If
+                            grp.Dispose()
+                            mtx.Dispose()
                             If (ch_Teki1_1_C_V2_Val00_0_0_stf(i, j) = 5 * 2) Then
                                 ch_Teki1_1_C_V2_Val00_0_0_stf(i, j) = 0
                             End If
@@ -236,6 +240,8 @@ Partial Public Class Form1
                             grp = Graphics.FromImage(CanvasWork)
                             grp.Transform = mtx
                             grp.DrawImage(PicSt3_Fbs0_12_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val00_0_0_x(i, j) - 8), CInt(ch_Teki1_1_C_V2_Val00_0_0_y(i, j) - 20)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
+                            grp.Dispose()
+                            mtx.Dispose()
                             If (ch_Teki1_1_C_V2_Val00_0_0_stf(i, j) = 5 * 2) Then
                                 ch_Teki1_1_C_V2_Val00_0_0_stf(i, j) = 0
                             End If
