@@ -41,6 +41,8 @@ Partial Public Class Form1
                             ' means changing its offsets too. The picture box must hold an image,
                             ' since DrawImage throws on Nothing.
                             g1.DrawImage(Me.PicSt1_Tfs0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 8), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 18)), New Size(16, 36)), New Rectangle(New Point(0, 0), New Size(16, 36)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            a1.Dispose()
 
                             ' A stf of 10 is cleared to 0 only for enemies drawn here; other stf
                             ' values and undrawn enemies keep theirs.
@@ -62,6 +64,8 @@ Partial Public Class Form1
                             Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                             g1.Transform = a1
                             g1.DrawImage(Me.PicSt1_Fbs0_9_Hou01_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 9), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 21)), New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            a1.Dispose()
 
                             If ch_Teki1_1_C_V2_Val1_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(i, j) = 0
@@ -86,6 +90,8 @@ Partial Public Class Form1
                             Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                             g1.Transform = a1
                             g1.DrawImage(Me.PicSt2_Sfs0_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 7), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 20)), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            a1.Dispose()
 
                             If ch_Teki1_1_C_V2_Val1_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(i, j) = 0
@@ -109,6 +115,8 @@ Partial Public Class Form1
                             If i >= 39 And i <= 42 Then g1.DrawImage(Me.PicSt2_Sfs2_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 8), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 23)), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
                             If i >= 43 And i <= 47 Then g1.DrawImage(Me.PicSt2_Sfs3_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 8), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 20)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
                             If i >= 48 And i <= 52 Then g1.DrawImage(Me.PicSt2_Sfs4_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 9), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 20)), New Size(18, 40)), New Rectangle(New Point(0, 0), New Size(18, 40)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            a1.Dispose()
 
                             If ch_Teki1_1_C_V2_Val1_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(i, j) = 0
@@ -127,6 +135,8 @@ Partial Public Class Form1
                             Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                             g1.Transform = a1
                             g1.DrawImage(Me.PicSt2_Fbs2_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 5), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 15)), New Size(10, 30)), New Rectangle(New Point(0, 0), New Size(10, 30)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            a1.Dispose()
 
                             If ch_Teki1_1_C_V2_Val1_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(i, j) = 0
@@ -149,6 +159,8 @@ Partial Public Class Form1
                             Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                             g1.Transform = a1
                             g1.DrawImage(Me.PicSt3_Sfs0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 9), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 21)), New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            a1.Dispose()
 
                             If ch_Teki1_1_C_V2_Val1_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(i, j) = 0
@@ -167,6 +179,8 @@ Partial Public Class Form1
                             Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                             g1.Transform = a1
                             g1.DrawImage(Me.PicSt3_Sfs3_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 9), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 24)), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            a1.Dispose()
 
                             If ch_Teki1_1_C_V2_Val1_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(i, j) = 0
@@ -185,6 +199,8 @@ Partial Public Class Form1
                             Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                             g1.Transform = a1
                             g1.DrawImage(Me.PicSt3_Fbs0_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 8), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 23)), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            a1.Dispose()
 
                             If ch_Teki1_1_C_V2_Val1_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(i, j) = 0
@@ -207,6 +223,8 @@ Partial Public Class Form1
                             Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                             g1.Transform = a1
                             g1.DrawImage(Me.PicSt4_Fbs0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 8), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 20)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            a1.Dispose()
 
                             If ch_Teki1_1_C_V2_Val1_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(i, j) = 0
