@@ -117,7 +117,7 @@ Partial Public Class Form1
             If m_Back_No = 3 Then
                 '面4 E_E_9 TCH002B_1  '今迄隊形Kazu
 
-                If Kazu0 >= 39 Or Kazu0 <= 42 Then
+                If Kazu0 >= 39 And Kazu0 <= 42 Then
                     '中央
                     If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_C_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(Kazu0) + 30
