@@ -31,6 +31,8 @@ Partial Public Class Form1
                             ' Double and then rounded by CInt, which rounds halves to even: x =
                             ' 100.5 gives 92.5, drawn at 92.
                             ccc_g.DrawImage(PicSt1_Tfs0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val2_0_0_x(Kazu0, Kazu1) - 16 / 2), CInt(ch_Teki1_1_C_V2_Val2_0_0_y(Kazu0, Kazu1) - 36 / 2)), New Size(16, 36)), New Rectangle(New Point(0, 0), New Size(16, 36)), GraphicsUnit.Pixel)
+                            ccc_g.Dispose()
+                            ccc_mtrx.Dispose()
 
                             ' Only a stf of 10 is cleared after drawing; other values pass through
                             ' unchanged.
@@ -57,6 +59,8 @@ Partial Public Class Form1
                             If (Kazu0 >= 39 And Kazu0 <= 42) Then ccc_g.DrawImage(PicSt2_Sfs2_5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val2_0_0_x(Kazu0, Kazu1) - 34 / 2), CInt(ch_Teki1_1_C_V2_Val2_0_0_y(Kazu0, Kazu1) - 46 / 2)), New Size(34, 46)), New Rectangle(New Point(0, 0), New Size(34, 46)), GraphicsUnit.Pixel)
                             If (Kazu0 >= 43 And Kazu0 <= 47) Then ccc_g.DrawImage(PicSt2_Sfs3_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val2_0_0_x(Kazu0, Kazu1) - 32 / 2), CInt(ch_Teki1_1_C_V2_Val2_0_0_y(Kazu0, Kazu1) - 40 / 2)), New Size(32, 40)), New Rectangle(New Point(0, 0), New Size(32, 40)), GraphicsUnit.Pixel)
                             If (Kazu0 >= 48 And Kazu0 <= 52) Then ccc_g.DrawImage(PicSt2_Sfs4_3_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val2_0_0_x(Kazu0, Kazu1) - 20 / 2), CInt(ch_Teki1_1_C_V2_Val2_0_0_y(Kazu0, Kazu1) - 44 / 2)), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
+                            ccc_g.Dispose()
+                            ccc_mtrx.Dispose()
 
                             If ch_Teki1_1_C_V2_Val2_0_0_stf(Kazu0, Kazu1) = 10 Then ch_Teki1_1_C_V2_Val2_0_0_stf(Kazu0, Kazu1) = 0
                         End If
@@ -74,6 +78,8 @@ Partial Public Class Form1
                             Dim ccc_g As Graphics = Graphics.FromImage(CanvasWork)
                             ccc_g.Transform = ccc_mtrx
                             ccc_g.DrawImage(PicSt2_Fbs2_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val2_0_0_x(Kazu0, Kazu1) - 12 / 2), CInt(ch_Teki1_1_C_V2_Val2_0_0_y(Kazu0, Kazu1) - 36 / 2)), New Size(12, 36)), New Rectangle(New Point(0, 0), New Size(12, 36)), GraphicsUnit.Pixel)
+                            ccc_g.Dispose()
+                            ccc_mtrx.Dispose()
 
                             If ch_Teki1_1_C_V2_Val2_0_0_stf(Kazu0, Kazu1) = 10 Then ch_Teki1_1_C_V2_Val2_0_0_stf(Kazu0, Kazu1) = 0
                         End If
@@ -94,6 +100,8 @@ Partial Public Class Form1
                             Dim ccc_g As Graphics = Graphics.FromImage(CanvasWork)
                             ccc_g.Transform = ccc_mtrx
                             If (Kazu0 >= 39 And Kazu0 <= 42) Then ccc_g.DrawImage(PicSt3_Sfs2_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val2_0_0_x(Kazu0, Kazu1) - 14 / 2), CInt(ch_Teki1_1_C_V2_Val2_0_0_y(Kazu0, Kazu1) - 40 / 2)), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                            ccc_g.Dispose()
+                            ccc_mtrx.Dispose()
 
                             If ch_Teki1_1_C_V2_Val2_0_0_stf(Kazu0, Kazu1) = 10 Then ch_Teki1_1_C_V2_Val2_0_0_stf(Kazu0, Kazu1) = 0
                         End If
@@ -111,6 +119,8 @@ Partial Public Class Form1
                             Dim ccc_g As Graphics = Graphics.FromImage(CanvasWork)
                             ccc_g.Transform = ccc_mtrx
                             ccc_g.DrawImage(PicSt3_Fbs0_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val2_0_0_x(Kazu0, Kazu1) - 16 / 2), CInt(ch_Teki1_1_C_V2_Val2_0_0_y(Kazu0, Kazu1) - 48 / 2)), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
+                            ccc_g.Dispose()
+                            ccc_mtrx.Dispose()
 
                             If ch_Teki1_1_C_V2_Val2_0_0_stf(Kazu0, Kazu1) = 10 Then ch_Teki1_1_C_V2_Val2_0_0_stf(Kazu0, Kazu1) = 0
                         End If
@@ -131,6 +141,8 @@ Partial Public Class Form1
                             Dim ccc_g As Graphics = Graphics.FromImage(CanvasWork)
                             ccc_g.Transform = ccc_mtrx
                             ccc_g.DrawImage(PicSt4_Fbs0_15_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val2_0_0_x(Kazu0, Kazu1) - 12 / 2), CInt(ch_Teki1_1_C_V2_Val2_0_0_y(Kazu0, Kazu1) - 42 / 2)), New Size(12, 42)), New Rectangle(New Point(0, 0), New Size(12, 42)), GraphicsUnit.Pixel)
+                            ccc_g.Dispose()
+                            ccc_mtrx.Dispose()
 
                             If ch_Teki1_1_C_V2_Val2_0_0_stf(Kazu0, Kazu1) = 10 Then ch_Teki1_1_C_V2_Val2_0_0_stf(Kazu0, Kazu1) = 0
                         End If
