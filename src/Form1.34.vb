@@ -220,6 +220,9 @@ Partial Public Class Form1
 								g_work.DrawImage(PicSt2_Sfs4_3_Val02.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val3_0_0_x(i, j) - 48 \ 2, ch_Teki1_1_C_V2_Val3_0_0_y(i, j) - 68 \ 2), New Size(48, 68)), New Rectangle(New Point((0), 0), New Size(48, 68)), GraphicsUnit.Pixel)
 							End If
 
+							g_work.Dispose()
+							RationMatrix.Dispose()
+
 							' An stf of 10 is cleared to 0 after drawing.
 							If ch_Teki1_1_C_V2_Val3_0_0_stf(i, j) = 10 Then
 								ch_Teki1_1_C_V2_Val3_0_0_stf(i, j) = 0
@@ -247,6 +250,8 @@ Partial Public Class Form1
 
 							' The 20 by 42 image is centred at x - 10, y - 21.
 							g_work.DrawImage(PicSt3_Fbs0_8_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val3_0_0_x(i, j) - 20 \ 2, ch_Teki1_1_C_V2_Val3_0_0_y(i, j) - 42 \ 2), New Size(20, 42)), New Rectangle(New Point((0), 0), New Size(20, 42)), GraphicsUnit.Pixel)
+							g_work.Dispose()
+							RationMatrix.Dispose()
 
 							If ch_Teki1_1_C_V2_Val3_0_0_stf(i, j) = 10 Then
 								ch_Teki1_1_C_V2_Val3_0_0_stf(i, j) = 0
@@ -274,6 +279,8 @@ Partial Public Class Form1
 
 							' The 16 by 50 image is centred at x - 8, y - 25.
 							g_work.DrawImage(PicSt4_Fbs0_13_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val3_0_0_x(i, j) - 16 \ 2, ch_Teki1_1_C_V2_Val3_0_0_y(i, j) - 50 \ 2), New Size(16, 50)), New Rectangle(New Point((0), 0), New Size(16, 50)), GraphicsUnit.Pixel)
+							g_work.Dispose()
+							RationMatrix.Dispose()
 
 							If ch_Teki1_1_C_V2_Val3_0_0_stf(i, j) = 10 Then
 								ch_Teki1_1_C_V2_Val3_0_0_stf(i, j) = 0
@@ -520,6 +527,8 @@ Partial Public Class Form1
 
 							' The 8 by 36 image is centred at x - 4, y - 18.
 							g_work.DrawImage(PicSt1_Tfs5_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V3_Val0_0_0_x(i, j) - 8 \ 2, ch_Teki1_1_C_V3_Val0_0_0_y(i, j) - 36 \ 2), New Size(8, 36)), New Rectangle(New Point((0), 0), New Size(8, 36)), GraphicsUnit.Pixel)
+							g_work.Dispose()
+							RationMatrix.Dispose()
 
 							If ch_Teki1_1_C_V3_Val0_0_0_stf(i, j) = 10 Then
 								ch_Teki1_1_C_V3_Val0_0_0_stf(i, j) = 0
