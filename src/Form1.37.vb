@@ -27,6 +27,8 @@ Partial Public Class Form1
                             Dim GraphicsWork As Graphics = Graphics.FromImage(CanvasWork)
                             GraphicsWork.Transform = myMatrix
                             GraphicsWork.DrawImage(PicSt1_Tfs1_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V6_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_CLR_V6_Val0_0_0_y(i, j) - 20)), New Size(20, 40)), New Rectangle(0, 0, 20, 40), GraphicsUnit.Pixel)
+                            GraphicsWork.Dispose()
+                            myMatrix.Dispose()
                             ' Only shots that are drawn have a stf of 10 cleared. Rows outside
                             ' these ranges keep theirs.
                             If ch_Teki1_1_CLR_V6_Val0_0_0_stf(i, j) = 10 Then ch_Teki1_1_CLR_V6_Val0_0_0_stf(i, j) = 0
@@ -51,6 +53,8 @@ Partial Public Class Form1
                             If j >= 0 And j <= 39 Then GraphicsWork.DrawImage(PicSt1_Tfs5_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V6_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_CLR_V6_Val0_0_0_y(i, j) - 20)), New Size(14, 40)), New Rectangle(0, 0, 14, 40), GraphicsUnit.Pixel)
                             If j >= 40 And j <= 79 Then GraphicsWork.DrawImage(PicSt1_Tfs5_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V6_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_CLR_V6_Val0_0_0_y(i, j) - 22)), New Size(16, 44)), New Rectangle(0, 0, 16, 44), GraphicsUnit.Pixel)
                             If j >= 80 And j <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then GraphicsWork.DrawImage(PicSt1_Tfs5_1_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V6_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_CLR_V6_Val0_0_0_y(i, j) - 22)), New Size(16, 44)), New Rectangle(0, 0, 16, 44), GraphicsUnit.Pixel)
+                            GraphicsWork.Dispose()
+                            myMatrix.Dispose()
                             If ch_Teki1_1_CLR_V6_Val0_0_0_stf(i, j) = 10 Then ch_Teki1_1_CLR_V6_Val0_0_0_stf(i, j) = 0
                         End If
                     End If
@@ -69,6 +73,8 @@ Partial Public Class Form1
                             Dim GraphicsWork As Graphics = Graphics.FromImage(CanvasWork)
                             GraphicsWork.Transform = myMatrix
                             GraphicsWork.DrawImage(PicSt1_Fbs0_9_Hou00_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V6_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_CLR_V6_Val0_0_0_y(i, j) - 30)), New Size(18, 60)), New Rectangle(0, 0, 18, 60), GraphicsUnit.Pixel)
+                            GraphicsWork.Dispose()
+                            myMatrix.Dispose()
                             If ch_Teki1_1_CLR_V6_Val0_0_0_stf(i, j) = 10 Then ch_Teki1_1_CLR_V6_Val0_0_0_stf(i, j) = 0
                         End If
                     End If
@@ -92,6 +98,8 @@ Partial Public Class Form1
                             Dim GraphicsWork As Graphics = Graphics.FromImage(CanvasWork)
                             GraphicsWork.Transform = myMatrix
                             GraphicsWork.DrawImage(PicSzak2_0_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V6_Val0_0_0_x(i, j) - 5), CInt(ch_Teki1_1_CLR_V6_Val0_0_0_y(i, j) - 12)), New Size(10, 24)), New Rectangle(0, 0, 10, 24), GraphicsUnit.Pixel)
+                            GraphicsWork.Dispose()
+                            myMatrix.Dispose()
                             If ch_Teki1_1_CLR_V6_Val0_0_0_stf(i, j) = 10 Then ch_Teki1_1_CLR_V6_Val0_0_0_stf(i, j) = 0
                         End If
                     End If
@@ -110,6 +118,8 @@ Partial Public Class Form1
                             Dim GraphicsWork As Graphics = Graphics.FromImage(CanvasWork)
                             GraphicsWork.Transform = myMatrix
                             GraphicsWork.DrawImage(PicSt2_Fbs2_5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V6_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_CLR_V6_Val0_0_0_y(i, j) - 18)), New Size(14, 36)), New Rectangle(0, 0, 14, 36), GraphicsUnit.Pixel)
+                            GraphicsWork.Dispose()
+                            myMatrix.Dispose()
                             If ch_Teki1_1_CLR_V6_Val0_0_0_stf(i, j) = 10 Then ch_Teki1_1_CLR_V6_Val0_0_0_stf(i, j) = 0
                         End If
                     End If
@@ -135,6 +145,8 @@ Partial Public Class Form1
                             If j >= 0 And j <= 39 Then GraphicsWork.DrawImage(PicSt4_Fbs0_19_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V6_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_CLR_V6_Val0_0_0_y(i, j) - 20)), New Size(14, 40)), New Rectangle(0, 0, 14, 40), GraphicsUnit.Pixel)
                             If j >= 40 And j <= 79 Then GraphicsWork.DrawImage(PicSt4_Fbs0_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V6_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_CLR_V6_Val0_0_0_y(i, j) - 23)), New Size(16, 46)), New Rectangle(0, 0, 16, 46), GraphicsUnit.Pixel)
                             If j >= 80 And j <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then GraphicsWork.DrawImage(PicSt4_Fbs0_6_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V6_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_CLR_V6_Val0_0_0_y(i, j) - 26)), New Size(20, 52)), New Rectangle(0, 0, 20, 52), GraphicsUnit.Pixel)
+                            GraphicsWork.Dispose()
+                            myMatrix.Dispose()
                             If ch_Teki1_1_CLR_V6_Val0_0_0_stf(i, j) = 10 Then ch_Teki1_1_CLR_V6_Val0_0_0_stf(i, j) = 0
                         End If
                     End If
