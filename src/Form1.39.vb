@@ -26,6 +26,8 @@ Partial Public Class Form1
                                 ' rotation point lies at the sprite centre.
                                 myGraphics.DrawImage(Me.PicSt2_Hou0_6_Val01.Image, New Rectangle(New Point(ch_Teki1_1_CLR_V10_Val0_0_0_x(i, j) - 9, ch_Teki1_1_CLR_V10_Val0_0_0_y(i, j) - 24), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
                             End If
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
                             ' Resets the stf value 10 to 0 when that bullet is drawn.
                             If ch_Teki1_1_CLR_V10_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_CLR_V10_Val0_0_0_stf(i, j) = 0
@@ -189,7 +191,7 @@ Partial Public Class Form1
     Public Sub SetTeki1_1_V18_108_En_Val0_0_0(ByVal Kazu0 As Integer)
         ' Only the listed stage and enemy index combinations advance the timer and fire; all other
         ' calls do nothing.
-        If (m_Back_No = 1 And ((Kazu0 >= 48 And Kazu0 <= 50) Or (Kazu0 >= 51 And Kazu0 <= 56))) Or (m_Back_No = 2 And (Kazu0 >= 20 And Kazu0 <= 23) Or (Kazu0 >= 39 And Kazu0 <= 42) Or (Kazu0 >= 43 And Kazu0 <= 47) Or (Kazu0 >= 48 And Kazu0 <= 52) Or (Kazu0 = 56)) Or (m_Back_No = 3 And (Kazu0 = 56)) Or (m_Back_No = 4 And (Kazu0 = 56)) Then
+        If (m_Back_No = 1 And ((Kazu0 >= 48 And Kazu0 <= 50) Or (Kazu0 >= 51 And Kazu0 <= 56))) Or (m_Back_No = 2 And ((Kazu0 >= 20 And Kazu0 <= 23) Or (Kazu0 >= 39 And Kazu0 <= 42) Or (Kazu0 >= 43 And Kazu0 <= 47) Or (Kazu0 >= 48 And Kazu0 <= 52) Or (Kazu0 = 56))) Or (m_Back_No = 3 And (Kazu0 = 56)) Or (m_Back_No = 4 And (Kazu0 = 56)) Then
             ' One tick per call. Rings fire at counts 10, 15, 30, 35, 50 and 55, each filling its
             ' own 18-slot group, and the count wraps at 200. Example: at one call per frame, a
             ' full cycle lasts 200 frames.
