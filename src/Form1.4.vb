@@ -209,51 +209,52 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub Ptn_DrawBack0_0_0(CanvasWork As Bitmap, Img As Image)
 
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
         If m_Back_On = 1 Then
 
-            Graphics.FromImage(CanvasWork).DrawImage(Img,
+            g.DrawImage(Img,
                 New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py - 720), New Size(320, 360)),
                 New Rectangle(New Point(0, 0), New Size(320, 360)),
                 GraphicsUnit.Pixel
             )
 
-            Graphics.FromImage(CanvasWork).DrawImage(Img,
+            g.DrawImage(Img,
                 New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py - 720), New Size(320, 360)),
                 New Rectangle(New Point(320, 0), New Size(320, 360)),
                 GraphicsUnit.Pixel
             )
 
-            Graphics.FromImage(CanvasWork).DrawImage(Img,
+            g.DrawImage(Img,
                 New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py - 360), New Size(320, 360)),
                 New Rectangle(New Point(0, 360), New Size(320, 360)),
                 GraphicsUnit.Pixel
             )
 
-            Graphics.FromImage(CanvasWork).DrawImage(Img,
+            g.DrawImage(Img,
                 New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py - 360), New Size(320, 360)),
                 New Rectangle(New Point(320, 360), New Size(320, 360)),
                 GraphicsUnit.Pixel
             )
 
-            Graphics.FromImage(CanvasWork).DrawImage(Img,
+            g.DrawImage(Img,
                New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py), New Size(320, 360)),
                New Rectangle(New Point(0, 0), New Size(320, 360)),
                GraphicsUnit.Pixel
             )
 
-            Graphics.FromImage(CanvasWork).DrawImage(Img,
+            g.DrawImage(Img,
                 New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py), New Size(320, 360)),
                 New Rectangle(New Point(320, 0), New Size(320, 360)),
                 GraphicsUnit.Pixel
             )
 
-            Graphics.FromImage(CanvasWork).DrawImage(Img,
+            g.DrawImage(Img,
                 New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py + 360), New Size(320, 360)),
                 New Rectangle(New Point(0, 360), New Size(320, 360)),
                 GraphicsUnit.Pixel
             )
 
-            Graphics.FromImage(CanvasWork).DrawImage(Img,
+            g.DrawImage(Img,
                 New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py + 360), New Size(320, 360)),
                 New Rectangle(New Point(320, 360), New Size(320, 360)),
                 GraphicsUnit.Pixel
@@ -263,8 +264,9 @@ Partial Public Class Form1
             ' When m_Back_On is not 1, the floor becomes a black B270 x B480 block at WG, 0. The
             ' wall and pillar overlays that DisplayBack1_1 draws afterwards still appear on top of
             ' it.
-            Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, WG, 0, B270, B480)
+            g.FillRectangle(Brushes.Black, WG, 0, B270, B480)
         End If
+        End Using
     End Sub
 
     ''' <summary>
@@ -273,29 +275,31 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub Ptn_DrawBack0_0_0_Wu0_0_0(CanvasWork As Bitmap, Img1 As Image)
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img1,
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
+        g.DrawImage(Img1,
             New Rectangle(New Point(ch_Back0_0_0_W0_Px + 50, ch_Back0_0_0_W0_Py - 720), New Size(540, 210)),
             New Rectangle(New Point(0, 0), New Size(540, 210)),
             GraphicsUnit.Pixel
         )
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img1,
+        g.DrawImage(Img1,
             New Rectangle(New Point(ch_Back0_0_0_W0_Px + 50, ch_Back0_0_0_W0_Py - 360), New Size(540, 210)),
             New Rectangle(New Point(0, 0), New Size(540, 210)),
             GraphicsUnit.Pixel
         )
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img1,
+        g.DrawImage(Img1,
             New Rectangle(New Point(ch_Back0_0_0_W0_Px + 50, ch_Back0_0_0_W0_Py), New Size(540, 210)),
             New Rectangle(New Point(0, 0), New Size(540, 210)),
             GraphicsUnit.Pixel
         )
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img1,
+        g.DrawImage(Img1,
             New Rectangle(New Point(ch_Back0_0_0_W0_Px + 50, ch_Back0_0_0_W0_Py + 360), New Size(540, 210)),
             New Rectangle(New Point(0, 0), New Size(540, 210)),
             GraphicsUnit.Pixel
         )
+        End Using
 
     End Sub
 
@@ -305,29 +309,31 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub Ptn_DrawBack0_0_0_Wd0_0_0(CanvasWork As Bitmap, Img1 As Image)
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img1,
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
+        g.DrawImage(Img1,
             New Rectangle(New Point(ch_Back0_0_0_W0_Px + 50, ch_Back0_0_0_W0_Py - 720 + 120), New Size(540, 210)),
             New Rectangle(New Point(0, 0), New Size(540, 210)),
             GraphicsUnit.Pixel
         )
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img1,
+        g.DrawImage(Img1,
             New Rectangle(New Point(ch_Back0_0_0_W0_Px + 50, ch_Back0_0_0_W0_Py - 360 + 120), New Size(540, 210)),
             New Rectangle(New Point(0, 0), New Size(540, 210)),
             GraphicsUnit.Pixel
         )
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img1,
+        g.DrawImage(Img1,
             New Rectangle(New Point(ch_Back0_0_0_W0_Px + 50, ch_Back0_0_0_W0_Py + 120), New Size(540, 210)),
             New Rectangle(New Point(0, 0), New Size(540, 210)),
             GraphicsUnit.Pixel
         )
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img1,
+        g.DrawImage(Img1,
             New Rectangle(New Point(ch_Back0_0_0_W0_Px + 50, ch_Back0_0_0_W0_Py + 360 + 120), New Size(540, 210)),
             New Rectangle(New Point(0, 0), New Size(540, 210)),
             GraphicsUnit.Pixel
         )
+        End Using
     End Sub
 
 
@@ -338,53 +344,55 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub Ptn_DrawBack0_0_1_L_R_Bou(CanvasWork As Bitmap, Img1 As Image, Img2 As Image)
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img1,
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
+        g.DrawImage(Img1,
             New Rectangle(New Point(ch_Back0_0_2_Px, ch_Back0_0_2_Py - 720), New Size(90, 360)),
             New Rectangle(New Point(0, 0), New Size(90, 360)),
             GraphicsUnit.Pixel
         )
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img1,
+        g.DrawImage(Img1,
             New Rectangle(New Point(ch_Back0_0_2_Px, ch_Back0_0_2_Py - 360), New Size(90, 360)),
             New Rectangle(New Point(0, 360), New Size(90, 360)),
             GraphicsUnit.Pixel
         )
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img1,
+        g.DrawImage(Img1,
             New Rectangle(New Point(ch_Back0_0_2_Px, ch_Back0_0_2_Py), New Size(90, 360)),
             New Rectangle(New Point(0, 0), New Size(90, 360)),
             GraphicsUnit.Pixel
         )
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img1,
+        g.DrawImage(Img1,
             New Rectangle(New Point(ch_Back0_0_2_Px, ch_Back0_0_2_Py + 360), New Size(90, 360)),
             New Rectangle(New Point(0, 360), New Size(90, 360)),
             GraphicsUnit.Pixel
         )
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img2,
+        g.DrawImage(Img2,
             New Rectangle(New Point(ch_Back0_0_2_Px + B270 - 90, ch_Back0_0_2_Py - 720), New Size(90, 360)),
             New Rectangle(New Point(0, 0), New Size(90, 360)),
             GraphicsUnit.Pixel
         )
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img2,
+        g.DrawImage(Img2,
             New Rectangle(New Point(ch_Back0_0_2_Px + B270 - 90, ch_Back0_0_2_Py - 360), New Size(90, 360)),
             New Rectangle(New Point(0, 360), New Size(90, 360)),
             GraphicsUnit.Pixel
         )
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img2,
+        g.DrawImage(Img2,
             New Rectangle(New Point(ch_Back0_0_2_Px + B270 - 90, ch_Back0_0_2_Py), New Size(90, 360)),
             New Rectangle(New Point(0, 0), New Size(90, 360)),
             GraphicsUnit.Pixel
         )
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img2,
+        g.DrawImage(Img2,
             New Rectangle(New Point(ch_Back0_0_2_Px + B270 - 90, ch_Back0_0_2_Py + 360), New Size(90, 360)),
             New Rectangle(New Point(0, 360), New Size(90, 360)),
             GraphicsUnit.Pixel
         )
+        End Using
     End Sub
 
     ''' <summary>
@@ -396,29 +404,31 @@ Partial Public Class Form1
         ' "/" is floating division, so an odd B270 - 180 gives a half that is rounded when the
         ' Point takes an Integer. If B270 were 300, the offset would be (300 - 180) / 2 = 60,
         ' which centers the 180-wide pillar.
-        Graphics.FromImage(CanvasWork).DrawImage(Img,
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
+        g.DrawImage(Img,
             New Rectangle(New Point((ch_Back0_0_1_Px + (B270 - 180) / 2), ch_Back0_0_1_Py - 720), New Size(180, 360)),
             New Rectangle(New Point(0, 0), New Size(180, 360)),
             GraphicsUnit.Pixel
         )
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img,
+        g.DrawImage(Img,
             New Rectangle(New Point((ch_Back0_0_1_Px + (B270 - 180) / 2), ch_Back0_0_1_Py - 360), New Size(180, 360)),
             New Rectangle(New Point(0, 360), New Size(180, 360)),
             GraphicsUnit.Pixel
         )
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img,
+        g.DrawImage(Img,
             New Rectangle(New Point((ch_Back0_0_1_Px + (B270 - 180) / 2), ch_Back0_0_1_Py), New Size(180, 360)),
             New Rectangle(New Point(0, 0), New Size(180, 360)),
             GraphicsUnit.Pixel
         )
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img,
+        g.DrawImage(Img,
             New Rectangle(New Point((ch_Back0_0_1_Px + (B270 - 180) / 2), ch_Back0_0_1_Py + 360), New Size(180, 360)),
             New Rectangle(New Point(0, 360), New Size(180, 360)),
             GraphicsUnit.Pixel
         )
+        End Using
 
     End Sub
 
