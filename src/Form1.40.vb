@@ -33,6 +33,8 @@ Partial Public Class Form1
                             Dim dg As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork) '表示するデバイスに渡すGraphicsオブジェクトを作成する
                             dg.Transform = Mat1
                             dg.DrawImage(PicSt1_Tfs5_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) - 6, ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) - 20), New Size(12, 40)), New Rectangle(New Point(0, 0), New Size(12, 40)), GraphicsUnit.Pixel)
+                            dg.Dispose()
+                            Mat1.Dispose()
                         End If
                     End If
                 Next Kazu1
@@ -46,6 +48,8 @@ Partial Public Class Form1
                             Dim dg As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork) '表示するデバイスに渡すGraphicsオブジェクトを作成する
                             dg.Transform = Mat1
                             dg.DrawImage(PicSt1_Fbs0_3_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) - 6, ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) - 19), New Size(12, 38)), New Rectangle(New Point(0, 0), New Size(12, 38)), GraphicsUnit.Pixel)
+                            dg.Dispose()
+                            Mat1.Dispose()
                         End If
                     End If
                 Next Kazu1
@@ -61,6 +65,8 @@ Partial Public Class Form1
                             Dim dg As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork) '表示するデバイスに渡すGraphicsオブジェクトを作成する
                             dg.Transform = Mat1
                             dg.DrawImage(PicSt2_Sfs0_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) - 9, ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) - 23), New Size(18, 46)), New Rectangle(New Point(0, 0), New Size(18, 46)), GraphicsUnit.Pixel)
+                            dg.Dispose()
+                            Mat1.Dispose()
                         End If
                     End If
                 Next Kazu1
@@ -85,6 +91,8 @@ Partial Public Class Form1
                             If Kazu0 >= 48 And Kazu0 <= 52 Then
                                 dg.DrawImage(PicSt2_Sfs4_9_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) - 8, ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) - 21), New Size(16, 42)), New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
                             End If
+                            dg.Dispose()
+                            Mat1.Dispose()
                         End If
                     End If
                 Next Kazu1
@@ -98,6 +106,8 @@ Partial Public Class Form1
                             Dim dg As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork) '表示するデバイスに渡すGraphicsオブジェクトを作成する
                             dg.Transform = Mat1
                             dg.DrawImage(PicSt2_Fbs2_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) - 7, ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) - 21), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                            dg.Dispose()
+                            Mat1.Dispose()
                         End If
                     End If
                 Next Kazu1
@@ -113,6 +123,8 @@ Partial Public Class Form1
                             Dim dg As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork) '表示するデバイスに渡すGraphicsオブジェクトを作成する
                             dg.Transform = Mat1
                             dg.DrawImage(PicSt3_Fbs0_14_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) - 9, ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) - 22), New Size(18, 44)), New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
+                            dg.Dispose()
+                            Mat1.Dispose()
                         End If
                     End If
                 Next Kazu1
@@ -128,6 +140,8 @@ Partial Public Class Form1
                             Dim dg As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork) '表示するデバイスに渡すGraphicsオブジェクトを作成する
                             dg.Transform = Mat1
                             dg.DrawImage(PicSt4_Fbs0_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) - 6, ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) - 22), New Size(12, 44)), New Rectangle(New Point(0, 0), New Size(12, 44)), GraphicsUnit.Pixel)
+                            dg.Dispose()
+                            Mat1.Dispose()
                         End If
                     End If
                 Next Kazu1
@@ -247,7 +261,7 @@ Partial Public Class Form1
     End Sub
     Public Sub SetTeki1_1_V18_108_En_Val0_0_1(ByVal Kazu0 As Integer)
         If (m_Back_No = 1 And ((Kazu0 >= 48 And Kazu0 <= 50) Or (Kazu0 >= 51 And Kazu0 <= 56))) Or
-           (m_Back_No = 2 And (Kazu0 >= 39 And Kazu0 <= 42) Or (Kazu0 >= 43 And Kazu0 <= 47) Or (Kazu0 >= 48 And Kazu0 <= 52) Or Kazu0 = 56) Or
+           (m_Back_No = 2 And ((Kazu0 >= 39 And Kazu0 <= 42) Or (Kazu0 >= 43 And Kazu0 <= 47) Or (Kazu0 >= 48 And Kazu0 <= 52) Or Kazu0 = 56)) Or
            (m_Back_No = 3 And Kazu0 = 56) Or
            (m_Back_No = 4 And Kazu0 = 56) Then
             ' This counter steps once per call for each enemy row. Rings fire at counts 10, 15,
