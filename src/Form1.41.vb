@@ -30,6 +30,8 @@ Partial Public Class Form1
                             ' the sprite is centred on the bullet's x and y, which is also the
                             ' pivot of the rotation.
                             g.DrawImage(PicSt1_Tfs5_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) - 6, ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) - 20), New Size(12, 40)), New Rectangle(New Point(0, 0), New Size(12, 40)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            ImageMatrix.Dispose()
 
                         End If
 
@@ -547,6 +549,8 @@ Partial Public Class Form1
                             g.Transform = ImageMatrix
 
                             g.DrawImage(PicSt2_Fbs2_8_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val1_0_0_x(Kazu0, Kazu1) - 6, ch_Teki1_1_V18_108_En_Val1_0_0_y(Kazu0, Kazu1) - 13), New Size(12, 26)), New Rectangle(New Point(0, 0), New Size(12, 26)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            ImageMatrix.Dispose()
 
                         End If
 
