@@ -199,6 +199,8 @@ Partial Public Class Form1
                             ' The 12 by 26 sprite is offset by half its size (6, 13) so that it is
                             ' centred on the rotation pivot.
                             g1.DrawImage(PicSt2_Fbs2_8_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_Val1_0_1_x(i, j) - 6), CInt(ch_Teki1_1_V18_108_En_Val1_0_1_y(i, j) - 13)), New Size(12, 26)), New Rectangle(New Point(0, 0), New Size(12, 26)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            MX.Dispose()
                         End If
                     End If
                 Next j
@@ -216,6 +218,8 @@ Partial Public Class Form1
                             ' The 16 by 46 sprite is offset by (8, 23) so that it is centred on
                             ' the pivot.
                             g1.DrawImage(PicSt3_Fbs0_15_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_Val1_0_1_x(i, j) - 8), CInt(ch_Teki1_1_V18_108_En_Val1_0_1_y(i, j) - 23)), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            MX.Dispose()
                         End If
                     End If
                 Next j
@@ -233,6 +237,8 @@ Partial Public Class Form1
                             ' The 12 by 44 sprite is offset by (6, 22) so that it is centred on
                             ' the pivot.
                             g1.DrawImage(PicSt4_Fbs0_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_Val1_0_1_x(i, j) - 6), CInt(ch_Teki1_1_V18_108_En_Val1_0_1_y(i, j) - 22)), New Size(12, 44)), New Rectangle(New Point(0, 0), New Size(12, 44)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            MX.Dispose()
                         End If
                     End If
                 Next j
