@@ -32,6 +32,8 @@ Partial Public Class Form1
                             ' pivots on.
                             g.DrawImage(PicSt2_Fbs2_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val2_0_0_x(d, i2) - 7, ch_Teki1_1_V18_108_En_Val2_0_0_y(d, i2) - 21), New Size(14, 42)) _
                                 , New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mtrx.Dispose()
                         End If
                     End If
                 Next i2
