@@ -33,6 +33,8 @@ Partial Public Class Form1
                             ' centre. Source and destination are the same size, so the picture is
                             ' not scaled.
                             g.DrawImage(PicSt1_Tfs0_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, n) - 11, ch_Teki1_1_V36_Val0_0_0_y(i, n) - 16), New Size(22, 32)), New Rectangle(New Point(0, 0), New Size(22, 32)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
                 Next n
@@ -47,6 +49,8 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.Transform = myMatrix
                             g.DrawImage(PicSt1_Tfs5_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, n) - 10, ch_Teki1_1_V36_Val0_0_0_y(i, n) - 16), New Size(20, 32)), New Rectangle(New Point(0, 0), New Size(20, 32)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
                 Next n
@@ -61,6 +65,8 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.Transform = myMatrix
                             g.DrawImage(PicSt1_Fbs0_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, n) - 7, ch_Teki1_1_V36_Val0_0_0_y(i, n) - 14), New Size(14, 28)), New Rectangle(New Point(0, 0), New Size(14, 28)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
                 Next n
@@ -82,6 +88,8 @@ Partial Public Class Form1
                             ' Only groups 5 to 9 and 15 to 19 get a picture. Groups 0 to 4 and 10
                             ' to 14 are passed over here even when active.
                             If (i >= 5 And i <= 9) Or (i >= 15 And i <= 19) Then g.DrawImage(PicSt2_Hou0_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, n) - 13, ch_Teki1_1_V36_Val0_0_0_y(i, n) - 24), New Size(26, 48)), New Rectangle(New Point(0, 0), New Size(26, 48)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
                 Next n
@@ -96,6 +104,8 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.Transform = myMatrix
                             g.DrawImage(PicSt2_Sfs0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, n) - 7, ch_Teki1_1_V36_Val0_0_0_y(i, n) - 20), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
                 Next n
@@ -110,6 +120,8 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.Transform = myMatrix
                             g.DrawImage(PicSzak2_0_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, n) - 5, ch_Teki1_1_V36_Val0_0_0_y(i, n) - 18), New Size(10, 36)), New Rectangle(New Point(0, 0), New Size(10, 36)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
                 Next n
@@ -129,6 +141,8 @@ Partial Public Class Form1
                             If (i >= 39 And i <= 42) Then g.DrawImage(PicSt2_Sfs2_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, n) - 8, ch_Teki1_1_V36_Val0_0_0_y(i, n) - 22), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
                             If (i >= 43 And i <= 47) Then g.DrawImage(PicSt2_Sfs3_5_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, n) - 9, ch_Teki1_1_V36_Val0_0_0_y(i, n) - 20), New Size(18, 40)), New Rectangle(New Point(0, 0), New Size(18, 40)), GraphicsUnit.Pixel)
                             If (i >= 48 And i <= 52) Then g.DrawImage(PicSt2_Sfs4_11_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, n) - 9, ch_Teki1_1_V36_Val0_0_0_y(i, n) - 22), New Size(18, 44)), New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
                 Next n
@@ -146,6 +160,8 @@ Partial Public Class Form1
                             g.Transform = myMatrix
                             If (i = 55) Then g.DrawImage(PicSt2_Mbs0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, n) - 9, ch_Teki1_1_V36_Val0_0_0_y(i, n) - 22), New Size(18, 44)), New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
                             If (i = 56) Then g.DrawImage(PicSt2_Fbs2_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, n) - 6, ch_Teki1_1_V36_Val0_0_0_y(i, n) - 19), New Size(12, 38)), New Rectangle(New Point(0, 0), New Size(12, 38)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
                 Next n
@@ -167,6 +183,8 @@ Partial Public Class Form1
                             g.Transform = myMatrix
                             If (i >= 20 And i <= 29) Then g.DrawImage(PicSzak3_0_Val02.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, n) - 6, ch_Teki1_1_V36_Val0_0_0_y(i, n) - 17), New Size(12, 34)), New Rectangle(New Point(0, 0), New Size(12, 34)), GraphicsUnit.Pixel)
                             If (i >= 30 And i <= 32) Then g.DrawImage(PicSt3_Sfs0_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, n) - 11, ch_Teki1_1_V36_Val0_0_0_y(i, n) - 21), New Size(22, 42)), New Rectangle(New Point(0, 0), New Size(22, 42)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
                 Next n
@@ -181,6 +199,8 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.Transform = myMatrix
                             If (i >= 39 And i <= 42) Then g.DrawImage(PicSt3_Sfs2_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, n) - 9, ch_Teki1_1_V36_Val0_0_0_y(i, n) - 18), New Size(18, 36)), New Rectangle(New Point(0, 0), New Size(18, 36)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
                 Next n
@@ -200,6 +220,8 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.Transform = myMatrix
                             g.DrawImage(PicSt4_Fbs0_9_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, n) - 7, ch_Teki1_1_V36_Val0_0_0_y(i, n) - 24), New Size(14, 48)), New Rectangle(New Point(0, 0), New Size(14, 48)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
                 Next n
