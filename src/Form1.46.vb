@@ -39,6 +39,8 @@ Partial Public Class Form1
 							' size, so the sprite is never scaled. Every draw call below follows
 							' this rule with its own size.
 							gs.DrawImage(PicSt1_Tfs0_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 11, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 16), New Size(22, 32)), New Rectangle(New Point(0, 0), New Size(22, 32)), GraphicsUnit.Pixel)
+							gs.Dispose()
+							objMatrix.Dispose()
 						End If
 					End If
 				Next 
@@ -52,6 +54,8 @@ Partial Public Class Form1
 							gs = Graphics.FromImage(CanvasWork)
 							gs.Transform = objMatrix
 							gs.DrawImage(PicSt1_Tfs5_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 10, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 16), New Size(20, 32)), New Rectangle(New Point(0, 0), New Size(20, 32)), GraphicsUnit.Pixel)
+							gs.Dispose()
+							objMatrix.Dispose()
 						End If
 					End If
 				Next 
@@ -65,6 +69,8 @@ Partial Public Class Form1
 							gs = Graphics.FromImage(CanvasWork)
 							gs.Transform = objMatrix
 							gs.DrawImage(PicSt1_Fbs0_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 7, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 14), New Size(14, 28)), New Rectangle(New Point(0, 0), New Size(14, 28)), GraphicsUnit.Pixel)
+							gs.Dispose()
+							objMatrix.Dispose()
 						End If
 					End If
 				Next 
@@ -83,6 +89,8 @@ Partial Public Class Form1
 							' Rows 0-4 and 10-14 are visited but never drawn. Only 5-9 and 15-19
 							' use this sprite.
 							If (i >= 5 And i <= 9) Or (i >= 15 And i <= 19) Then gs.DrawImage(PicSt2_Hou0_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 13, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 24), New Size(26, 48)), New Rectangle(New Point(0, 0), New Size(26, 48)), GraphicsUnit.Pixel)
+							gs.Dispose()
+							objMatrix.Dispose()
 						End If
 					End If
 				Next 
@@ -96,6 +104,8 @@ Partial Public Class Form1
 							gs = Graphics.FromImage(CanvasWork)
 							gs.Transform = objMatrix
 							gs.DrawImage(PicSt2_Sfs0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 7, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 20), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
+							gs.Dispose()
+							objMatrix.Dispose()
 						End If
 					End If
 				Next 
@@ -109,6 +119,8 @@ Partial Public Class Form1
 							gs = Graphics.FromImage(CanvasWork)
 							gs.Transform = objMatrix
 							gs.DrawImage(PicSzak2_0_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 5, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 18), New Size(10, 36)), New Rectangle(New Point(0, 0), New Size(10, 36)), GraphicsUnit.Pixel)
+							gs.Dispose()
+							objMatrix.Dispose()
 						End If
 					End If
 				Next 
@@ -127,6 +139,8 @@ Partial Public Class Form1
 							If i >= 39 And i <= 42 Then gs.DrawImage(PicSt2_Sfs2_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 8, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 22), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
 							If i >= 43 And i <= 47 Then gs.DrawImage(PicSt2_Sfs3_5_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 9, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 20), New Size(18, 40)), New Rectangle(New Point(0, 0), New Size(18, 40)), GraphicsUnit.Pixel)
 							If i >= 48 And i <= 52 Then gs.DrawImage(PicSt2_Sfs4_11_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 9, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 22), New Size(18, 44)), New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
+							gs.Dispose()
+							objMatrix.Dispose()
 						End If
 					End If
 				Next 
@@ -143,6 +157,8 @@ Partial Public Class Form1
 							' stage 2 never draws them.
 							If i = 55 Then gs.DrawImage(PicSt2_Mbs0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 9, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 22), New Size(18, 44)), New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
 							If i = 56 Then gs.DrawImage(PicSt2_Fbs2_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 6, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 19), New Size(12, 38)), New Rectangle(New Point(0, 0), New Size(12, 38)), GraphicsUnit.Pixel)
+							gs.Dispose()
+							objMatrix.Dispose()
 						End If
 					End If
 				Next 
@@ -162,6 +178,8 @@ Partial Public Class Form1
 							' two range tests must keep covering 20-32 between them.
 							If i >= 20 And i <= 29 Then gs.DrawImage(PicSzak3_0_Val02.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 6, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 17), New Size(12, 34)), New Rectangle(New Point(0, 0), New Size(12, 34)), GraphicsUnit.Pixel)
 							If i >= 30 And i <= 32 Then gs.DrawImage(PicSt3_Sfs0_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 11, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 21), New Size(22, 42)), New Rectangle(New Point(0, 0), New Size(22, 42)), GraphicsUnit.Pixel)
+							gs.Dispose()
+							objMatrix.Dispose()
 						End If
 					End If
 				Next 
@@ -175,6 +193,8 @@ Partial Public Class Form1
 							gs = Graphics.FromImage(CanvasWork)
 							gs.Transform = objMatrix
 							If i >= 39 And i <= 42 Then gs.DrawImage(PicSt3_Sfs2_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 9, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 18), New Size(18, 36)), New Rectangle(New Point(0, 0), New Size(18, 36)), GraphicsUnit.Pixel)
+							gs.Dispose()
+							objMatrix.Dispose()
 						End If
 					End If
 				Next 
@@ -192,6 +212,8 @@ Partial Public Class Form1
 							gs = Graphics.FromImage(CanvasWork)
 							gs.Transform = objMatrix
 							gs.DrawImage(PicSt4_Fbs0_9_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 7, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 24), New Size(14, 48)), New Rectangle(New Point(0, 0), New Size(14, 48)), GraphicsUnit.Pixel)
+							gs.Dispose()
+							objMatrix.Dispose()
 						End If
 					End If
 				Next 
