@@ -37,6 +37,8 @@ Partial Public Class Form1
                             ' turns about its middle. The source rectangle has the same size, so
                             ' the image is not scaled.
                             Gp1.DrawImage(PicSt1_Fbs0_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_0_x(j, k) - 7), CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(j, k) - 21)), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                            Gp1.Dispose()
+                            matrix1.Dispose()
                             ' A stf value of 10 is cleared only here, after the entry has been
                             ' drawn once. Inactive or bonbon entries keep their 10.
                             If ch_Teki1_1_YW_V2_Val0_0_0_stf(j, k) = 10 Then
@@ -60,7 +62,7 @@ Partial Public Class Form1
                             ' Each j range selects its own sprite. The offsets are half of that
                             ' sprite's size, so every size stays centred on x, y.
                             If j >= 36 And j <= 38 Then
-                                Gp1.DrawImage(PicSt2_Sfs1_5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_0_x(j, k) - 26), CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(j, k) - 29)), New Size(54, 58)), New Rectangle(New Point(0, 0), New Size(54, 58)), GraphicsUnit.Pixel)
+                                Gp1.DrawImage(PicSt2_Sfs1_5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_0_x(j, k) - 27), CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(j, k) - 29)), New Size(54, 58)), New Rectangle(New Point(0, 0), New Size(54, 58)), GraphicsUnit.Pixel)
                             End If
                             If j >= 39 And j <= 42 Then
                                 Gp1.DrawImage(PicSt2_Sfs2_7_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_0_x(j, k) - 9), CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(j, k) - 25)), New Size(18, 50)), New Rectangle(New Point(0, 0), New Size(18, 50)), GraphicsUnit.Pixel)
@@ -71,6 +73,8 @@ Partial Public Class Form1
                             If j >= 48 And j <= 52 Then
                                 Gp1.DrawImage(PicSt2_Sfs4_9_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_0_x(j, k) - 10), CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(j, k) - 25)), New Size(20, 50)), New Rectangle(New Point(0, 0), New Size(20, 50)), GraphicsUnit.Pixel)
                             End If
+                            Gp1.Dispose()
+                            matrix1.Dispose()
                             If ch_Teki1_1_YW_V2_Val0_0_0_stf(j, k) = 10 Then
                                 ch_Teki1_1_YW_V2_Val0_0_0_stf(j, k) = 0
                             End If
@@ -91,6 +95,8 @@ Partial Public Class Form1
                             Gp1 = Graphics.FromImage(CanvasWork)
                             Gp1.Transform = matrix1
                             Gp1.DrawImage(PicSt2_Fbs2_6_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_0_x(j, k) - 7), CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(j, k) - 19)), New Size(14, 38)), New Rectangle(New Point(0, 0), New Size(14, 38)), GraphicsUnit.Pixel)
+                            Gp1.Dispose()
+                            matrix1.Dispose()
                             If ch_Teki1_1_YW_V2_Val0_0_0_stf(j, k) = 10 Then
                                 ch_Teki1_1_YW_V2_Val0_0_0_stf(j, k) = 0
                             End If
@@ -117,6 +123,8 @@ Partial Public Class Form1
                             If j >= 43 And j <= 47 Then
                                 Gp1.DrawImage(PicSt3_Sfs3_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_0_x(j, k) - 6), CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(j, k) - 23)), New Size(12, 46)), New Rectangle(New Point(0, 0), New Size(12, 46)), GraphicsUnit.Pixel)
                             End If
+                            Gp1.Dispose()
+                            matrix1.Dispose()
                             If ch_Teki1_1_YW_V2_Val0_0_0_stf(j, k) = 10 Then
                                 ch_Teki1_1_YW_V2_Val0_0_0_stf(j, k) = 0
                             End If
