@@ -145,6 +145,8 @@ Partial Public Class Form1
                         ' (dx, dy) is its middle. Source and destination sizes match, so nothing
                         ' is scaled.
                         objGraphics.DrawImage(objSerialImage, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_1_x(Kazu0, Kazu1) - 7), CInt(ch_Teki1_1_YW_V2_Val0_0_1_y(Kazu0, Kazu1) - 21)), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                        objGraphics.Dispose()
+                        objMatrix.Dispose()
 
                         ' stf is only lowered here and never raised, so a value of 10 goes back to
                         ' 0 on frames when the slot is drawn.
@@ -178,6 +180,8 @@ Partial Public Class Form1
                                 objSerialImage = Me.PicSt2_Sfs3_9_Val02.Image
                                 objGraphics.DrawImage(objSerialImage, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_1_x(Kazu0, Kazu1) - 9), CInt(ch_Teki1_1_YW_V2_Val0_0_1_y(Kazu0, Kazu1) - 24)), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
                             End If
+                            objGraphics.Dispose()
+                            objMatrix.Dispose()
 
                             If ch_Teki1_1_YW_V2_Val0_0_1_stf(Kazu0, Kazu1) = 10 Then
                                 ch_Teki1_1_YW_V2_Val0_0_1_stf(Kazu0, Kazu1) = 0
@@ -199,6 +203,8 @@ Partial Public Class Form1
                         objGraphics.Transform = objMatrix
                         objSerialImage = Me.PicSt2_Fbs2_6_Val01.Image
                         objGraphics.DrawImage(objSerialImage, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_1_x(Kazu0, Kazu1) - 7), CInt(ch_Teki1_1_YW_V2_Val0_0_1_y(Kazu0, Kazu1) - 19)), New Size(14, 38)), New Rectangle(New Point(0, 0), New Size(14, 38)), GraphicsUnit.Pixel)
+                        objGraphics.Dispose()
+                        objMatrix.Dispose()
                         If ch_Teki1_1_YW_V2_Val0_0_1_stf(Kazu0, Kazu1) = 10 Then
                             ch_Teki1_1_YW_V2_Val0_0_1_stf(Kazu0, Kazu1) = 0
                         End If
