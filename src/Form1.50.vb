@@ -192,6 +192,8 @@ Partial Public Class Form1
                             mg.Transform = g
                             'ï`âÊ
                             mg.DrawImage(PicSt1_Fbs0_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) - 7), CInt(ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) - 21)), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                            mg.Dispose()
+                            g.Dispose()
 
                             'Animation
                             '1.Straight
@@ -223,6 +225,8 @@ Partial Public Class Form1
                             If i >= 43 And i <= 47 Then
                                 mg.DrawImage(PicSt2_Sfs3_9_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) - 9), CInt(ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) - 24)), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
                             End If
+                            mg.Dispose()
+                            g.Dispose()
 
                             'Animation
                             '1.Straight
@@ -246,6 +250,8 @@ Partial Public Class Form1
                             mg.Transform = g
                             'ï`âÊ
                             mg.DrawImage(PicSt2_Fbs2_6_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) - 7), CInt(ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) - 19)), New Size(14, 38)), New Rectangle(New Point(0, 0), New Size(14, 38)), GraphicsUnit.Pixel)
+                            mg.Dispose()
+                            g.Dispose()
 
                             'Animation
                             '1.Straight
