@@ -58,6 +58,8 @@ Partial Public Class Form1
                             myGraphics.DrawImage(PicSzak1_0_Val02.Image,
                                                   New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 4), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 15)), New Size(8, 30)),
                                                   New Rectangle(New Point(0, 0), New Size(8, 30)), GraphicsUnit.Pixel)
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                             ' Only an exact 10 is reset to 0; a value above 10 stays as it is.
                             ' Parts skipped by the active or bonbon checks keep their counter even
@@ -99,6 +101,8 @@ Partial Public Class Form1
                             myGraphics.DrawImage(PicSt1_Tfs1_0_Val00.Image,
                                                   New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 19)), New Size(16, 38)),
                                                   New Rectangle(New Point(0, 0), New Size(16, 38)), GraphicsUnit.Pixel)
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -137,6 +141,8 @@ Partial Public Class Form1
                             myGraphics.DrawImage(PicSt1_Tfs1_5_Val00.Image,
                                                   New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 21)), New Size(18, 42)),
                                                   New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -174,6 +180,8 @@ Partial Public Class Form1
                             myGraphics.DrawImage(PicSt1_Tfs0_2_Val02.Image,
                                                   New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 20)), New Size(14, 40)),
                                                   New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -211,6 +219,8 @@ Partial Public Class Form1
                             myGraphics.DrawImage(PicSt1_Tfs4_2_Val00.Image,
                                                   New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 19)), New Size(14, 38)),
                                                   New Rectangle(New Point(0, 0), New Size(14, 38)), GraphicsUnit.Pixel)
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -248,6 +258,8 @@ Partial Public Class Form1
                             myGraphics.DrawImage(PicSt1_Tfs5_0_Val01.Image,
                                                   New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 18)), New Size(14, 36)),
                                                   New Rectangle(New Point(0, 0), New Size(14, 36)), GraphicsUnit.Pixel)
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -287,6 +299,8 @@ Partial Public Class Form1
                             myGraphics.DrawImage(PicSt1_Fbs0_2_Val00.Image,
                                                   New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 16), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 21)), New Size(32, 42)),
                                                   New Rectangle(New Point(0, 0), New Size(32, 42)), GraphicsUnit.Pixel)
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -338,6 +352,8 @@ Partial Public Class Form1
                                                       New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 26)), New Size(16, 52)),
                                                       New Rectangle(New Point(0, 0), New Size(16, 52)), GraphicsUnit.Pixel)
                             End If
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -372,8 +388,10 @@ Partial Public Class Form1
                             myGraphics.Transform = myMatrix
 
                             myGraphics.DrawImage(PicSt2_Sfs0_4_Val00.Image,
-                                                  New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 12), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 24)), New Size(14, 48)),
+                                                  New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 24)), New Size(14, 48)),
                                                   New Rectangle(New Point(0, 0), New Size(14, 48)), GraphicsUnit.Pixel)
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -412,6 +430,8 @@ Partial Public Class Form1
                             myGraphics.DrawImage(PicSzak2_0_Val02.Image,
                                                   New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 4), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 20)), New Size(8, 40)),
                                                   New Rectangle(New Point(0, 0), New Size(8, 40)), GraphicsUnit.Pixel)
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -469,6 +489,8 @@ Partial Public Class Form1
                                                       New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 25)), New Size(18, 50)),
                                                       New Rectangle(New Point(0, 0), New Size(18, 50)), GraphicsUnit.Pixel)
                             End If
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -513,6 +535,8 @@ Partial Public Class Form1
                                                       New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 22)), New Size(16, 44)),
                                                       New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
                             End If
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -568,6 +592,8 @@ Partial Public Class Form1
                                                       New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 20)), New Size(14, 40)),
                                                       New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
                             End If
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -614,6 +640,8 @@ Partial Public Class Form1
                                                       New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 25)), New Size(20, 50)),
                                                       New Rectangle(New Point(0, 0), New Size(20, 50)), GraphicsUnit.Pixel)
                             End If
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -651,6 +679,8 @@ Partial Public Class Form1
                             myGraphics.DrawImage(PicSt3_Fbs0_15_Val01.Image,
                                                   New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 23)), New Size(20, 46)),
                                                   New Rectangle(New Point(0, 0), New Size(20, 46)), GraphicsUnit.Pixel)
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -699,6 +729,8 @@ Partial Public Class Form1
                             myGraphics.DrawImage(PicSt4_Fbs0_6_Val01.Image,
                                                   New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 11), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 26)), New Size(22, 52)),
                                                   New Rectangle(New Point(0, 0), New Size(22, 52)), GraphicsUnit.Pixel)
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
