@@ -46,6 +46,8 @@ Public Sub DrawTeki1_1_BW_V2_Val1_0_0(CanvasWork As Drawing.Bitmap)
                         ' 0), so the image is not scaled and only its top-left 20 by 42 pixels are
                         ' used.
                         g.DrawImage(PicSt1_Tfs1_6_Val01.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(idx, jdx) - 10, ch_Teki1_1_BW_V2_Val1_0_0_y(idx, jdx) - 21), New Size(20, 42)), New Rectangle(New Point(0, 0), New Size(20, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        x0.Dispose()
                         ' The stf value 10 is cleared only when the entry was actually drawn.
                         ' Inactive or exploding entries keep 10 until a later frame draws them.
                         If (ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 10) Then
@@ -65,6 +67,8 @@ Public Sub DrawTeki1_1_BW_V2_Val1_0_0(CanvasWork As Drawing.Bitmap)
                         g = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = x0
                         g.DrawImage(PicSt1_Tfs1_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(idx, jdx) - 7, ch_Teki1_1_BW_V2_Val1_0_0_y(idx, jdx) - 18), New Size(14, 36)), New Rectangle(New Point(0, 0), New Size(14, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        x0.Dispose()
                         If (ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 10) Then
                             ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 0
                         End If
@@ -82,6 +86,8 @@ Public Sub DrawTeki1_1_BW_V2_Val1_0_0(CanvasWork As Drawing.Bitmap)
                         g = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = x0
                         g.DrawImage(PicSt1_Tfs4_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(idx, jdx) - 7, ch_Teki1_1_BW_V2_Val1_0_0_y(idx, jdx) - 20), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        x0.Dispose()
                         If (ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 10) Then
                             ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 0
                         End If
@@ -99,6 +105,8 @@ Public Sub DrawTeki1_1_BW_V2_Val1_0_0(CanvasWork As Drawing.Bitmap)
                         g = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = x0
                         g.DrawImage(PicSt1_Tfs5_0_Val02.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(idx, jdx) - 8, ch_Teki1_1_BW_V2_Val1_0_0_y(idx, jdx) - 21), New Size(16, 42)), New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        x0.Dispose()
                         If (ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 10) Then
                             ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 0
                         End If
@@ -116,6 +124,8 @@ Public Sub DrawTeki1_1_BW_V2_Val1_0_0(CanvasWork As Drawing.Bitmap)
                         g = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = x0
                         g.DrawImage(PicSt1_Fbs0_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(idx, jdx) - 6, ch_Teki1_1_BW_V2_Val1_0_0_y(idx, jdx) - 21), New Size(12, 42)), New Rectangle(New Point(0, 0), New Size(12, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        x0.Dispose()
                         If (ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 10) Then
                             ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 0
                         End If
@@ -145,6 +155,8 @@ Public Sub DrawTeki1_1_BW_V2_Val1_0_0(CanvasWork As Drawing.Bitmap)
                         If ((idx >= 5 And idx <= 9) Or (idx >= 15 And idx <= 19)) Then
                             g.DrawImage(PicSt2_Hou0_6_Val03.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(idx, jdx) - 9, ch_Teki1_1_BW_V2_Val1_0_0_y(idx, jdx) - 25), New Size(18, 50)), New Rectangle(New Point(0, 0), New Size(18, 50)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        x0.Dispose()
                         If (ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 10) Then
                             ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 0
                         End If
@@ -163,6 +175,8 @@ Public Sub DrawTeki1_1_BW_V2_Val1_0_0(CanvasWork As Drawing.Bitmap)
                         g.Transform = x0
 
                         g.DrawImage(PicSt2_Sfs0_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(idx, jdx) - 6, ch_Teki1_1_BW_V2_Val1_0_0_y(idx, jdx) - 23), New Size(12, 46)), New Rectangle(New Point(0, 0), New Size(12, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        x0.Dispose()
 
                         If (ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 10) Then
                             ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 0
@@ -192,8 +206,10 @@ Public Sub DrawTeki1_1_BW_V2_Val1_0_0(CanvasWork As Drawing.Bitmap)
                             g.DrawImage(PicSt2_Sfs3_11_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(idx, jdx) - 7, ch_Teki1_1_BW_V2_Val1_0_0_y(idx, jdx) - 26), New Size(14, 52)), New Rectangle(New Point(0, 0), New Size(14, 52)), GraphicsUnit.Pixel)
                         End If
                         If (idx >= 48 And idx <= 52) Then
-                            g.DrawImage(PicSt2_Sfs4_11_Val01.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(idx, jdx) - 7, ch_Teki1_1_BW_V2_Val1_0_0_y(idx, jdx) - 26), New Size(20, 52)), New Rectangle(New Point(0, 0), New Size(20, 52)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicSt2_Sfs4_11_Val01.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(idx, jdx) - 10, ch_Teki1_1_BW_V2_Val1_0_0_y(idx, jdx) - 26), New Size(20, 52)), New Rectangle(New Point(0, 0), New Size(20, 52)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        x0.Dispose()
                         If (ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 10) Then
                             ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 0
                         End If
@@ -217,6 +233,8 @@ Public Sub DrawTeki1_1_BW_V2_Val1_0_0(CanvasWork As Drawing.Bitmap)
                         If (idx = 56) Then
                             g.DrawImage(PicSt2_Fbs2_12_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(idx, jdx) - 7, ch_Teki1_1_BW_V2_Val1_0_0_y(idx, jdx) - 22), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        x0.Dispose()
 
                         If (ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 10) Then
                             ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 0
@@ -241,6 +259,8 @@ Public Sub DrawTeki1_1_BW_V2_Val1_0_0(CanvasWork As Drawing.Bitmap)
                         g = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = x0
                         g.DrawImage(PicSt3_Sfs3_6_Val01.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(idx, jdx) - 10, ch_Teki1_1_BW_V2_Val1_0_0_y(idx, jdx) - 24), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        x0.Dispose()
 
                         If (ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 10) Then
                             ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 0
@@ -260,6 +280,8 @@ Public Sub DrawTeki1_1_BW_V2_Val1_0_0(CanvasWork As Drawing.Bitmap)
                         g = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = x0
                         g.DrawImage(PicSt3_Fbs0_16_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(idx, jdx) - 11, ch_Teki1_1_BW_V2_Val1_0_0_y(idx, jdx) - 25), New Size(22, 50)), New Rectangle(New Point(0, 0), New Size(22, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        x0.Dispose()
                         If (ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 10) Then
                             ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 0
                         End If
@@ -279,6 +301,8 @@ Public Sub DrawTeki1_1_BW_V2_Val1_0_0(CanvasWork As Drawing.Bitmap)
                         g = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = x0
                         g.DrawImage(PicSt4_Fbs0_17_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(idx, jdx) - 10, ch_Teki1_1_BW_V2_Val1_0_0_y(idx, jdx) - 25), New Size(20, 50)), New Rectangle(New Point(0, 0), New Size(20, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        x0.Dispose()
                         If (ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 10) Then
                             ch_Teki1_1_BW_V2_Val1_0_0_stf(idx, jdx) = 0
                         End If
