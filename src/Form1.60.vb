@@ -44,6 +44,8 @@ Partial Public Class Form1
                             ' sprite size (32 x 42 gives -16, -21). The source rectangle has the
                             ' same size, so the sprite is drawn unscaled from its top-left corner.
                             g00.DrawImage(PicSt1_Fbs0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val2_0_0_x(i, k) - 16, ch_Teki1_1_BW_V2_Val2_0_0_y(i, k) - 21), New Size(32, 42)), New Rectangle(New Point(0, 0), New Size(32, 42)), GraphicsUnit.Pixel)
+                            g00.Dispose()
+                            g1.Dispose()
 
                             ' A shot drawn while stf is 10 has stf set back to 0 here. Any other
                             ' stf value is left as it is.
@@ -96,6 +98,8 @@ Partial Public Class Form1
                                 g00.DrawImage(PicSt2_Sfs3_9_Val01.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val2_0_0_x(i, k) - 8, ch_Teki1_1_BW_V2_Val2_0_0_y(i, k) - 27), New Size(16, 54)), New Rectangle(New Point(0, 0), New Size(16, 54)), GraphicsUnit.Pixel)
 
                             End If
+                            g00.Dispose()
+                            g1.Dispose()
 
                             If (ch_Teki1_1_BW_V2_Val2_0_0_stf(i, k) = 10) Then
 
@@ -136,6 +140,8 @@ Partial Public Class Form1
                                 g00.DrawImage(PicSt2_Fbs2_6_Val02.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val2_0_0_x(i, k) - 7, ch_Teki1_1_BW_V2_Val2_0_0_y(i, k) - 21), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
 
                             End If
+                            g00.Dispose()
+                            g1.Dispose()
 
                             If (ch_Teki1_1_BW_V2_Val2_0_0_stf(i, k) = 10) Then
 
@@ -168,6 +174,8 @@ Partial Public Class Form1
                             g00.Transform = g1
 
                             g00.DrawImage(PicSt3_Fbs0_14_Val01.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val2_0_0_x(i, k) - 8, ch_Teki1_1_BW_V2_Val2_0_0_y(i, k) - 25), New Size(16, 50)), New Rectangle(New Point(0, 0), New Size(16, 50)), GraphicsUnit.Pixel)
+                            g00.Dispose()
+                            g1.Dispose()
 
                             If (ch_Teki1_1_BW_V2_Val2_0_0_stf(i, k) = 10) Then
 
@@ -200,6 +208,8 @@ Partial Public Class Form1
                             g00.Transform = g1
 
                             g00.DrawImage(PicSt4_Fbs0_6_Val02.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val2_0_0_x(i, k) - 8, ch_Teki1_1_BW_V2_Val2_0_0_y(i, k) - 24), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
+                            g00.Dispose()
+                            g1.Dispose()
 
                             If (ch_Teki1_1_BW_V2_Val2_0_0_stf(i, k) = 10) Then
 
