@@ -313,6 +313,8 @@ Partial Public Class Form1
                         ' is centred on (x, y). The source rectangle has the same size, so the
                         ' top-left 32 × 42 pixels are drawn unscaled.
                         g.DrawImage(PicSt1_Fbs0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val3_0_0_x(i, j) - 8 * 2), CInt(ch_Teki1_1_BW_V2_Val3_0_0_y(i, j) - 7 * 3)), New Size(8 * 4, 7 * 6)), New Rectangle(New Point(0, 0), New Size(8 * 4, 7 * 6)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        lMtxTrans.Dispose()
 
                         ' stf is wrapped from 10 to 0 only for shots drawn here. Hidden or
                         ' inactive shots keep their value.
@@ -347,6 +349,8 @@ Partial Public Class Form1
                                 ' The 24 × 44 sprite is centred with offsets 12 and 22.
                                 g.DrawImage(PicSt2_Sfs2_5_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val3_0_0_x(i, j) - 6 * 2), CInt(ch_Teki1_1_BW_V2_Val3_0_0_y(i, j) - 11 * 2)), New Size(6 * 4, 11 * 4)), New Rectangle(New Point(0, 0), New Size(6 * 4, 11 * 4)), GraphicsUnit.Pixel)
                             End If
+                            g.Dispose()
+                            lMtxTrans.Dispose()
                             If (ch_Teki1_1_BW_V2_Val3_0_0_stf(i, j) = 10) Then
                                 ch_Teki1_1_BW_V2_Val3_0_0_stf(i, j) = 0
                             End If
@@ -372,6 +376,8 @@ Partial Public Class Form1
                                 ' The 14 × 48 sprite is centred with offsets 7 and 24.
                                 g.DrawImage(PicSt2_Sfs4_13_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val3_0_0_x(i, j) - 7), CInt(ch_Teki1_1_BW_V2_Val3_0_0_y(i, j) - 8 * 3)), New Size(7 * 2, 8 * 6)), New Rectangle(New Point(0, 0), New Size(7 * 2, 8 * 6)), GraphicsUnit.Pixel)
                             End If
+                            g.Dispose()
+                            lMtxTrans.Dispose()
                             If (ch_Teki1_1_BW_V2_Val3_0_0_stf(i, j) = 10) Then
                                 ch_Teki1_1_BW_V2_Val3_0_0_stf(i, j) = 0
                             End If
@@ -395,6 +401,8 @@ Partial Public Class Form1
                         ' Stage 2 draws row 56 with a different sprite from stage 1. The 16 × 44
                         ' sprite is centred with offsets 8 and 22.
                         g.DrawImage(PicSt2_Fbs2_1_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val3_0_0_x(i, j) - 4 * 2), CInt(ch_Teki1_1_BW_V2_Val3_0_0_y(i, j) - 11 * 2)), New Size(4 * 4, 11 * 4)), New Rectangle(New Point(0, 0), New Size(4 * 4, 11 * 4)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        lMtxTrans.Dispose()
 
                         If (ch_Teki1_1_BW_V2_Val3_0_0_stf(i, j) = 10) Then
                             ch_Teki1_1_BW_V2_Val3_0_0_stf(i, j) = 0
