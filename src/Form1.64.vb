@@ -756,10 +756,12 @@ Partial Public Class Form1
             ' leaving 40 between them. The column starts 56 left of ch_StaffRoll1_1_Px and 50
             ' above ch_StaffRoll1_1_Py, so with Py = 0 the rows sit at -50, 110, ... 1870. Parts
             ' outside CanvasWork are clipped.
-            For i = 0 To 12 '縦１２
-                'キャラクタ表示
-                Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img01, ch_StaffRoll1_1_Px - 28 - 28, ch_StaffRoll1_1_Py + 160 * i - 50, 90 + 30 + 60, 120)
-            Next i
+            Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                For i = 0 To 12 '縦１２
+                    'キャラクタ表示
+                    g.DrawImage(Img01, ch_StaffRoll1_1_Px - 28 - 28, ch_StaffRoll1_1_Py + 160 * i - 50, 90 + 30 + 60, 120)
+                Next i
+            End Using
         End If
 
     End Sub
@@ -771,10 +773,12 @@ Partial Public Class Form1
         ' 120 at Px - 106. Thirteen rows, 160 apart.
         If m_Kz_Stfr_On = 1 Then
             Dim i As Integer
-            For i = 0 To 12 '縦１２
-                'キャラクタ表示
-                Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img01, ch_StaffRoll1_1_Px - 28 - 28 - 50, ch_StaffRoll1_1_Py + 160 * i - 50, 90 + 30 + 60 + 60, 120)
-            Next i
+            Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                For i = 0 To 12 '縦１２
+                    'キャラクタ表示
+                    g.DrawImage(Img01, ch_StaffRoll1_1_Px - 28 - 28 - 50, ch_StaffRoll1_1_Py + 160 * i - 50, 90 + 30 + 60 + 60, 120)
+                Next i
+            End Using
         End If
 
     End Sub
@@ -786,10 +790,12 @@ Partial Public Class Form1
     Sub Draw_Ptn_Kz_Str_J3_0(ByVal CanvasWork As System.Drawing.Bitmap, ByVal Img01 As System.Drawing.Image)
         If m_Kz_Stfr_On = 1 Then
             Dim i As Integer
-            For i = 0 To 12 '縦１２
-                'キャラクタ表示
-                Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img01, ch_StaffRoll1_1_Px - 56 - 28 - 24, ch_StaffRoll1_1_Py + 160 * i - 65, 90 + 30 + 40, 150)
-            Next i
+            Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                For i = 0 To 12 '縦１２
+                    'キャラクタ表示
+                    g.DrawImage(Img01, ch_StaffRoll1_1_Px - 56 - 28 - 24, ch_StaffRoll1_1_Py + 160 * i - 65, 90 + 30 + 40, 150)
+                Next i
+            End Using
         End If
 
     End Sub
