@@ -15,16 +15,19 @@ Partial Public Class Form1
             ' At tick 201 the image sits 400 pixels right of its resting place, and at tick 400 it
             ' is 2 pixels right. From 401 it rests.
             Gra1.DrawImage(Img, New Rectangle(New Point((B270 - 360) / 2 + WG + 200 + 400 - (m_GameTime - 201) * 2, (B480 - 800) / 2 + 200), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
+            Gra1.Dispose()
         End If
         If m_GameTime >= 401 And m_GameTime <= 1200 Then
             Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork)
             Gra1.DrawImage(Img, New Rectangle(New Point((B270 - 360) / 2 + WG + 200, (B480 - 800) / 2 + 200), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
+            Gra1.Dispose()
         End If
         If m_GameTime >= 1201 And m_GameTime <= 1600 Then
             Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork)
             ' From tick 1201 the image moves left 2 pixels per tick, ending 798 pixels left of its
             ' resting place at 1600.
             Gra1.DrawImage(Img, New Rectangle(New Point((B270 - 360) / 2 + WG + 200 - (m_GameTime - 1201) * 2, (B480 - 800) / 2 + 200), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
+            Gra1.Dispose()
         End If
 
     End Sub
@@ -61,9 +64,9 @@ Partial Public Class Form1
                 End If
                 ' With DlyTime at 400, the title shows from tick 221 to 720.
                 If m_GameTime >= 221 + DlyTime1 And m_GameTime <= 1120 - DlyTime + DlyTime1 Then
-                    If m_Jiki_No = 1 Then Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("1P SCORE RANKING", MyFont7, MyBrush7, Pt7)
-                    If m_Jiki_No = 2 Then Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("2P SCORE RANKING", MyFont7, MyBrush7, Pt7)
-                    If m_Jiki_No = 3 Then Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("3P SCORE RANKING", MyFont7, MyBrush7, Pt7)
+                    If m_Jiki_No = 1 Then Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("1P SCORE RANKING", MyFont7, MyBrush7, Pt7) : Gra1.Dispose()
+                    If m_Jiki_No = 2 Then Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("2P SCORE RANKING", MyFont7, MyBrush7, Pt7) : Gra1.Dispose()
+                    If m_Jiki_No = 3 Then Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("3P SCORE RANKING", MyFont7, MyBrush7, Pt7) : Gra1.Dispose()
                 End If
 
                 'ストーリー
@@ -97,7 +100,7 @@ Partial Public Class Form1
                 If m_GameTime >= 241 + DlyTime1 And m_GameTime <= 1110 - DlyTime + DlyTime1 Then
                     ' Row k shows m_Score - 322 * (k - 1). With a score of 5000, row 3 shows 4356.
                     ' A score below 322 times the row gap makes the lower rows negative.
-                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_01 : " & Str(m_Score), MyFont8, MyBrush8, Pt81)
+                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_01 : " & Str(m_Score), MyFont8, MyBrush8, Pt81) : Gra1.Dispose()
                 End If
                 If m_GameTime >= 251 + DlyTime1 And m_GameTime <= 260 + DlyTime1 Then
                 End If
@@ -106,7 +109,7 @@ Partial Public Class Form1
                 If m_GameTime >= 1101 - DlyTime + DlyTime1 And m_GameTime <= 1110 - DlyTime + DlyTime1 Then
                 End If
                 If m_GameTime >= 261 + DlyTime1 And m_GameTime <= 1100 - DlyTime + DlyTime1 Then
-                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_02 : " & Str(m_Score - 322), MyFont8, MyBrush8, Pt82)
+                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_02 : " & Str(m_Score - 322), MyFont8, MyBrush8, Pt82) : Gra1.Dispose()
                 End If
                 If m_GameTime >= 271 + DlyTime1 And m_GameTime <= 280 + DlyTime1 Then
                 End If
@@ -115,7 +118,7 @@ Partial Public Class Form1
                 If m_GameTime >= 1091 - DlyTime + DlyTime1 And m_GameTime <= 1100 - DlyTime + DlyTime1 Then
                 End If
                 If m_GameTime >= 281 + DlyTime1 And m_GameTime <= 1090 - DlyTime + DlyTime1 Then
-                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_03 : " & Str(m_Score - 322 * 2), MyFont8, MyBrush8, Pt83)
+                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_03 : " & Str(m_Score - 322 * 2), MyFont8, MyBrush8, Pt83) : Gra1.Dispose()
                 End If
 
                 If m_GameTime >= 291 + DlyTime1 And m_GameTime <= 300 + DlyTime1 Then
@@ -125,7 +128,7 @@ Partial Public Class Form1
                 If m_GameTime >= 1081 - DlyTime + DlyTime1 And m_GameTime <= 1090 - DlyTime + DlyTime1 Then
                 End If
                 If m_GameTime >= 301 + DlyTime1 And m_GameTime <= 1080 - DlyTime + DlyTime1 Then
-                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_04 : " & Str(m_Score - 322 * 3), MyFont8, MyBrush8, Pt84)
+                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_04 : " & Str(m_Score - 322 * 3), MyFont8, MyBrush8, Pt84) : Gra1.Dispose()
                 End If
                 If m_GameTime >= 311 + DlyTime1 And m_GameTime <= 320 + DlyTime1 Then
                 End If
@@ -134,7 +137,7 @@ Partial Public Class Form1
                 If m_GameTime >= 1071 - DlyTime + DlyTime1 And m_GameTime <= 1080 - DlyTime + DlyTime1 Then
                 End If
                 If m_GameTime >= 321 + DlyTime1 And m_GameTime <= 1070 - DlyTime + DlyTime1 Then
-                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_05 : " & Str(m_Score - 322 * 4), MyFont8, MyBrush8, Pt85)
+                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_05 : " & Str(m_Score - 322 * 4), MyFont8, MyBrush8, Pt85) : Gra1.Dispose()
                 End If
                 If m_GameTime >= 331 + DlyTime1 And m_GameTime <= 340 + DlyTime1 Then
                 End If
@@ -143,7 +146,7 @@ Partial Public Class Form1
                 If m_GameTime >= 1061 - DlyTime + DlyTime1 And m_GameTime <= 1070 - DlyTime + DlyTime1 Then
                 End If
                 If m_GameTime >= 341 + DlyTime1 And m_GameTime <= 1060 - DlyTime + DlyTime1 Then
-                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_06 : " & Str(m_Score - 322 * 5), MyFont8, MyBrush8, Pt86)
+                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_06 : " & Str(m_Score - 322 * 5), MyFont8, MyBrush8, Pt86) : Gra1.Dispose()
                 End If
                 If m_GameTime >= 351 + DlyTime1 And m_GameTime <= 360 + DlyTime1 Then
                 End If
@@ -152,23 +155,24 @@ Partial Public Class Form1
                 If m_GameTime >= 1051 - DlyTime + DlyTime1 And m_GameTime <= 1060 - DlyTime + DlyTime1 Then
                 End If
                 If m_GameTime >= 361 + DlyTime1 And m_GameTime <= 1050 - DlyTime + DlyTime1 Then
-                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_07 : " & Str(m_Score - 322 * 6), MyFont8, MyBrush8, Pt87)
+                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_07 : " & Str(m_Score - 322 * 6), MyFont8, MyBrush8, Pt87) : Gra1.Dispose()
                 End If
                 If m_GameTime >= 381 + DlyTime1 And m_GameTime <= 1040 - DlyTime + DlyTime1 Then
-                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_08 : " & Str(m_Score - 322 * 7), MyFont8, MyBrush8, Pt88)
+                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_08 : " & Str(m_Score - 322 * 7), MyFont8, MyBrush8, Pt88) : Gra1.Dispose()
                 End If
                 If m_GameTime >= 401 + DlyTime1 And m_GameTime <= 1030 - DlyTime + DlyTime1 Then
-                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_09 : " & Str(m_Score - 322 * 8), MyFont8, MyBrush8, Pt89)
+                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_09 : " & Str(m_Score - 322 * 8), MyFont8, MyBrush8, Pt89) : Gra1.Dispose()
                 End If
                 If m_GameTime >= 421 + DlyTime1 And m_GameTime <= 1020 - DlyTime + DlyTime1 Then
-                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_10 : " & Str(m_Score - 322 * 9), MyFont8, MyBrush8, Pt810)
+                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_10 : " & Str(m_Score - 322 * 9), MyFont8, MyBrush8, Pt810) : Gra1.Dispose()
                 End If
                 If m_GameTime >= 441 + DlyTime1 And m_GameTime <= 1010 - DlyTime + DlyTime1 Then
-                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_11 : " & Str(m_Score - 322 * 10), MyFont8, MyBrush8, Pt811)
+                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_11 : " & Str(m_Score - 322 * 10), MyFont8, MyBrush8, Pt811) : Gra1.Dispose()
                 End If
                 If m_GameTime >= 461 + DlyTime1 And m_GameTime <= 1000 - DlyTime + DlyTime1 Then
-                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_12 : " & Str(m_Score - 322 * 11), MyFont8, MyBrush8, Pt812)
+                    Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("SC_NO_12 : " & Str(m_Score - 322 * 11), MyFont8, MyBrush8, Pt812) : Gra1.Dispose()
                 End If
+                MyFont7.Dispose() : MyBrush7.Dispose() : MyFont8.Dispose() : MyFont9.Dispose() : MyBrush8.Dispose()
 
                 ' The image slides in from 400 pixels right at 2 pixels per tick over ticks 201 to
                 ' 400. It holds from 401 to 1200, then slides left until 1600.
@@ -379,6 +383,10 @@ Partial Public Class Form1
         Dim Pt3 As New Point(330 + WG, 90 + YY)
         Dim Gra1z3 As Graphics = Graphics.FromImage(CanvasWork)
         Gra1z3.DrawString("PROCESS", MyFont3, MyBrush3, Pt3)
+        Gra2.Dispose() : Gra3.Dispose() : Gra4.Dispose() : Gra5.Dispose() : Gra1z1.Dispose() : Gra6z.Dispose() : Gra6.Dispose()
+        Gra2z2.Dispose() : Gra6z2.Dispose() : Gra6z2z.Dispose() : Gra1z3.Dispose()
+        Pen1.Dispose() : Pen2.Dispose() : Pen3.Dispose() : Pen1z.Dispose() : Pen3z.Dispose() : Pen2z.Dispose()
+        MyFont1.Dispose() : MyFont2.Dispose() : MyFont3.Dispose() : MyBrush1.Dispose() : MyBrush2.Dispose() : MyBrush3.Dispose()
 
     End Sub
 
@@ -425,20 +433,26 @@ Partial Public Class Form1
                 For I1 = 0 To 64
                     Dim Gra2 As Graphics = Graphics.FromImage(CanvasWork)
                     Gra2.DrawString("BAKUHATU", MyFont5, MyBrush5, Pt5)
+                    Gra2.Dispose()
                     ' A count of 0 to 10 grows the bar 18 pixels per step, up to 180 at 10.
                     If ch_Teki1_1_BonBon_Cnt(I1) >= 0 And ch_Teki1_1_BonBon_Cnt(I1) <= 10 Then
                         Dim Gra3 As Graphics = Graphics.FromImage(CanvasWork)
                         ' Every entry draws on the same line from the same start, so the longest
                         ' bar among all 65 is what shows.
                         Gra3.DrawLine(Pen5, 420 + WG, B480 - 40, 420 + WG + 18 * ch_Teki1_1_BonBon_Cnt(I1), B480 - 40)
+                        Gra3.Dispose()
                     End If
                     ' A count of 11 to 20 shrinks the bar from 180 at 11 down to 18 at 20. Any
                     ' other value draws nothing for that entry.
                     If ch_Teki1_1_BonBon_Cnt(I1) >= 11 And ch_Teki1_1_BonBon_Cnt(I1) <= 20 Then
                         Dim Gra3 As Graphics = Graphics.FromImage(CanvasWork)
                         Gra3.DrawLine(Pen5, 420 + WG, B480 - 40, 420 + WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(I1) - 11), B480 - 40)
+                        Gra3.Dispose()
                     End If
                 Next
+                Gra1z4.Dispose() : Gra2z4.Dispose() : Gra2z5.Dispose() : Gra6z3.Dispose()
+                Pen4z.Dispose() : Pen5z.Dispose() : Pen6z.Dispose() : Pen5.Dispose()
+                MyFont4.Dispose() : MyBrush4.Dispose() : MyFont5.Dispose() : MyBrush5.Dispose()
 
             End If
         End If
@@ -453,21 +467,21 @@ Partial Public Class Form1
             Dim MyFont101 As New System.Drawing.Font("Geneva", 6, FontStyle.Bold)
             Dim MyBrush101 As New System.Drawing.SolidBrush(System.Drawing.Color.Yellow)
             Dim Pt101 As New Point(52 + WG, 41)
-            Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), MyFont101, MyBrush101, Pt101)
+            Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), MyFont101, MyBrush101, Pt101) : Gra1.Dispose() : MyFont101.Dispose() : MyBrush101.Dispose()
         End If
         If m_Jiki_No = 2 Then
             'ストーリー
             Dim MyFont101 As New System.Drawing.Font("Geneva", 6, FontStyle.Bold)
             Dim MyBrush101 As New System.Drawing.SolidBrush(System.Drawing.Color.OrangeRed)
             Dim Pt101 As New Point(52 + WG, 41)
-            Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), MyFont101, MyBrush101, Pt101)
+            Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), MyFont101, MyBrush101, Pt101) : Gra1.Dispose() : MyFont101.Dispose() : MyBrush101.Dispose()
         End If
         If m_Jiki_No = 3 Then
             'ストーリー
             Dim MyFont101 As New System.Drawing.Font("Geneva", 6, FontStyle.Bold)
             Dim MyBrush101 As New System.Drawing.SolidBrush(System.Drawing.Color.Cyan)
             Dim Pt101 As New Point(52 + WG, 41)
-            Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), MyFont101, MyBrush101, Pt101)
+            Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork) : Gra1.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), MyFont101, MyBrush101, Pt101) : Gra1.Dispose() : MyFont101.Dispose() : MyBrush101.Dispose()
         End If
 
     End Sub
