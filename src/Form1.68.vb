@@ -92,10 +92,13 @@ Partial Public Class Form1
             Dim g As Graphics = Graphics.FromImage(b)
             g.FillRectangle(Brushes.Black, 0, 0, 320, B480)
             g.FillRectangle(Brushes.Black, 960, 0, 320, B480)
+            g.Dispose()
         End If
         ' The frame is shown through the form background, stretched to the client area. Refresh
         ' forces the paint now, before the moves below change the state.
+        Dim oldImage As Image = BackgroundImage
         BackgroundImage = b
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         BackgroundImageLayout = ImageLayout.Stretch
         Me.Refresh()
         MoveBack0_0_0()

@@ -14,6 +14,11 @@ Public Class StartTests
             game.Pump(Function() game.Int("m_GameTime") >= -1195, 10000)
             Assert.True(game.Int("m_GameTime") >= -1195)
             Assert.Equal(0, game.Int("m_Back_No"))
+            ' Each tick shows a new frame and frees the one it replaces.
+            Dim shown = game.Frame
+            game.Tick()
+            Assert.NotSame(shown, game.Frame)
+            Assert.Throws(Of ArgumentException)(Function() shown.Width)
         End Using
     End Sub
 
