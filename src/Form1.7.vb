@@ -69,6 +69,7 @@ Partial Public Class Form1
 
     Public Sub DrawJiki1_1_Bakuhatuen1_1_0(ByVal CanvasWork As System.Drawing.Bitmap)
         Dim i As Integer
+        Using gCanvas As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
         For i = 0 To ch_Jiki1_1_Bakuhatuen1_1_0_MAX
             If ch_Jiki1_1_Bakuhatuen1_1_0_active(i) = 1 Then
                 ' Only active particles with bonbon 0 are drawn, and only when m_Back_No is 1 or
@@ -80,7 +81,7 @@ Partial Public Class Form1
                             ' Each sprite comes from an 80x80 cell of PicZbak5bb's image and is
                             ' scaled to the band size. Its corner is pulled back by half that size
                             ' so it is centred on the particle, e.g. 20 px drawn at x - 10.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, _
+                            gCanvas.DrawImage(PicZbak5bb.Image, _
                            New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 10, _
                                                    ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 10), _
                                          New Size(20, 20)),
@@ -89,7 +90,7 @@ Partial Public Class Form1
                             GraphicsUnit.Pixel)
                         End If
                         If 16 <= i And i <= 31 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, _
+                            gCanvas.DrawImage(PicZbak5bb.Image, _
                            New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 20, _
                                                    ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 20), _
                                          New Size(40, 40)),
@@ -98,7 +99,7 @@ Partial Public Class Form1
                            GraphicsUnit.Pixel)
                         End If
                         If 32 <= i And i <= 47 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, _
+                            gCanvas.DrawImage(PicZbak5bb.Image, _
                            New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 30, _
                                                    ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 30), _
                                          New Size(60, 60)),
@@ -107,7 +108,7 @@ Partial Public Class Form1
                             GraphicsUnit.Pixel)
                         End If
                         If 48 <= i And i <= 64 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, _
+                            gCanvas.DrawImage(PicZbak5bb.Image, _
                            New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 40, _
                                                    ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 40), _
                                          New Size(80, 80)),
@@ -117,7 +118,7 @@ Partial Public Class Form1
                         End If
 
                         If 65 <= i And i <= 79 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, _
+                            gCanvas.DrawImage(PicZbak5bb.Image, _
                            New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 10, _
                                                    ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 10), _
                                          New Size(20, 20)),
@@ -126,7 +127,7 @@ Partial Public Class Form1
                             GraphicsUnit.Pixel)
                         End If
                         If 80 <= i And i <= 96 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, _
+                            gCanvas.DrawImage(PicZbak5bb.Image, _
                            New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 20, _
                                                    ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 20), _
                                          New Size(40, 40)),
@@ -135,7 +136,7 @@ Partial Public Class Form1
                            GraphicsUnit.Pixel)
                         End If
                         If 97 <= i And i <= 109 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, _
+                            gCanvas.DrawImage(PicZbak5bb.Image, _
                            New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 30, _
                                                    ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 30), _
                                          New Size(60, 60)),
@@ -145,7 +146,7 @@ Partial Public Class Form1
                         End If
                         ' This last 80-pixel band ends at MAX, so raising MAX widens it.
                         If 110 <= i And i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, _
+                            gCanvas.DrawImage(PicZbak5bb.Image, _
                            New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 40, _
                                                    ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 40), _
                                          New Size(80, 80)),
@@ -157,6 +158,7 @@ Partial Public Class Form1
                 End If
             End If
         Next i
+        End Using
     End Sub
 
     '[Jiki-1_1_Op1_1]
