@@ -21,8 +21,10 @@ Partial Public Class Form1
 
         '「===[ 振り回し衝撃波 ]」
 
+        Dim graphics1 As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+
         'Cyudanライン
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_12.Image, _
+        graphics1.DrawImage(PicSt3_Fbs0_12.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 45 - 60 - 1.1 * ch_Teki1_1_Rt1_2(ti1_1) - 0.6 * ch_Teki1_1_Rt1_3(ti1_1)), _
             ch_Teki1_1_Py(ti1_1) - 5 - 41 - 21 + (45 + 21 + 21) + 35, _
             120, _
@@ -30,7 +32,7 @@ Partial Public Class Form1
 
         ' Mirror of the previous draw about Px + 15. At rest the left copy spans Px - 105 to Px +
         ' 15 and this one Px + 15 to Px + 135. Rt1_2 and Rt1_3 push both apart by the same amount.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_13.Image, _
+        graphics1.DrawImage(PicSt3_Fbs0_13.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 45 + 60 + 1.1 * ch_Teki1_1_Rt1_2(ti1_1) + 0.6 * ch_Teki1_1_Rt1_3(ti1_1)), _
             ch_Teki1_1_Py(ti1_1) - 5 - 41 - 21 + (45 + 21 + 21) + 35, _
             120, _
@@ -39,14 +41,14 @@ Partial Public Class Form1
 
         ' CInt rounds half to even. With Px = 200 and Rt1_2 = 5 the x is 200 - 45 - 5.5 = 149.5,
         ' which is drawn at 150.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_11.Image, _
+        graphics1.DrawImage(PicSt3_Fbs0_11.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 1.1 * ch_Teki1_1_Rt1_2(ti1_1)), _
             ch_Teki1_1_Py(ti1_1) - 5 - 41 - 21 + (45 + 21 + 21), _
             60, _
             60)
 
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_11.Image, _
+        graphics1.DrawImage(PicSt3_Fbs0_11.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 1.1 * ch_Teki1_1_Rt1_2(ti1_1)), _
             ch_Teki1_1_Py(ti1_1) - 5 - 41 - 21 + (45 + 21 + 21), _
             60, _
@@ -54,13 +56,13 @@ Partial Public Class Form1
 
         ' Body column at Px - 15, 60 wide, so its centre is Px + 15. It is drawn after the lower
         ' pieces, so it covers them.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_10.Image, _
+        graphics1.DrawImage(PicSt3_Fbs0_10.Image, _
             ch_Teki1_1_Px(ti1_1) - 15, _
             ch_Teki1_1_Py(ti1_1) - 5 - 41 - 21, _
             60, _
             120)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_3.Image, _
+        graphics1.DrawImage(PicSt3_Sfs2_3.Image, _
             ch_Teki1_1_Px(ti1_1) - 15, _
             ch_Teki1_1_Py(ti1_1) - 5 - (45 + 8 + 7 + 50), _
             60, _
@@ -69,17 +71,17 @@ Partial Public Class Form1
         ' Flame height grows 9 px per BkfCnt1_1 step while its top moves up by the same amount, so
         ' its bottom edge stays fixed 23 px above Sfs2_3's top. BkfCnt1_1 = 3 gives a 27 px flame.
         ' Sfs2_4, drawn next, overlaps its lower end.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_4_Bkf00.Image, _
+        graphics1.DrawImage(PicSt3_Fbs0_4_Bkf00.Image, _
             ch_Teki1_1_Px(ti1_1) + 7, _
             ch_Teki1_1_Py(ti1_1) - 5 - (45 + 8 + 7 + 50) - 30 + 7 - 9 * ch_Teki1_1_BkfCnt1_1(ti1_1), _
             16, _
             9 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
         'handai2  OK
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_4.Image, ch_Teki1_1_Px(ti1_1) - 45, ch_Teki1_1_Py(ti1_1) - 5 - (45 + 8 + 7 + 50) - 30, 60 * 2, 60)
+        graphics1.DrawImage(PicSt3_Sfs2_4.Image, ch_Teki1_1_Px(ti1_1) - 45, ch_Teki1_1_Py(ti1_1) - 5 - (45 + 8 + 7 + 50) - 30, 60 * 2, 60)
 
         '左手の先端３
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_16.Image, _
+        graphics1.DrawImage(PicSt3_Fbs0_16.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 0.6 * ch_Teki1_1_Rt1_2(ti1_1) - 8.3 * ch_Teki1_1_Rt1_3(ti1_1)), _
             ch_Teki1_1_Py(ti1_1) - 5 - (45 + 8 + 7 + 50) - 30 - 136 - 58, _
             70 * 2, _
@@ -87,7 +89,7 @@ Partial Public Class Form1
 
         ' Blades move out 8.3 px per Rt1_3 step, against 0.6 for the hands, so raising Rt1_3
         ' spreads the blades well apart from the hands.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_17.Image, _
+        graphics1.DrawImage(PicSt3_Fbs0_17.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 0.6 * ch_Teki1_1_Rt1_2(ti1_1) + 8.3 * ch_Teki1_1_Rt1_3(ti1_1)), _
             ch_Teki1_1_Py(ti1_1) - 5 - (45 + 8 + 7 + 50) - 30 - 136 - 58, _
             70 * 2, _
@@ -95,7 +97,7 @@ Partial Public Class Form1
 
 
         '（五）左手の先端２ 　スプライトシートAA
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_15_Bkf00.Image, _
+        graphics1.DrawImage(PicSt3_Fbs0_15_Bkf00.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 45 - 60 - 0.6 * ch_Teki1_1_Rt1_2(ti1_1) + 12), _
             ch_Teki1_1_Py(ti1_1) - 5 - (45 + 8 + 7 + 50) - 30 - 136 + 39 - 13 * ch_Teki1_1_BkfCnt1_1(ti1_1), _
             48 * 2, _
@@ -104,20 +106,20 @@ Partial Public Class Form1
         ' Drawn after its flame, so the hand covers the flame's lower end. The flame's bottom
         ' stays 39 px below the hand's top and is centred on it, 12 px in on each side (12 + 96 +
         ' 12 = 120).
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_15.Image, _
+        graphics1.DrawImage(PicSt3_Fbs0_15.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 45 - 60 - 0.6 * ch_Teki1_1_Rt1_2(ti1_1)), _
             ch_Teki1_1_Py(ti1_1) - 5 - (45 + 8 + 7 + 50) - 30 - 136, _
             60 * 2, _
             100 * 2)
 
         '（五）右手の先端２ 　スプライトシートAA
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_15_Bkf01.Image, _
+        graphics1.DrawImage(PicSt3_Fbs0_15_Bkf01.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 45 + 60 + 0.6 * ch_Teki1_1_Rt1_2(ti1_1) + 12), _
             ch_Teki1_1_Py(ti1_1) - 5 - (45 + 8 + 7 + 50) - 30 - 136 + 39 - 13 * ch_Teki1_1_BkfCnt1_1(ti1_1), _
             48 * 2, _
             13 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_15.Image, _
+        graphics1.DrawImage(PicSt3_Fbs0_15.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 45 + 60 + 0.6 * ch_Teki1_1_Rt1_2(ti1_1)), _
             ch_Teki1_1_Py(ti1_1) - 5 - (45 + 8 + 7 + 50) - 30 - 136, _
             60 * 2, _
@@ -125,32 +127,32 @@ Partial Public Class Form1
 
         ' Both pieces drop 2 px per Rt1_3 step. Their 18 px boxes at Px - 7 and Px + 19 are
         ' centred at Px + 2 and Px + 28, symmetric about Px + 15.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2.Image, _
+        graphics1.DrawImage(PicSt3_Sfs0_2.Image, _
             ch_Teki1_1_Px(ti1_1) + 6 - 9 - 4, _
             ch_Teki1_1_Py(ti1_1) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(ti1_1), _
             18, _
             18 * 2)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2.Image, _
+        graphics1.DrawImage(PicSt3_Sfs0_2.Image, _
             ch_Teki1_1_Px(ti1_1) + 6 + 9 + 4, _
             ch_Teki1_1_Py(ti1_1) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(ti1_1), _
             18, _
             18 * 2)
 
         ' 40 px part at Px - 5, centred on Px + 15 like the body.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak1_0.Image, _
+        graphics1.DrawImage(PicSzak1_0.Image, _
             ch_Teki1_1_Px(ti1_1) - 5, _
             ch_Teki1_1_Py(ti1_1) - 5, _
             40, _
             40)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, _
+        graphics1.DrawImage(PicSzak3_0.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(ti1_1)), _
             ch_Teki1_1_Py(ti1_1) - 15 - 38, _
             60, _
             60)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, _
+        graphics1.DrawImage(PicSzak3_0.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(ti1_1)), _
             ch_Teki1_1_Py(ti1_1) - 15 - 38, _
             60, _
@@ -158,7 +160,7 @@ Partial Public Class Form1
 
 
         'マズルフラッシュ
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_8.Image, _
+        graphics1.DrawImage(PicSt3_Sfs3_8.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(ti1_1) - (1.2 * 4) * ch_Teki1_1_Rt1_3(ti1_1) - 3.4 * ch_Teki1_1_Rt1_4(ti1_1)), _
             ch_Teki1_1_Py(ti1_1) - 15 - 38 - 1 * 32 + 1 * 8, _
             60, _
@@ -167,7 +169,7 @@ Partial Public Class Form1
 
         ' Mirror of the previous flash. It also follows Rt1_4 at 3.4 px per step, against the
         ' arm's 4.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_8.Image, _
+        graphics1.DrawImage(PicSt3_Sfs3_8.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(ti1_1) + (1.2 * 4) * ch_Teki1_1_Rt1_3(ti1_1) + 3.4 * ch_Teki1_1_Rt1_4(ti1_1)), _
             ch_Teki1_1_Py(ti1_1) - 15 - 38 - 1 * 32 + 1 * 8, _
             60, _
@@ -175,13 +177,13 @@ Partial Public Class Form1
 
         ' Drawn after the flashes so it covers their upper part. Each flash top sits 8 px below
         ' this part's top.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_3.Image, _
+        graphics1.DrawImage(PicSt3_Sfs2_3.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(ti1_1) - (1.2 * 4) * ch_Teki1_1_Rt1_3(ti1_1)), _
             ch_Teki1_1_Py(ti1_1) - 15 - 38 - 1 * 32, _
             60, _
             60 * 2)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_3.Image, _
+        graphics1.DrawImage(PicSt3_Sfs2_3.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(ti1_1) + (1.2 * 4) * ch_Teki1_1_Rt1_3(ti1_1)), _
             ch_Teki1_1_Py(ti1_1) - 15 - 38 - 1 * 32, _
             60, _
@@ -190,14 +192,14 @@ Partial Public Class Form1
 
         '右腕
         '===============================================================
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_6.Image, _
+        graphics1.DrawImage(PicSt3_Sfs2_6.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 45 - 60 - 0.4 * ch_Teki1_1_Rt1_2(ti1_1) - (1.2 * 4) * ch_Teki1_1_Rt1_3(ti1_1) - 4 * ch_Teki1_1_Rt1_4(ti1_1)), _
             ch_Teki1_1_Py(ti1_1) - 15 - 38 - 1 * 32 - 12 * 2, _
             60 * 2, _
             30 * 2)
 
         ' Forearm x is the arm's x minus 30. The rotated copy below uses the same x with y + 167.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_14.Image, _
+        graphics1.DrawImage(PicSt3_Fbs0_14.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 45 - 60 - 0.4 * ch_Teki1_1_Rt1_2(ti1_1) - (1.2 * 4) * ch_Teki1_1_Rt1_3(ti1_1) - 4 * ch_Teki1_1_Rt1_4(ti1_1) - 15 * 2), _
             ch_Teki1_1_Py(ti1_1) - 15 - 38 - 1 * 32 - 12 * 2, _
             30 * 2, _
@@ -276,7 +278,7 @@ Partial Public Class Form1
                15 * 2 * 2)
 
         'ZZ赤
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_7.Image, _
+        graphics1.DrawImage(PicSt3_Sfs2_7.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 45 + 60 + 0.4 * ch_Teki1_1_Rt1_2(ti1_1) + (1.2 * 4) * ch_Teki1_1_Rt1_3(ti1_1) + 4 * ch_Teki1_1_Rt1_4(ti1_1)), _
           ch_Teki1_1_Py(ti1_1) - 15 - 38 - 1 * 32 - 12 * 2, _
           60 * 2, _
@@ -285,7 +287,7 @@ Partial Public Class Form1
 
         ' --- 左手の残り  PicSt3_Sfs2_7 手首
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_14.Image, _
+        graphics1.DrawImage(PicSt3_Fbs0_14.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 45 + 60 + 0.4 * ch_Teki1_1_Rt1_2(ti1_1) + (1.2 * 4) * ch_Teki1_1_Rt1_3(ti1_1) + 4 * ch_Teki1_1_Rt1_4(ti1_1) + 120 - 15 * 2), _
           ch_Teki1_1_Py(ti1_1) - 15 - 38 - 1 * 32 - 12 * 2, _
           30 * 2, _
@@ -398,6 +400,13 @@ Partial Public Class Form1
             ch_Teki1_1_Py(ti1_1) - 15, _
             15 * 2 * 2, _
             15 * 2 * 2)
+
+        graphics1.Dispose()
+        graphics2.Dispose() : matrix2.Dispose()
+        graphics3.Dispose() : matrix3.Dispose()
+        graphics4.Dispose() : matrix4.Dispose()
+        graphics5.Dispose() : matrix5.Dispose()
+        graphics6.Dispose() : matrix6.Dispose()
 
     End Sub
 
