@@ -39,6 +39,8 @@ Partial Public Class Form1
                             ' the size must keep the offsets at half of it. A PictureBox with no
                             ' Image makes DrawImage throw.
                             g.DrawImage(PicSzak1_0_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(ti, j) - 3), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(ti, j) - 10)), New Size(6, 20)), New Rectangle(New Point(0, 0), New Size(6, 20)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mtx.Dispose()
 
                             ' A stf value of 10 is cleared to 0 only after the turret has been
                             ' drawn this frame. Other values pass through unchanged.
@@ -60,6 +62,8 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.Transform = mtx
                             g.DrawImage(PicSt1_Tfs1_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(ti, j) - 9), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(ti, j) - 21)), New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mtx.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(ti, j) = 10 Then
                                 ch_Teki1_1_C_V2_Val0_0_0_stf(ti, j) = 0
@@ -78,6 +82,8 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.Transform = mtx
                             g.DrawImage(PicSt1_Tfs1_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(ti, j) - 9), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(ti, j) - 21)), New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mtx.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(ti, j) = 10 Then
                                 ch_Teki1_1_C_V2_Val0_0_0_stf(ti, j) = 0
@@ -96,6 +102,8 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.Transform = mtx
                             g.DrawImage(PicSt1_Tfs5_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(ti, j) - 9), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(ti, j) - 17)), New Size(18, 34)), New Rectangle(New Point(0, 0), New Size(18, 34)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mtx.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(ti, j) = 10 Then
                                 ch_Teki1_1_C_V2_Val0_0_0_stf(ti, j) = 0
@@ -114,6 +122,8 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.Transform = mtx
                             g.DrawImage(PicSt1_Fbs0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(ti, j) - 13), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(ti, j) - 20)), New Size(26, 40)), New Rectangle(New Point(0, 0), New Size(26, 40)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mtx.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(ti, j) = 10 Then
                                 ch_Teki1_1_C_V2_Val0_0_0_stf(ti, j) = 0
@@ -143,6 +153,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicSt2_Hou0_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(ti, j) - 8), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(ti, j) - 21)), New Size(16, 42)), New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
 
                             End If
+                            g.Dispose()
+                            mtx.Dispose()
 
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(ti, j) = 10 Then
@@ -163,6 +175,8 @@ Partial Public Class Form1
 
 
                             g.DrawImage(PicSt2_Sfs0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(ti, j) - 7), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(ti, j) - 19)), New Size(14, 38)), New Rectangle(New Point(0, 0), New Size(14, 38)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mtx.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(ti, j) = 10 Then
                                 ch_Teki1_1_C_V2_Val0_0_0_stf(ti, j) = 0
@@ -214,6 +228,8 @@ Partial Public Class Form1
                             If ti = 56 Then
                                 g.DrawImage(PicSt2_Fbs2_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(ti, j) - 8), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(ti, j) - 16)), New Size(16, 32)), New Rectangle(New Point(0, 0), New Size(16, 32)), GraphicsUnit.Pixel)
                             End If
+                            g.Dispose()
+                            mtx.Dispose()
 
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(ti, j) = 10 Then
@@ -249,6 +265,8 @@ Partial Public Class Form1
                             If ti >= 30 And ti <= 32 Then
                                 g.DrawImage(PicSt3_Sfs0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(ti, j) - 8), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(ti, j) - 17)), New Size(16, 34)), New Rectangle(New Point(0, 0), New Size(16, 34)), GraphicsUnit.Pixel)
                             End If
+                            g.Dispose()
+                            mtx.Dispose()
 
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(ti, j) = 10 Then
@@ -270,6 +288,8 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.Transform = mtx
                             g.DrawImage(PicSt3_Fbs0_12_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(ti, j) - 9), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(ti, j) - 23)), New Size(18, 46)), New Rectangle(New Point(0, 0), New Size(18, 46)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mtx.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(ti, j) = 10 Then
                                 ch_Teki1_1_C_V2_Val0_0_0_stf(ti, j) = 0
@@ -293,6 +313,8 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.Transform = mtx
                             g.DrawImage(PicSt4_Fbs0_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(ti, j) - 7), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(ti, j) - 20)), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mtx.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(ti, j) = 10 Then
                                 ch_Teki1_1_C_V2_Val0_0_0_stf(ti, j) = 0
