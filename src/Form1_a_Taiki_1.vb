@@ -217,6 +217,8 @@ Partial Public Class Form1
                             ' The 14 × 38 px sprite is centred on (x, y) by the -7 and -19
                             ' offsets.
                             g.DrawImage(PicSt1_Tfs5_8_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V5_Val0_0_0_x(Kazu0, Kazu1) - 7, ch_Teki1_1_C_V5_Val0_0_0_y(Kazu0, Kazu1) - 38 / 2), New Size(14, 38)), New Rectangle(New Point(0, 0), New Size(14, 38)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
 
                             If ch_Teki1_1_C_V5_Val0_0_0_stf(Kazu0, Kazu1) = 10 Then
                                 ch_Teki1_1_C_V5_Val0_0_0_stf(Kazu0, Kazu1) = 0
