@@ -27,9 +27,7 @@ Partial Public Class Form1
             Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs2_14.Image, CSng(ch_Teki1_1_Px((ti1_1)) + 5 + 0.3 * ch_Teki1_1_Rt1_10((ti1_1))), ch_Teki1_1_Py((ti1_1)) - 15 - 60 - 48 - 32, 20, 30)
             Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs2_14.Image, CSng(ch_Teki1_1_Px((ti1_1)) + 5 + 0.7 * ch_Teki1_1_Rt1_10((ti1_1))), ch_Teki1_1_Py((ti1_1)) - 15 - 60 - 48 - 64, 20, 30)
             Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs2_14.Image, CSng(ch_Teki1_1_Px((ti1_1)) + 5 + 1.3 * ch_Teki1_1_Rt1_10((ti1_1))), ch_Teki1_1_Py((ti1_1)) - 15 - 60 - 48 - 96, 20, 30)
-            ' This dot's 128 px step comes from ch_Jiki1_1_Bakuhatuen1_1_0_MAX, so changing that
-            ' constant breaks the 32 px spacing of the column.
-            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs2_14.Image, CSng(ch_Teki1_1_Px((ti1_1)) + 5 + 2.1 * ch_Teki1_1_Rt1_10((ti1_1))), ch_Teki1_1_Py((ti1_1)) - 15 - 60 - 48 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 20, 30)
+            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs2_14.Image, CSng(ch_Teki1_1_Px((ti1_1)) + 5 + 2.1 * ch_Teki1_1_Rt1_10((ti1_1))), ch_Teki1_1_Py((ti1_1)) - 15 - 60 - 48 - 128, 20, 30)
             Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs2_14.Image, CSng(ch_Teki1_1_Px((ti1_1)) + 5 + 3.1 * ch_Teki1_1_Rt1_10((ti1_1))), ch_Teki1_1_Py((ti1_1)) - 15 - 60 - 48 - 160, 20, 30)
             Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs2_14.Image, CSng(ch_Teki1_1_Px((ti1_1)) + 5 + 4.3 * ch_Teki1_1_Rt1_10((ti1_1))), ch_Teki1_1_Py((ti1_1)) - 15 - 60 - 48 - 192, 20, 30)
 

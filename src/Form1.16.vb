@@ -276,7 +276,7 @@ Partial Public Class Form1
 							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 1.3 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 3, 20, 30)
 							
 							g = Graphics.FromImage(CanvasWork)
-							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 2.1 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 20, 30)
+							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 2.1 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 4, 20, 30)
 							
 							g = Graphics.FromImage(CanvasWork)
 							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 3.1 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 5, 20, 30)
@@ -321,10 +321,10 @@ Partial Public Class Form1
 							' centres Px - 21 and Px + 51 are mirrored about Px + 15.
 							g.DrawImage(PicSt1_Tfs5_5.Image, CSng(ch_Teki1_1_Px(Bx) - 21 - 36 - 3.5 * ch_Teki1_1_Rt1_2(Bx) - 1.8 * ch_Teki1_1_Rt1_3(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21 + 20 + 23, 72, 112)
 							g.DrawImage(PicSt1_Tfs5_6.Image, CSng(ch_Teki1_1_Px(Bx) - 21 + 36 + 3.5 * ch_Teki1_1_Rt1_2(Bx) + 1.8 * ch_Teki1_1_Rt1_3(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21 + 20 + 23, 72, 112)
-							' Both x values reduce to Px - 44 ∓ ch_Teki1_1_C_V3_Val0_0_0_MAX ∓ the
+							' Both x values reduce to Px - 44 ∓ 59 ∓ the
 							' Rt terms. The 118-wide pieces therefore stay mirrored about Px + 15.
-							g.DrawImage(PicSt1_Tfs5_3.Image, CSng(ch_Teki1_1_Px(Bx) - (34 + ch_Teki1_1_C_V3_Val0_0_0_MAX) - 10 - 3.5 * ch_Teki1_1_Rt1_2(Bx) - 1.2 * ch_Teki1_1_Rt1_3(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21 + 20 + 14, 118, 54)
-							g.DrawImage(PicSt1_Tfs5_4.Image, CSng(ch_Teki1_1_Px(Bx) - 44 + ch_Teki1_1_C_V3_Val0_0_0_MAX + 3.5 * ch_Teki1_1_Rt1_2(Bx) + 1.2 * ch_Teki1_1_Rt1_3(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21 + 20 + 14, 118, 54)
+							g.DrawImage(PicSt1_Tfs5_3.Image, CSng(ch_Teki1_1_Px(Bx) - (34 + 59) - 10 - 3.5 * ch_Teki1_1_Rt1_2(Bx) - 1.2 * ch_Teki1_1_Rt1_3(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21 + 20 + 14, 118, 54)
+							g.DrawImage(PicSt1_Tfs5_4.Image, CSng(ch_Teki1_1_Px(Bx) - 44 + 59 + 3.5 * ch_Teki1_1_Rt1_2(Bx) + 1.2 * ch_Teki1_1_Rt1_3(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21 + 20 + 14, 118, 54)
 							
 							' Centres are Px - 75 and Px + 105 for the 180-wide pieces, again
 							' mirrored about Px + 15.

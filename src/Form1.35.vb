@@ -67,16 +67,14 @@ Partial Public Class Form1
                         ch_Teki1_1_CLR_V6_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 5 - 24 - 30 - 21 + 43 + 112
                     End If
                     If Kazu1 >= 40 And Kazu1 <= ch_Teki1_1_C_V3_Val0_0_0_MAX Then
-                        ' The slot bound ch_Teki1_1_C_V3_Val0_0_0_MAX (59) also serves as a pixel
-                        ' distance here and in the mirrored line for slots 60 to 79, giving x = Px
-                        ' - 103 - 3.5*Rt1_2 - 1.2*Rt1_3. Changing the ring size moves these
-                        ' bullets too.
-                        ch_Teki1_1_CLR_V6_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 44 - ch_Teki1_1_C_V3_Val0_0_0_MAX - 3.5 * ch_Teki1_1_Rt1_2(Kazu0) - 1.2 * ch_Teki1_1_Rt1_3(Kazu0)
+                        ' Here and in the mirrored line for slots 60 to 79, x = Px - 103 -
+                        ' 3.5*Rt1_2 - 1.2*Rt1_3.
+                        ch_Teki1_1_CLR_V6_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 44 - 59 - 3.5 * ch_Teki1_1_Rt1_2(Kazu0) - 1.2 * ch_Teki1_1_Rt1_3(Kazu0)
                         ch_Teki1_1_CLR_V6_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 5 - 24 - 30 - 21 + 34 + 54
                     End If
 
                     If Kazu1 >= 60 And Kazu1 <= 79 Then
-                        ch_Teki1_1_CLR_V6_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 44 + ch_Teki1_1_C_V3_Val0_0_0_MAX + 3.5 * ch_Teki1_1_Rt1_2(Kazu0) + 1.2 * ch_Teki1_1_Rt1_3(Kazu0) + 118
+                        ch_Teki1_1_CLR_V6_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 44 + 59 + 3.5 * ch_Teki1_1_Rt1_2(Kazu0) + 1.2 * ch_Teki1_1_Rt1_3(Kazu0) + 118
                         ch_Teki1_1_CLR_V6_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 5 - 24 - 30 - 21 + 34 + 54
                     End If
                     If Kazu1 >= 80 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
