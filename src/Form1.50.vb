@@ -182,18 +182,18 @@ Partial Public Class Form1
                     If ch_Teki1_1_YW_V2_Val0_0_2_active(i, j) = 1 Then
                         If ch_Teki1_1_YW_V2_Val0_0_2_bonbon(i, j) = 0 Then
                             'Enemi Draw
-                            Dim g As New Matrix
+                            Dim mx As New Matrix
                             ' The sprite is rotated about the enemy's centre by its heading in
                             ' degrees minus 90. CInt rounds the angle to whole degrees. For
                             ' example, dr = PI gives 180 - 90 = 90 degrees.
-                            g.RotateAt(CInt((90 * -1) + (ch_Teki1_1_YW_V2_Val0_0_2_dr(i, j) * 180 / System.Math.PI)), New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j)), CInt(ch_Teki1_1_YW_V2_Val0_0_2_y(i, j))))
+                            mx.RotateAt(CInt((90 * -1) + (ch_Teki1_1_YW_V2_Val0_0_2_dr(i, j) * 180 / System.Math.PI)), New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j)), CInt(ch_Teki1_1_YW_V2_Val0_0_2_y(i, j))))
                             Dim mg As Graphics = Graphics.FromImage(CanvasWork)
                             'ç¿ïWïœä∑
-                            mg.Transform = g
+                            mg.Transform = mx
                             'ï`âÊ
                             mg.DrawImage(PicSt1_Fbs0_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) - 7), CInt(ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) - 21)), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
                             mg.Dispose()
-                            g.Dispose()
+                            mx.Dispose()
 
                             'Animation
                             '1.Straight
@@ -212,12 +212,12 @@ Partial Public Class Form1
                         If ch_Teki1_1_YW_V2_Val0_0_2_bonbon(i, j) = 0 Then
                             'Enemi Draw
                             Dim mg As Graphics
-                            Dim g As Matrix
-                            g = New Matrix
-                            g.RotateAt(CInt((90 * -1) + (ch_Teki1_1_YW_V2_Val0_0_2_dr(i, j) * 180 / System.Math.PI)), New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j)), CInt(ch_Teki1_1_YW_V2_Val0_0_2_y(i, j))))
+                            Dim mx As Matrix
+                            mx = New Matrix
+                            mx.RotateAt(CInt((90 * -1) + (ch_Teki1_1_YW_V2_Val0_0_2_dr(i, j) * 180 / System.Math.PI)), New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j)), CInt(ch_Teki1_1_YW_V2_Val0_0_2_y(i, j))))
                             mg = Graphics.FromImage(CanvasWork)
                             'ç¿ïWïœä∑
-                            mg.Transform = g
+                            mg.Transform = mx
                             'ï`âÊ
                             If i >= 39 And i <= 42 Then
                                 mg.DrawImage(PicSt2_Sfs2_7_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) - 9), CInt(ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) - 25)), New Size(18, 50)), New Rectangle(New Point(0, 0), New Size(18, 50)), GraphicsUnit.Pixel)
@@ -226,7 +226,7 @@ Partial Public Class Form1
                                 mg.DrawImage(PicSt2_Sfs3_9_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) - 9), CInt(ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) - 24)), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
                             End If
                             mg.Dispose()
-                            g.Dispose()
+                            mx.Dispose()
 
                             'Animation
                             '1.Straight
@@ -243,15 +243,15 @@ Partial Public Class Form1
                     If ch_Teki1_1_YW_V2_Val0_0_2_active(i, j) = 1 Then
                         If ch_Teki1_1_YW_V2_Val0_0_2_bonbon(i, j) = 0 Then
                             'Enemi Draw
-                            Dim g As New Matrix
-                            g.RotateAt(CInt((90 * -1) + (ch_Teki1_1_YW_V2_Val0_0_2_dr(i, j) * 180 / System.Math.PI)), New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j)), CInt(ch_Teki1_1_YW_V2_Val0_0_2_y(i, j))))
+                            Dim mx As New Matrix
+                            mx.RotateAt(CInt((90 * -1) + (ch_Teki1_1_YW_V2_Val0_0_2_dr(i, j) * 180 / System.Math.PI)), New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j)), CInt(ch_Teki1_1_YW_V2_Val0_0_2_y(i, j))))
                             Dim mg As Graphics = Graphics.FromImage(CanvasWork)
                             'ç¿ïWïœä∑
-                            mg.Transform = g
+                            mg.Transform = mx
                             'ï`âÊ
                             mg.DrawImage(PicSt2_Fbs2_6_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) - 7), CInt(ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) - 19)), New Size(14, 38)), New Rectangle(New Point(0, 0), New Size(14, 38)), GraphicsUnit.Pixel)
                             mg.Dispose()
-                            g.Dispose()
+                            mx.Dispose()
 
                             'Animation
                             '1.Straight
