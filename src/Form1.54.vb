@@ -2,12 +2,11 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Draws each mid-boss part for the current background straight onto CanvasWork; myBitmap below
-    ''' is the same Bitmap reference, not a copy. Only m_Back_No 1 to 4 draw anything. Any other
-    ''' value leaves the bitmap and every counter untouched. The part arrays are read at (i, j) with
-    ''' i up to 56 and j up to 39, so they need at least 57 by 40 elements or the loops throw
-    ''' IndexOutOfRangeException. Graphics.FromImage throws if CanvasWork has an indexed pixel
-    ''' format.
+    ''' Draws each mid-boss part for the current background straight onto CanvasWork. Only
+    ''' m_Back_No 1 to 4 draw anything. Any other value leaves the bitmap and every counter
+    ''' untouched. The part arrays are read at (i, j) with i up to 56 and j up to 39, so they need
+    ''' at least 57 by 40 elements or the loops throw IndexOutOfRangeException. Graphics.FromImage
+    ''' throws if CanvasWork has an indexed pixel format.
     ''' </summary>
     Sub DrawTeki1_1_BW_V2_Val0_0_0(ByVal CanvasWork As Bitmap)
 
@@ -37,10 +36,8 @@ Partial Public Class Form1
                             '（Rotate() は角度、System.Drawing.Point は中心座標)
                             myMatrix.RotateAt(CInt((-90) + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180 / Math.PI)), New System.Drawing.Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j))))
 
-                            'ビットマップの読込
-                            Dim myBitmap As Bitmap = CanvasWork
                             'ビットマップから Graphics オブジェクトの生成
-                            Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
+                            Dim myGraphics As Graphics = Graphics.FromImage(CanvasWork)
                             'Transform プロパティに Matrix オブジェクトを設定
                             myGraphics.Transform = myMatrix
 
@@ -89,10 +86,8 @@ Partial Public Class Form1
                             '（Rotate() は角度、System.Drawing.Point は中心座標)
                             myMatrix.RotateAt(CInt((-90) + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180 / Math.PI)), New System.Drawing.Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j))))
 
-                            'ビットマップの読込
-                            Dim myBitmap As Bitmap = CanvasWork
                             'ビットマップから Graphics オブジェクトの生成
-                            Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
+                            Dim myGraphics As Graphics = Graphics.FromImage(CanvasWork)
                             'Transform プロパティに Matrix オブジェクトを設定
                             myGraphics.Transform = myMatrix
 
@@ -129,10 +124,8 @@ Partial Public Class Form1
                             '（Rotate() は角度、System.Drawing.Point は中心座標)
                             myMatrix.RotateAt(CInt((-90) + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180 / Math.PI)), New System.Drawing.Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j))))
 
-                            'ビットマップの読込
-                            Dim myBitmap As Bitmap = CanvasWork
                             'ビットマップから Graphics オブジェクトの生成
-                            Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
+                            Dim myGraphics As Graphics = Graphics.FromImage(CanvasWork)
                             'Transform プロパティに Matrix オブジェクトを設定
                             myGraphics.Transform = myMatrix
 
@@ -169,10 +162,8 @@ Partial Public Class Form1
                             '（Rotate() は角度、System.Drawing.Point は中心座標)
                             myMatrix.RotateAt(CInt((-90) + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180 / Math.PI)), New System.Drawing.Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j))))
 
-                            'ビットマップの読込
-                            Dim myBitmap As Bitmap = CanvasWork
                             'ビットマップから Graphics オブジェクトの生成
-                            Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
+                            Dim myGraphics As Graphics = Graphics.FromImage(CanvasWork)
                             'Transform プロパティに Matrix オブジェクトを設定
                             myGraphics.Transform = myMatrix
 
@@ -208,10 +199,8 @@ Partial Public Class Form1
                             '（Rotate() は角度、System.Drawing.Point は中心座標)
                             myMatrix.RotateAt(CInt((-90) + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180 / Math.PI)), New System.Drawing.Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j))))
 
-                            'ビットマップの読込
-                            Dim myBitmap As Bitmap = CanvasWork
                             'ビットマップから Graphics オブジェクトの生成
-                            Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
+                            Dim myGraphics As Graphics = Graphics.FromImage(CanvasWork)
                             'Transform プロパティに Matrix オブジェクトを設定
                             myGraphics.Transform = myMatrix
 
@@ -247,10 +236,8 @@ Partial Public Class Form1
                             '（Rotate() は角度、System.Drawing.Point は中心座標)
                             myMatrix.RotateAt(CInt((-90) + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180 / Math.PI)), New System.Drawing.Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j))))
 
-                            'ビットマップの読込
-                            Dim myBitmap As Bitmap = CanvasWork
                             'ビットマップから Graphics オブジェクトの生成
-                            Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
+                            Dim myGraphics As Graphics = Graphics.FromImage(CanvasWork)
                             'Transform プロパティに Matrix オブジェクトを設定
                             myGraphics.Transform = myMatrix
 
@@ -287,10 +274,8 @@ Partial Public Class Form1
                             '（Rotate() は角度、System.Drawing.Point は中心座標)
                             myMatrix.RotateAt(CInt((-90) + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180 / Math.PI)), New System.Drawing.Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j))))
 
-                            'ビットマップの読込
-                            Dim myBitmap As Bitmap = CanvasWork
                             'ビットマップから Graphics オブジェクトの生成
-                            Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
+                            Dim myGraphics As Graphics = Graphics.FromImage(CanvasWork)
                             'Transform プロパティに Matrix オブジェクトを設定
                             myGraphics.Transform = myMatrix
 
@@ -337,10 +322,8 @@ Partial Public Class Form1
                             '（Rotate() は角度、System.Drawing.Point は中心座標)
                             myMatrix.RotateAt(CInt((-90) + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180 / Math.PI)), New System.Drawing.Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j))))
 
-                            'ビットマップの読込
-                            Dim myBitmap As Bitmap = CanvasWork
                             'ビットマップから Graphics オブジェクトの生成
-                            Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
+                            Dim myGraphics As Graphics = Graphics.FromImage(CanvasWork)
                             'Transform プロパティに Matrix オブジェクトを設定
                             myGraphics.Transform = myMatrix
 
@@ -380,10 +363,8 @@ Partial Public Class Form1
                             '（Rotate() は角度、System.Drawing.Point は中心座標)
                             myMatrix.RotateAt(CInt((-90) + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180 / Math.PI)), New System.Drawing.Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j))))
 
-                            'ビットマップの読込
-                            Dim myBitmap As Bitmap = CanvasWork
                             'ビットマップから Graphics オブジェクトの生成
-                            Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
+                            Dim myGraphics As Graphics = Graphics.FromImage(CanvasWork)
                             'Transform プロパティに Matrix オブジェクトを設定
                             myGraphics.Transform = myMatrix
 
@@ -418,10 +399,8 @@ Partial Public Class Form1
                             '（Rotate() は角度、System.Drawing.Point は中心座標)
                             myMatrix.RotateAt(CInt((-90) + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180 / Math.PI)), New System.Drawing.Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j))))
 
-                            'ビットマップの読込
-                            Dim myBitmap As Bitmap = CanvasWork
                             'ビットマップから Graphics オブジェクトの生成
-                            Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
+                            Dim myGraphics As Graphics = Graphics.FromImage(CanvasWork)
                             'Transform プロパティに Matrix オブジェクトを設定
                             myGraphics.Transform = myMatrix
 
@@ -458,10 +437,8 @@ Partial Public Class Form1
                             '（Rotate() は角度、System.Drawing.Point は中心座標)
                             myMatrix.RotateAt(CInt((-90) + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180 / Math.PI)), New System.Drawing.Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j))))
 
-                            'ビットマップの読込
-                            Dim myBitmap As Bitmap = CanvasWork
                             'ビットマップから Graphics オブジェクトの生成
-                            Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
+                            Dim myGraphics As Graphics = Graphics.FromImage(CanvasWork)
                             'Transform プロパティに Matrix オブジェクトを設定
                             myGraphics.Transform = myMatrix
 
@@ -517,10 +494,8 @@ Partial Public Class Form1
                             '（Rotate() は角度、System.Drawing.Point は中心座標)
                             myMatrix.RotateAt(CInt((-90) + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180 / Math.PI)), New System.Drawing.Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j))))
 
-                            'ビットマップの読込
-                            Dim myBitmap As Bitmap = CanvasWork
                             'ビットマップから Graphics オブジェクトの生成
-                            Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
+                            Dim myGraphics As Graphics = Graphics.FromImage(CanvasWork)
                             'Transform プロパティに Matrix オブジェクトを設定
                             myGraphics.Transform = myMatrix
 
@@ -572,10 +547,8 @@ Partial Public Class Form1
                             '（Rotate() は角度、System.Drawing.Point は中心座標)
                             myMatrix.RotateAt(CInt((-90) + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180 / Math.PI)), New System.Drawing.Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j))))
 
-                            'ビットマップの読込
-                            Dim myBitmap As Bitmap = CanvasWork
                             'ビットマップから Graphics オブジェクトの生成
-                            Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
+                            Dim myGraphics As Graphics = Graphics.FromImage(CanvasWork)
                             'Transform プロパティに Matrix オブジェクトを設定
                             myGraphics.Transform = myMatrix
 
@@ -620,10 +593,8 @@ Partial Public Class Form1
                             '（Rotate() は角度、System.Drawing.Point は中心座標)
                             myMatrix.RotateAt(CInt((-90) + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180 / Math.PI)), New System.Drawing.Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j))))
 
-                            'ビットマップの読込
-                            Dim myBitmap As Bitmap = CanvasWork
                             'ビットマップから Graphics オブジェクトの生成
-                            Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
+                            Dim myGraphics As Graphics = Graphics.FromImage(CanvasWork)
                             'Transform プロパティに Matrix オブジェクトを設定
                             myGraphics.Transform = myMatrix
 
@@ -669,10 +640,8 @@ Partial Public Class Form1
                             '（Rotate() は角度、System.Drawing.Point は中心座標)
                             myMatrix.RotateAt(CInt((-90) + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180 / Math.PI)), New System.Drawing.Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j))))
 
-                            'ビットマップの読込
-                            Dim myBitmap As Bitmap = CanvasWork
                             'ビットマップから Graphics オブジェクトの生成
-                            Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
+                            Dim myGraphics As Graphics = Graphics.FromImage(CanvasWork)
                             'Transform プロパティに Matrix オブジェクトを設定
                             myGraphics.Transform = myMatrix
 
@@ -717,10 +686,8 @@ Partial Public Class Form1
                             '（Rotate() は角度、System.Drawing.Point は中心座標)
                             myMatrix.RotateAt(CInt((-90) + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180 / Math.PI)), New System.Drawing.Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j))))
 
-                            'ビットマップの読込
-                            Dim myBitmap As Bitmap = CanvasWork
                             'ビットマップから Graphics オブジェクトの生成
-                            Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
+                            Dim myGraphics As Graphics = Graphics.FromImage(CanvasWork)
                             'Transform プロパティに Matrix オブジェクトを設定
                             myGraphics.Transform = myMatrix
 
