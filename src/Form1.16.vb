@@ -41,6 +41,8 @@ Partial Public Class Form1
 							' - 10. It is drawn before the body so the body covers its root.
 							g.DrawImage(PicSzak1_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(Bx) - 1, ch_Teki1_1_Py(Bx) + 5 - 5 * ch_Teki1_1_BkfCnt1_1(Bx)), New Size(32, 5 * ch_Teki1_1_BkfCnt1_1(Bx))), New Rectangle(New Point(0, 0), New Size(32, 42)), GraphicsUnit.Pixel)
 							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5, ch_Teki1_1_Py(Bx) - 5, 40, 40)
+							g.Dispose()
+							gm1.Dispose()
 						End If
 						
 						If Bx >= 3 And Bx <= 8 Then
@@ -65,6 +67,8 @@ Partial Public Class Form1
 							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5 - 20 - ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24, 40, 40)
 							g.DrawImage(PicSt1_Tfs0_2_Bkf00.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + ch_Teki1_1_Rt1_2(Bx) + 8, ch_Teki1_1_Py(Bx) - 5 - 24 + 5 - 9 * ch_Teki1_1_BkfCnt1_1(Bx), 24, 9 * ch_Teki1_1_BkfCnt1_1(Bx))
 							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5 + 20 + ch_Teki1_1_Rt1_2(Bx), ch_Teki1_1_Py(Bx) - 5 - 24, 40, 40)
+							g.Dispose()
+							gm1.Dispose()
 						End If
 						
 						If Bx >= 9 And Bx <= 11 Then
@@ -90,6 +94,8 @@ Partial Public Class Form1
 							g.DrawImage(PicSt1_Tfs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 40)
 							g.DrawImage(PicSt1_Tfs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
 							g.DrawImage(PicSt1_Tfs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
+							g.Dispose()
+							gm1.Dispose()
 						End If
 						
 						If Bx >= 12 And Bx <= 14 Then
@@ -111,6 +117,8 @@ Partial Public Class Form1
 							g.DrawImage(PicSt1_Tfs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 40)
 							g.DrawImage(PicSt1_Tfs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
 							g.DrawImage(PicSt1_Tfs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
+							g.Dispose()
+							gm1.Dispose()
 						End If
 						
 						If Bx >= 15 And Bx <= 18 Then
@@ -125,6 +133,8 @@ Partial Public Class Form1
 							g.Transform = gm1
 							g.DrawImage(PicSzak1_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(Bx) - 1, ch_Teki1_1_Py(Bx) + 5 - 5 * ch_Teki1_1_BkfCnt1_1(Bx)), New Size(32, 5 * ch_Teki1_1_BkfCnt1_1(Bx))), New Rectangle(New Point(0, 0), New Size(32, 42)), GraphicsUnit.Pixel)
 							g.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(Bx) - 5, ch_Teki1_1_Py(Bx) - 5, 40, 40)
+							g.Dispose()
+							gm1.Dispose()
 						End If
 						
 						If Bx >= 19 And Bx <= 24 Then
@@ -153,6 +163,8 @@ Partial Public Class Form1
 							g.DrawImage(PicSt1_Tfs1_6.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 80)
 							g.DrawImage(PicSt1_Tfs1_1_Bkf00.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx) + 3), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 40 + 11)), 34, 11 * ch_Teki1_1_BkfCnt1_1(Bx))
 							g.DrawImage(PicSt1_Tfs1_6.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 80)
+							g.Dispose()
+							gm1.Dispose()
 						End If
 						
 						If Bx >= 25 And Bx <= 27 Then
@@ -200,6 +212,12 @@ Partial Public Class Form1
 							' Drawn after the rotated arms so these pieces cover the arm roots.
 							g.DrawImage(PicSt1_Tfs1_6.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - ch_Teki1_1_Rt1_2(Bx) - 2.5 * ch_Teki1_1_Rt1_3(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 - 26 - 31 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 80)
 							g.DrawImage(PicSt1_Tfs1_6.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + ch_Teki1_1_Rt1_2(Bx) + 2.5 * ch_Teki1_1_Rt1_3(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 - 26 - 31 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 80)
+							g.Dispose()
+							gm1.Dispose()
+							g2.Dispose()
+							gm2.Dispose()
+							g3.Dispose()
+							gm3.Dispose()
 						End If
 						
 						' The 100x100 image at Px - 35, Py - 35 shares the centre Px + 15, Py + 15
@@ -209,6 +227,7 @@ Partial Public Class Form1
 							
 							g = Graphics.FromImage(CanvasWork)
 							g.DrawImage(PicBack0_0_0_Obj0_0_0.Image, ch_Teki1_1_Px(Bx) - 35, ch_Teki1_1_Py(Bx) - 35, 100, 100)
+							g.Dispose()
 						End If
 						
 						If Bx >= 38 And Bx <= 41 Then
@@ -229,6 +248,8 @@ Partial Public Class Form1
 							g.DrawImage(PicSt1_Tfs0_1.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 12 + 1.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 40)
 							g.DrawImage(PicSt1_Tfs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
 							g.DrawImage(PicSt1_Tfs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
+							g.Dispose()
+							gm1.Dispose()
 						End If
 						
 						If Bx >= 42 And Bx <= 47 Then
@@ -254,6 +275,8 @@ Partial Public Class Form1
 							g.DrawImage(PicSt1_Tfs1_6.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 80)
 							g.DrawImage(PicSt1_Tfs4_1_Bkf02.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx) + 7), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx) + (20 + 40 + 11)), 26, 11 * ch_Teki1_1_BkfCnt1_1(Bx))
 							g.DrawImage(PicSt1_Tfs1_6.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx)), CSng(ch_Teki1_1_Py(Bx) - 5 + 27 - 11 - 22 + 2.2 * ch_Teki1_1_Rt1_2(Bx)), 40, 80)
+							g.Dispose()
+							gm1.Dispose()
 						End If
 						
 						If Bx >= 48 And Bx <= 50 Then
@@ -265,24 +288,31 @@ Partial Public Class Form1
 							' larger multiple of Rt1_10 (0.1 up to 4.3). A nonzero Rt1_10
 							' therefore bends the chain more toward its far end.
 							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 0.1 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28), 20, 30)
+							g.Dispose()
 							
 							g = Graphics.FromImage(CanvasWork)
 							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 0.3 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32, 20, 30)
+							g.Dispose()
 							
 							g = Graphics.FromImage(CanvasWork)
 							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 0.7 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 2, 20, 30)
+							g.Dispose()
 							
 							g = Graphics.FromImage(CanvasWork)
 							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 1.3 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 3, 20, 30)
+							g.Dispose()
 							
 							g = Graphics.FromImage(CanvasWork)
 							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 2.1 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 4, 20, 30)
+							g.Dispose()
 							
 							g = Graphics.FromImage(CanvasWork)
 							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 3.1 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 5, 20, 30)
+							g.Dispose()
 							
 							g = Graphics.FromImage(CanvasWork)
 							g.DrawImage(PicSt1_Tfs5_7.Image, CSng(ch_Teki1_1_Px(Bx) + 5 + 4.3 * ch_Teki1_1_Rt1_10(Bx)), ch_Teki1_1_Py(Bx) - 15 + (32 * 1 + 28) + 32 * 6, 20, 30)
+							g.Dispose()
 							
 							g = Graphics.FromImage(CanvasWork)
 							' The end piece shares the seventh segment's height and shifts
@@ -332,6 +362,11 @@ Partial Public Class Form1
 							g.DrawImage(PicSt1_Tfs5_2.Image, CSng(ch_Teki1_1_Px(Bx) - 75 + 90 + 3.5 * ch_Teki1_1_Rt1_2(Bx) + 3 * ch_Teki1_1_Rt1_3(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30 - 21, 180, 52)
 							g.DrawImage(PicSt1_Tfs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 5 - 20 - 3.5 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
 							g.DrawImage(PicSt1_Tfs0_2.Image, CSng(ch_Teki1_1_Px(Bx) - 5 + 20 + 3.5 * ch_Teki1_1_Rt1_2(Bx)), ch_Teki1_1_Py(Bx) - 5 - 24 - 30, 40, 80)
+							g.Dispose()
+							g2.Dispose()
+							gm2.Dispose()
+							g3.Dispose()
+							gm3.Dispose()
 						End If
 						
 						If Bx >= 51 And Bx <= 55 Then
@@ -343,9 +378,11 @@ Partial Public Class Form1
 							If ch_Teki1_1_Py(Bx) >= 100 And ch_Teki1_1_Py(Bx) <= 500 Then
 								g = Graphics.FromImage(CanvasWork)
 								g.DrawImage(PicSt1_Fbs0_0_Hou00.Image, ch_Teki1_1_Px(Bx), ch_Teki1_1_Py(Bx) - 5 + (25 + 8) - Rnd.Next(12), 30, 52)
+								g.Dispose()
 							Else
 								g = Graphics.FromImage(CanvasWork)
 								g.DrawImage(PicSt1_Fbs0_0_Hou00.Image, ch_Teki1_1_Px(Bx), ch_Teki1_1_Py(Bx) - 5 + (25 + 8), 30, 52)
+								g.Dispose()
 							End If
 							g = Graphics.FromImage(CanvasWork)
 							' This flame keeps its bottom at Py + 31 and grows upward. At Px + 12
@@ -371,6 +408,7 @@ Partial Public Class Form1
 								g.DrawImage(PicSt1_Fbs0_5.Image, CSng(ch_Teki1_1_Px(Bx) - 14 - 28 - 0.6 * ch_Teki1_1_Rt1_2(Bx) - 3.2 * ch_Teki1_1_Rt1_3(Bx) - 0.9 * ch_Teki1_1_Rt1_4(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26 - 20 - (14 + 16 + 1) - 229, 58, 238)
 								g.DrawImage(PicSt1_Fbs0_6.Image, CSng(ch_Teki1_1_Px(Bx) - 14 + 28 + 0.6 * ch_Teki1_1_Rt1_2(Bx) + 3.2 * ch_Teki1_1_Rt1_3(Bx) + 0.9 * ch_Teki1_1_Rt1_4(Bx)), ch_Teki1_1_Py(Bx) - 5 - 26 - 20 - (14 + 16 + 1) - 229, 58, 238)
 							End If
+							g.Dispose()
 						End If
 						
 						' Slot 56 alone is drawn by its own routine after its own helper.

@@ -57,6 +57,8 @@ Partial Public Class Form1
 							If ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 10 Then
 								ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 0
 							End If
+							gr.Dispose()
+							mtrx.Dispose()
 							
 						End If
 						
@@ -94,6 +96,8 @@ Partial Public Class Form1
 							If ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 10 Then
 								ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 0
 							End If
+							gr.Dispose()
+							mtrx.Dispose()
 							
 						End If
 						
@@ -129,6 +133,8 @@ Partial Public Class Form1
 							If ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 10 Then
 								ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 0
 							End If
+							gr.Dispose()
+							mtrx.Dispose()
 							
 						End If
 						
@@ -164,6 +170,8 @@ Partial Public Class Form1
 							If ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 10 Then
 								ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 0
 							End If
+							gr.Dispose()
+							mtrx.Dispose()
 							
 						End If
 						
@@ -199,6 +207,8 @@ Partial Public Class Form1
 							If ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 10 Then
 								ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 0
 							End If
+							gr.Dispose()
+							mtrx.Dispose()
 							
 						End If
 						
@@ -251,6 +261,8 @@ Partial Public Class Form1
 							If ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 10 Then
 								ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 0
 							End If
+							gr.Dispose()
+							mtrx.Dispose()
 							
 						End If
 						
@@ -284,6 +296,8 @@ Partial Public Class Form1
 							If ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 10 Then
 								ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 0
 							End If
+							gr.Dispose()
+							mtrx.Dispose()
 							
 						End If
 						
@@ -317,6 +331,8 @@ Partial Public Class Form1
 							If ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 10 Then
 								ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 0
 							End If
+							gr.Dispose()
+							mtrx.Dispose()
 							
 						End If
 						
@@ -361,6 +377,8 @@ Partial Public Class Form1
 							If ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 10 Then
 								ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 0
 							End If
+							gr.Dispose()
+							mtrx.Dispose()
 							
 						End If
 						
@@ -438,6 +456,8 @@ Partial Public Class Form1
 							If ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 10 Then
 								ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 0
 							End If
+							gr.Dispose()
+							mtrx.Dispose()
 							
 						End If
 						
@@ -521,6 +541,8 @@ Partial Public Class Form1
 							If ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 10 Then
 								ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 0
 							End If
+							gr.Dispose()
+							mtrx.Dispose()
 							
 						End If
 						
@@ -557,6 +579,8 @@ Partial Public Class Form1
 							If ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 10 Then
 								ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 0
 							End If
+							gr.Dispose()
+							mtrx.Dispose()
 							
 						End If
 						
@@ -594,6 +618,8 @@ Partial Public Class Form1
 							If ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 10 Then
 								ch_Teki1_1_C_V1_Val0_0_0_stf(i, j) = 0
 							End If
+							gr.Dispose()
+							mtrx.Dispose()
 							
 						End If
 						

@@ -9,6 +9,7 @@ Partial Public Class Form1
     ''' is called. All lines share the single position ch_StaffRoll1_1_Px and ch_StaffRoll1_1_Py.
     ''' </summary>
     Public Sub DrawStaffRoll1_1_1(CanvasWork As Bitmap)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
         ' When m_Back_No is not 5 the roll neither draws nor moves, and its position keeps
         ' whatever value it last had.
@@ -59,111 +60,114 @@ Partial Public Class Form1
                         ' therefore jumps to a new spot every frame, inside a 19 by 19 pixel
                         ' square around its resting place.
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
                     Else
                         ' Outside the band the line is drawn at its exact position, so it stops
                         ' shaking as soon as it leaves 160..320.
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 160 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 320 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
-                        Graphics.FromImage(CanvasWork).DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 480 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 640 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 800 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 960 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1120 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1280 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1280)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1440 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1600 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1760 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1920 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     Else
                         ' The last line sits 1920 pixels below the title, so the list is 1920
                         ' pixels tall plus one line's height.
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     End If
+                    fnt.Dispose()
+                    fnt2.Dispose()
+                    brs.Dispose()
 
                 End If
 
@@ -175,107 +179,110 @@ Partial Public Class Form1
 
                     If ch_StaffRoll1_1_Py >= 160 And ch_StaffRoll1_1_Py <= 320 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 160 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 320 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
-                        Graphics.FromImage(CanvasWork).DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 480 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 640 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 800 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 960 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1120 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1280 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1280)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1440 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1600 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1760 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1920 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     End If
+                    fnt.Dispose()
+                    fnt2.Dispose()
+                    brs.Dispose()
 
                 End If
 
@@ -287,107 +294,110 @@ Partial Public Class Form1
 
                     If ch_StaffRoll1_1_Py >= 160 And ch_StaffRoll1_1_Py <= 320 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 160 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 320 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
-                        Graphics.FromImage(CanvasWork).DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 480 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 640 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 800 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 960 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1120 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1280 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1280)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1440 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1600 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1760 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1920 + rand.Next(10) - rand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gWork.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     End If
+                    fnt.Dispose()
+                    fnt2.Dispose()
+                    brs.Dispose()
 
                 End If
 
@@ -400,6 +410,7 @@ Partial Public Class Form1
             End If
         End If
 
+        End Using
     End Sub
 
 

@@ -2,6 +2,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Public Sub DisplayJikiSuu1_1_1(CanvasWork As Bitmap)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
         ' HUD parts only show on stages 1 to 5 and from frame 201, after the ship-select window of
         ' frames 1 to 200.
@@ -46,6 +47,12 @@ Partial Public Class Form1
                         Dim gP As Graphics = Graphics.FromImage(CanvasWork)
                         gP.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(200 + WG, 41), New Size(16, 16)), _
                             New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        gJ.Dispose()
+                        gK.Dispose()
+                        gL.Dispose()
+                        gM.Dispose()
+                        gN.Dispose()
+                        gP.Dispose()
 
 
                     End If
@@ -70,6 +77,11 @@ Partial Public Class Form1
                         Dim gN As Graphics = Graphics.FromImage(CanvasWork)
                         gN.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(180 + WG, 41), New Size(16, 16)), _
                             New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        gJ.Dispose()
+                        gK.Dispose()
+                        gL.Dispose()
+                        gM.Dispose()
+                        gN.Dispose()
 
                     End If
                     If m_Jiki_Suu = 4 Then
@@ -89,6 +101,10 @@ Partial Public Class Form1
                         Dim gM As Graphics = Graphics.FromImage(CanvasWork)
                         gM.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(160 + WG, 41), New Size(16, 16)), _
                             New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        gJ.Dispose()
+                        gK.Dispose()
+                        gL.Dispose()
+                        gM.Dispose()
 
                     End If
                     If m_Jiki_Suu = 3 Then
@@ -104,6 +120,9 @@ Partial Public Class Form1
                         Dim gL As Graphics = Graphics.FromImage(CanvasWork)
                         gL.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(140 + WG, 41), New Size(16, 16)), _
                             New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        gJ.Dispose()
+                        gK.Dispose()
+                        gL.Dispose()
 
                     End If
                     If m_Jiki_Suu = 2 Then
@@ -115,12 +134,15 @@ Partial Public Class Form1
                         Dim gK As Graphics = Graphics.FromImage(CanvasWork)
                         gK.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(120 + WG, 41), New Size(16, 16)), _
                             New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        gJ.Dispose()
+                        gK.Dispose()
 
                     End If
                     If m_Jiki_Suu = 1 Then
                         Dim gJ As Graphics = Graphics.FromImage(CanvasWork)
                         gJ.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(100 + WG, 41), New Size(16, 16)), _
                             New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        gJ.Dispose()
 
                     End If
                     If m_Jiki_No = 1 Then
@@ -132,24 +154,30 @@ Partial Public Class Form1
                         ' using the same yellow, orange-red and cyan as the 1P, 2P and 3P score
                         ' columns.
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
-                            Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ", gJ_Font1, gJ_brs1, gJ_P1)
+                            gWork.DrawString("JIKI SUU : ", gJ_Font1, gJ_brs1, gJ_P1)
                         End If
+                        gJ_Font1.Dispose()
+                        gJ_brs1.Dispose()
                     End If
                     If m_Jiki_No = 2 Then
                         Dim gJ_Font1 As New System.Drawing.Font("Geneva", 6, FontStyle.Bold)
                         Dim gJ_brs1 As New SolidBrush(Color.OrangeRed)
                         Dim gJ_P1 As New Point(52 + WG, 41)
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
-                            Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ", gJ_Font1, gJ_brs1, gJ_P1)
+                            gWork.DrawString("JIKI SUU : ", gJ_Font1, gJ_brs1, gJ_P1)
                         End If
+                        gJ_Font1.Dispose()
+                        gJ_brs1.Dispose()
                     End If
                     If m_Jiki_No = 3 Then
                         Dim gJ_Font1 As New System.Drawing.Font("Geneva", 6, FontStyle.Bold)
                         Dim gJ_brs1 As New SolidBrush(Color.Cyan)
                         Dim gJ_P1 As New Point(52 + WG, 41)
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
-                            Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ", gJ_Font1, gJ_brs1, gJ_P1)
+                            gWork.DrawString("JIKI SUU : ", gJ_Font1, gJ_brs1, gJ_P1)
                         End If
+                        gJ_Font1.Dispose()
+                        gJ_brs1.Dispose()
                     End If
 
 
@@ -157,9 +185,11 @@ Partial Public Class Form1
             End If
         End If
 
+        End Using
     End Sub
 
     Public Sub DisplayScore1_1_1(CanvasWork As Bitmap)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
         '【スコア】
 
         If m_Score_On = 1 Then
@@ -174,33 +204,43 @@ Partial Public Class Form1
                     Dim gSc1_brs1 As New SolidBrush(Color.Yellow)
                     Dim gSc1_Font1 As New System.Drawing.Font("Geneva", 6, FontStyle.Bold)
                     Dim gSc1_P1 As New Point(52 + WG, 13)
-                    Graphics.FromImage(CanvasWork).DrawString("1P SCORE : " + Str(m_Score_p1), gSc1_Font1, gSc1_brs1, gSc1_P1)
+                    gWork.DrawString("1P SCORE : " + Str(m_Score_p1), gSc1_Font1, gSc1_brs1, gSc1_P1)
                     Dim gSc2_brs1 As New SolidBrush(Color.Yellow)
                     Dim gSc2_P1 As New Point(52 + WG, 22)
-                    Graphics.FromImage(CanvasWork).DrawString("1P HISCORE : " + Str(m_HiScore_p1), gSc1_Font1, gSc2_brs1, gSc2_P1)
+                    gWork.DrawString("1P HISCORE : " + Str(m_HiScore_p1), gSc1_Font1, gSc2_brs1, gSc2_P1)
 
 
                     Dim gSc3_brs1 As New SolidBrush(Color.OrangeRed)
                     Dim gSc3_Font1 As New Font("Geneva", 6, FontStyle.Bold)
                     Dim gSc3_P1 As New Point(52 + WG + 200, 13)
-                    Graphics.FromImage(CanvasWork).DrawString("2P SCORE : " + Str(m_Score_p2), gSc3_Font1, gSc3_brs1, gSc3_P1)
+                    gWork.DrawString("2P SCORE : " + Str(m_Score_p2), gSc3_Font1, gSc3_brs1, gSc3_P1)
                     Dim gSc4_brs1 As New SolidBrush(Color.OrangeRed)
                     Dim gSc4_P1 As New Point(52 + WG + 200, 22)
-                    Graphics.FromImage(CanvasWork).DrawString("2P HISCORE : " + Str(m_HiScore_p2), gSc3_Font1, gSc4_brs1, gSc4_P1)
+                    gWork.DrawString("2P HISCORE : " + Str(m_HiScore_p2), gSc3_Font1, gSc4_brs1, gSc4_P1)
 
 
                     Dim gSc5_brs1 As New SolidBrush(Color.Cyan)
                     Dim gSc5_Font1 As New Font("Geneva", 6, FontStyle.Bold)
                     Dim gSc5_P1 As New Point(52 + WG + 400, 13)
-                    Graphics.FromImage(CanvasWork).DrawString("3P SCORE : " + Str(m_Score_p3), gSc5_Font1, gSc5_brs1, gSc5_P1)
+                    gWork.DrawString("3P SCORE : " + Str(m_Score_p3), gSc5_Font1, gSc5_brs1, gSc5_P1)
                     Dim gSc6_brs1 As New SolidBrush(Color.Cyan)
                     Dim gSc6_P1 As New Point(52 + WG + 400, 22)
-                    Graphics.FromImage(CanvasWork).DrawString("3P HISCORE : " + Str(m_HiScore_p3), gSc5_Font1, gSc6_brs1, gSc6_P1)
+                    gWork.DrawString("3P HISCORE : " + Str(m_HiScore_p3), gSc5_Font1, gSc6_brs1, gSc6_P1)
+                    gSc1_brs1.Dispose()
+                    gSc1_Font1.Dispose()
+                    gSc2_brs1.Dispose()
+                    gSc3_brs1.Dispose()
+                    gSc3_Font1.Dispose()
+                    gSc4_brs1.Dispose()
+                    gSc5_brs1.Dispose()
+                    gSc5_Font1.Dispose()
+                    gSc6_brs1.Dispose()
 
                 End If
             End If
         End If
 
+        End Using
     End Sub
 
     ''' <summary>
@@ -208,18 +248,19 @@ Partial Public Class Form1
     ''' = WG. A ship number outside 1 to 3 shows no panel, but the caption still runs.
     ''' </summary>
     Public Sub DisplayJikiSelect1_1_1(CanvasWork As Bitmap)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
         '【ＯＮ表示】【全てに使　”自機選択”】
 
         If m_GameTime >= 1 And m_GameTime <= 200 Then
 
             If m_Jiki_No = 1 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect01.Image, WG, 0, B270, B480)
+                gWork.DrawImage(PicJikiSelect01.Image, WG, 0, B270, B480)
             End If
             If m_Jiki_No = 2 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect02.Image, WG, 0, B270, B480)
+                gWork.DrawImage(PicJikiSelect02.Image, WG, 0, B270, B480)
             End If
             If m_Jiki_No = 3 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect03.Image, WG, 0, B270, B480)
+                gWork.DrawImage(PicJikiSelect03.Image, WG, 0, B270, B480)
             End If
 
             ' Suu200 = 1 shifts the caption phases to frames 2 to 37 spin-in, 38 to 164 static and
@@ -228,6 +269,7 @@ Partial Public Class Form1
             Draw_Text_2dCg1_1_2(CanvasWork, PicText_GoodLuck_1_1.Image, 110, 1)
 
         End If
+        End Using
     End Sub
 
     ''' <summary>
@@ -235,6 +277,7 @@ Partial Public Class Form1
     ''' frames, hold, then spin-out over 37 frames, all centred on (320 + WG, 360).
     ''' </summary>
     Public Sub Draw_Text_2dCg1_1_1(CanvasWork As Bitmap, ImageCg As Image, Suu200 As Integer)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
         '【文字画像】【２Ｄ】ＣＧ（旋回有り）
 
         If m_GameTime >= 1 + Suu200 And m_GameTime <= 36 + Suu200 Then
@@ -246,11 +289,13 @@ Partial Public Class Form1
             gJ = Graphics.FromImage(CanvasWork)
             gJ.Transform = gJMat
             gJ.DrawImage(ImageCg, CSng(320 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CSng(360 - 1.1 * (m_GameTime - (1 + Suu200))), CSng(6.6 * (m_GameTime - (1 + Suu200))), CSng(2.2 * (m_GameTime - (1 + Suu200))))
+            gJ.Dispose()
+            gJMat.Dispose()
 
         End If
 
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
-            Graphics.FromImage(CanvasWork).DrawImage(ImageCg, 200 + WG, 320, 240, 80)
+            gWork.DrawImage(ImageCg, 200 + WG, 320, 240, 80)
         End If
 
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
@@ -261,12 +306,16 @@ Partial Public Class Form1
             gJ = Graphics.FromImage(CanvasWork)
             gJ.Transform = gJMat
             gJ.DrawImage(ImageCg, CSng(200 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CSng(320 + 1.1 * (m_GameTime - (164 + Suu200))), CSng(240 - 6.6 * (m_GameTime - (164 + Suu200))), CSng(80 - 2.2 * (m_GameTime - (164 + Suu200))))
+            gJ.Dispose()
+            gJMat.Dispose()
 
         End If
 
+        End Using
     End Sub
 
     Public Sub Draw_Text_2dCg1_1_2(CanvasWork As Bitmap, ImageCg As Image, SuuY As Integer, Suu200 As Integer)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
         '【文字画像】【２Ｄ】ＣＧ（旋回有り）
 
         If m_GameTime >= 1 + Suu200 And m_GameTime <= 36 + Suu200 Then
@@ -282,11 +331,13 @@ Partial Public Class Form1
             gJ = Graphics.FromImage(CanvasWork)
             gJ.Transform = gJMat
             gJ.DrawImage(ImageCg, CSng(320 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CSng(360 - 1.1 * (m_GameTime - (1 + Suu200)) + SuuY), CSng(6.6 * (m_GameTime - (1 + Suu200))), CSng(2.2 * (m_GameTime - (1 + Suu200))))
+            gJ.Dispose()
+            gJMat.Dispose()
 
         End If
 
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
-            Graphics.FromImage(CanvasWork).DrawImage(ImageCg, 200 + WG, 320 + SuuY, 240, 80)
+            gWork.DrawImage(ImageCg, 200 + WG, 320 + SuuY, 240, 80)
         End If
 
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
@@ -299,9 +350,12 @@ Partial Public Class Form1
             gJ = Graphics.FromImage(CanvasWork)
             gJ.Transform = gJMat
             gJ.DrawImage(ImageCg, CSng(200 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CSng(320 + 1.1 * (m_GameTime - (164 + Suu200)) + SuuY), CSng(240 - 6.6 * (m_GameTime - (164 + Suu200))), CSng(80 - 2.2 * (m_GameTime - (164 + Suu200))))
+            gJ.Dispose()
+            gJMat.Dispose()
 
         End If
 
+        End Using
     End Sub
 
     ''' <summary>
@@ -310,12 +364,13 @@ Partial Public Class Form1
     ''' throughout.
     ''' </summary>
     Public Sub DislayTitle1_1(CanvasWork As Bitmap, Img00 As Image, Img02 As Image)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
         '【レイヤージス】【0】
 
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
 
             'バックグランド「黒」で表示
-            Graphics.FromImage(CanvasWork).FillRectangle(System.Drawing.Brushes.Black, 0, 0, B1280, B480)
+            gWork.FillRectangle(System.Drawing.Brushes.Black, 0, 0, B1280, B480)
 
         End If
 
@@ -331,17 +386,19 @@ Partial Public Class Form1
             gJ = Graphics.FromImage(CanvasWork)
             gJ.Transform = gJMat
             gJ.DrawImage(Img00, CSng(640 - 8.85 * (m_GameTime + 1200)), CSng(360 - 10.0 * (m_GameTime + 1200)), CSng(17.7 * (m_GameTime + 1200)), CSng(20 * (m_GameTime + 1200)))
+            gJ.Dispose()
+            gJMat.Dispose()
         End If
 
         If m_GameTime >= -1163 And m_GameTime <= -1100 Then
-            Graphics.FromImage(CanvasWork).DrawImage(Img00, 320, 0, B270, B480)
+            gWork.DrawImage(Img00, 320, 0, B270, B480)
         End If
 
         If m_GameTime >= -1099 And m_GameTime <= -1050 Then
             ' s runs from 0 to 49. x grows 6.4 per frame while the width shrinks by twice that,
             ' and y and height do the same with 7.2 and 14.4, so the image shrinks about a fixed
             ' centre (320 + B270 / 2, B480 / 2). From -1049 to -1000 Img00 is no longer drawn.
-            Graphics.FromImage(CanvasWork).DrawImage( _
+            gWork.DrawImage( _
                 Img00, CSng(320 + 6.4 * (m_GameTime + 1099)), CSng(7.2 * (m_GameTime + 1099)), _
                         CSng(B270 - 12.8 * (m_GameTime + 1099)), CSng(B480 - 14.4 * (m_GameTime + 1099)))
         End If
@@ -350,7 +407,7 @@ Partial Public Class Form1
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
             ' Img02 is drawn after Img00 on every title frame, so it always sits on top of the
             ' moving layer. Drawing it before the Img00 steps would let Img00 cover it.
-            Graphics.FromImage(CanvasWork).DrawImage(Img02, 320, 0, B270, B480)
+            gWork.DrawImage(Img02, 320, 0, B270, B480)
         End If
 
         ' Reaching -1000 jumps the clock straight to 1, the first frame of the ship-select window,
@@ -360,6 +417,7 @@ Partial Public Class Form1
             m_GameTime = 1
         End If
 
+        End Using
     End Sub
 
     ''' <summary>
@@ -368,15 +426,17 @@ Partial Public Class Form1
     ''' With WG = 0 both rectangles are empty and nothing is drawn.
     ''' </summary>
     Public Sub DisplayTitle00_Kabegami00(CanvasWork As Bitmap, Img00 As Image)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
         '【壁紙処理】黒【０】
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img00, _
+        gWork.DrawImage(Img00, _
                 New Rectangle(New Point(0, 0), New Size(WG, B480)), _
                 New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img00, _
+        gWork.DrawImage(Img00, _
                 New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), _
                 New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        End Using
     End Sub
 
 
