@@ -10,6 +10,7 @@ Partial Public Class Form1
     ''' counted as a kill.
     ''' </summary>
     Public Sub DisplayTeki_0_56_St2(ByVal CanvasWork As Bitmap)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
         '★敵の描写_0_56_ステージ２
         If m_Back_No = 2 Then
             ' The slot index decides which enemy type is drawn. Moving a slot across a range
@@ -29,8 +30,8 @@ Partial Public Class Form1
                             ' centre.
                             mx1.RotateAt(0 + ch_Teki1_1_Mr1_1(j2), New Point(ch_Teki1_1_Px(j2) + 15, ch_Teki1_1_Py(j2) + 15))
                             ' Each rotated group gets its own Graphics, so its Transform cannot
-                            ' leak into the unrotated draws. Those draws each take a fresh
-                            ' Graphics.FromImage. Don't reuse gr1 for them.
+                            ' leak into the unrotated draws. Those draws go through the
+                            ' untransformed gWork. Don't reuse gr1 for them.
                             gr1 = Graphics.FromImage(CanvasWork)
                             gr1.Transform = mx1
                             ' The flame's height is 5 * BkfCnt1_1 and its top is Py + 5 minus that
@@ -40,16 +41,17 @@ Partial Public Class Form1
                             gr1.DrawImage(PicSzak1_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) - 1, ch_Teki1_1_Py(j2) + 5 - 5 * ch_Teki1_1_BkfCnt1_1(j2)), New Size(32, 5 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(32, 42)), GraphicsUnit.Pixel)
                             gr1.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(j2) - 5, ch_Teki1_1_Py(j2) - 5, 40, 40)
                             gr1.Dispose()
+                            mx1.Dispose()
                         End If
                         If (j2 >= 5 And j2 <= 9) Or (j2 >= 15 And j2 <= 19) Then
                             Call Teki1_1_Kaihei2_4(j2)
                             ' The paired parts are mirrored about Px - 2, starting 34 px apart and
                             ' spreading by 0.4 * Rt1_2. Their top is at Py + 5 + 3 * Rt1_2, since
                             ' -35 + 70 - 30 = 5.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_3.Image, CInt(ch_Teki1_1_Px(j2) - 2 - 17 - 0.2 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 + 70 - 30 + 3 * ch_Teki1_1_Rt1_2(j2), 34, 94)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_3.Image, CInt(ch_Teki1_1_Px(j2) - 2 + 17 + 0.2 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 + 70 - 30 + 3 * ch_Teki1_1_Rt1_2(j2), 34, 94)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_4.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 + 30, 50, 40)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_5.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 + 30, 50, 40)
+                            gWork.DrawImage(PicSt2_Hou0_3.Image, CInt(ch_Teki1_1_Px(j2) - 2 - 17 - 0.2 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 + 70 - 30 + 3 * ch_Teki1_1_Rt1_2(j2), 34, 94)
+                            gWork.DrawImage(PicSt2_Hou0_3.Image, CInt(ch_Teki1_1_Px(j2) - 2 + 17 + 0.2 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 + 70 - 30 + 3 * ch_Teki1_1_Rt1_2(j2), 34, 94)
+                            gWork.DrawImage(PicSt2_Hou0_4.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 + 30, 50, 40)
+                            gWork.DrawImage(PicSt2_Hou0_5.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 + 30, 50, 40)
                             Dim gr2 As Graphics
                             Dim mx2 As New Matrix()
                             ' The pivot is the bottom centre of the left launcher's flame. The
@@ -60,29 +62,29 @@ Partial Public Class Form1
                             gr2 = Graphics.FromImage(CanvasWork)
                             gr2.Transform = mx2
                             gr2.DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(j2) - 20 + 8), ch_Teki1_1_Py(j2) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(j2) - 20 + 8), ch_Teki1_1_Py(j2) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
+                            gWork.DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(j2) - 20 + 8), ch_Teki1_1_Py(j2) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
                             ' The launcher is 40 wide at the arm x - 20, so it is centred on the
                             ' flame's pivot. It is drawn after the flame, so its body covers the
                             ' flame's base.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(j2) - 20), ch_Teki1_1_Py(j2) - 35 + 30 - 12, 40, 98)
+                            gWork.DrawImage(PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(j2) - 20), ch_Teki1_1_Py(j2) - 35 + 30 - 12, 40, 98)
                             Dim gr3 As Graphics
                             Dim mx3 As New Matrix()
                             mx3.RotateAt(24, New Point(CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(j2) + 50 - 20 + 8 + 12), ch_Teki1_1_Py(j2) - 35 + 30 - 12 + 17))
                             gr3 = Graphics.FromImage(CanvasWork)
                             gr3.Transform = mx3
                             gr3.DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(j2) + 50 - 20 + 8), ch_Teki1_1_Py(j2) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(j2) + 50 - 20 + 8), ch_Teki1_1_Py(j2) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(j2) + 50 - 20), ch_Teki1_1_Py(j2) - 35 + 30 - 12, 40, 98)
+                            gWork.DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(j2) + 50 - 20 + 8), ch_Teki1_1_Py(j2) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
+                            gWork.DrawImage(PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(j2) + 50 - 20), ch_Teki1_1_Py(j2) - 35 + 30 - 12, 40, 98)
                             ' The hull is drawn after the side arms and launchers, so it overlaps
                             ' their inner ends.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Obj0_0_0.Image, ch_Teki1_1_Px(j2) - 35, ch_Teki1_1_Py(j2) - 35, 100, 100)
+                            gWork.DrawImage(PicBack0_0_0_Obj0_0_0.Image, ch_Teki1_1_Px(j2) - 35, ch_Teki1_1_Py(j2) - 35, 100, 100)
                             ' The upper launchers are centred on Px - 5 - 0.5 * Rt1_2 and Px + 35
                             ' + 0.5 * Rt1_2, which is symmetric about Px + 15. They rise by 2 *
                             ' Rt1_3.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 5 - 20 - 0.5 * ch_Teki1_1_Rt1_2(j2) + 8), ch_Teki1_1_Py(j2) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(j2) + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(j2) - 5 - 20 - 0.5 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(j2), 40, 98)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 5 + 20 + 0.5 * ch_Teki1_1_Rt1_2(j2) + 8), ch_Teki1_1_Py(j2) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(j2) + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(j2) - 5 + 20 + 0.5 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(j2), 40, 98)
+                            gWork.DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 5 - 20 - 0.5 * ch_Teki1_1_Rt1_2(j2) + 8), ch_Teki1_1_Py(j2) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(j2) + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
+                            gWork.DrawImage(PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(j2) - 5 - 20 - 0.5 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(j2), 40, 98)
+                            gWork.DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 5 + 20 + 0.5 * ch_Teki1_1_Rt1_2(j2) + 8), ch_Teki1_1_Py(j2) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(j2) + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
+                            gWork.DrawImage(PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(j2) - 5 + 20 + 0.5 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(j2), 40, 98)
                             Dim gr4 As Graphics
                             Dim mx4 As New Matrix()
                             ' Same pivot and angle as gr1, so the turret's flame, barrel and top
@@ -100,6 +102,12 @@ Partial Public Class Form1
                                 gr4.DrawImage(PicSt2_Hou0_2.Image, ch_Teki1_1_Px(j2), ch_Teki1_1_Py(j2) - 5 + 32, 30, 78)
                             End If
                             gr4.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(j2) - 5, ch_Teki1_1_Py(j2) - 5, 40, 40)
+                            gr2.Dispose()
+                            mx2.Dispose()
+                            gr3.Dispose()
+                            mx3.Dispose()
+                            gr4.Dispose()
+                            mx4.Dispose()
                         End If
                         ' Slots 20 to 23 draw every part through one rotated Graphics, so the
                         ' whole craft turns as a unit about its centre.
@@ -128,13 +136,15 @@ Partial Public Class Form1
                             gr5.DrawImage(PicSt2_Sfs0_1.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 10 - 20, 50, 50)
                             gr5.DrawImage(PicSt2_Sfs0_1_Bkf01.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(j2) + 8), ch_Teki1_1_Py(j2) - 10 - 20 + 8 - 9 * ch_Teki1_1_BkfCnt1_1(j2), 34, 9 * ch_Teki1_1_BkfCnt1_1(j2))
                             gr5.DrawImage(PicSt2_Sfs0_1.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 10 - 20, 50, 50)
+                            gr5.Dispose()
+                            mx5.Dispose()
                         End If
                         ' Slots 24 to 29 are unrotated. The 34-wide flame at Px - 2 and the 50x50
                         ' hull at Px - 10 are both centred on Px + 15, and the flame's bottom edge
                         ' stays at Py - 5.
                         If j2 >= 24 And j2 <= 29 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0_BKf00.Image, ch_Teki1_1_Px(j2) - 10 + 8, ch_Teki1_1_Py(j2) - 10 + 5 - 7 * ch_Teki1_1_BkfCnt1_1(j2), 34, 7 * ch_Teki1_1_BkfCnt1_1(j2))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10, ch_Teki1_1_Py(j2) - 10, 50, 50)
+                            gWork.DrawImage(PicSzak2_0_BKf00.Image, ch_Teki1_1_Px(j2) - 10 + 8, ch_Teki1_1_Py(j2) - 10 + 5 - 7 * ch_Teki1_1_BkfCnt1_1(j2), 34, 7 * ch_Teki1_1_BkfCnt1_1(j2))
+                            gWork.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10, ch_Teki1_1_Py(j2) - 10, 50, 50)
                         End If
                         ' Slots 30 to 35 share one routine; the two ranges call it the same way.
                         If j2 >= 30 And j2 <= 32 Then
@@ -158,18 +168,18 @@ Partial Public Class Form1
                                 ' Called after Teki1_1_Kaihei2_8 and only for slots 48 to 52,
                                 ' ahead of every draw that reads Rt1_10.
                                 Call Teki1_1_Kaihei9_10(j2)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Tfs5_7.Image, ch_Teki1_1_Px(j2) + 5, ch_Teki1_1_Py(j2) - 15 - 60 + 64, 20, 30)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Tfs5_7.Image, ch_Teki1_1_Px(j2) + 5, ch_Teki1_1_Py(j2) - 15 - 60 + 32, 20, 30)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 0.1 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60, 20, 30)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 0.3 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 32, 20, 30)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 0.7 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 64, 20, 30)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 1.3 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 96, 20, 30)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 2.1 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 128, 20, 30)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 3.1 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 160, 20, 30)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 4.3 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 192, 20, 30)
+                                gWork.DrawImage(PicSt1_Tfs5_7.Image, ch_Teki1_1_Px(j2) + 5, ch_Teki1_1_Py(j2) - 15 - 60 + 64, 20, 30)
+                                gWork.DrawImage(PicSt1_Tfs5_7.Image, ch_Teki1_1_Px(j2) + 5, ch_Teki1_1_Py(j2) - 15 - 60 + 32, 20, 30)
+                                gWork.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 0.1 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60, 20, 30)
+                                gWork.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 0.3 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 32, 20, 30)
+                                gWork.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 0.7 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 64, 20, 30)
+                                gWork.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 1.3 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 96, 20, 30)
+                                gWork.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 2.1 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 128, 20, 30)
+                                gWork.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 3.1 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 160, 20, 30)
+                                gWork.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 4.3 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 192, 20, 30)
                                 ' The head is 40 wide at +4.6 * Rt1_10 - 5. That centres it on Px
                                 ' + 15 + 4.6 * Rt1_10, just past the top segment's centre at +4.3.
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSzak1_0.Image, CInt(ch_Teki1_1_Px(j2) - 5 + 4.6 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 192, 40, 40)
+                                gWork.DrawImage(PicSzak1_0.Image, CInt(ch_Teki1_1_Px(j2) - 5 + 4.6 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 192, 40, 40)
                             End If
                             Dim gr6 As Graphics
                             Dim mx6 As New Matrix()
@@ -237,6 +247,10 @@ Partial Public Class Form1
                                 gr8 = Graphics.FromImage(CanvasWork)
                                 gr8.Transform = mx8
                                 gr8.DrawImage(PicSt2_Sfs3_10.Image, CInt(ch_Teki1_1_Px(j2) - 80 + 95 + 1.2 * ch_Teki1_1_Rt1_2(j2) + 3.7 * ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 20 - 25 + 26 - 53, 190, 88)
+                                gr7.Dispose()
+                                mx7.Dispose()
+                                gr8.Dispose()
+                                mx8.Dispose()
                             End If
                             ' The legs and outer pods for 48-52 use gr6, so unlike the chain and
                             ' arms they turn with the body. Each added term (Rt1_4, Rt1_5) pushes
@@ -275,44 +289,46 @@ Partial Public Class Form1
                                 gr6.DrawImage(PicSt2_Sfs4_12.Image, CInt(ch_Teki1_1_Px(j2) - 35 + 50 + 1.2 * ch_Teki1_1_Rt1_2(j2) + ch_Teki1_1_Rt1_3(j2) + 25), ch_Teki1_1_Py(j2) - 10 - 20 - 25 - 43 - 81, 50, 100)
                                 gr6.DrawImage(PicSt2_Sfs3_11.Image, CInt(ch_Teki1_1_Px(j2) - 35 + 50 + 1.2 * ch_Teki1_1_Rt1_2(j2) + ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 20 - 25 - 43, 100, 50)
                             End If
+                            gr6.Dispose()
+                            mx6.Dispose()
                         End If
                         ' Slots 53 and 54 are drawn without rotation. Their side turrets rise by
                         ' 5.6 * Rt1_3 and spread by Rt1_2.
                         If j2 = 53 Or j2 = 54 Then
                             Call Teki1_1_Kaihei2_6(j2)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Mbs0_0_Bkf00o.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) + 4, ch_Teki1_1_Py(j2) - 5 + 8 - 6 * ch_Teki1_1_BkfCnt1_1(j2)), New Size(22, 6 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(j2) - 5, ch_Teki1_1_Py(j2) - 5, 40, 40)
+                            gWork.DrawImage(PicSt2_Mbs0_0_Bkf00o.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) + 4, ch_Teki1_1_Py(j2) - 5 + 8 - 6 * ch_Teki1_1_BkfCnt1_1(j2)), New Size(22, 6 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
+                            gWork.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(j2) - 5, ch_Teki1_1_Py(j2) - 5, 40, 40)
                             ' The fractional factor 5.6 makes the Y expression a Double, so CInt
                             ' is needed before Point can take it. For example, Rt1_3 = 3 gives
                             ' 16.8, which rounds to 17. X has no fractional term and stays
                             ' Integer.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Mbs0_0_Bkf01o.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) + 9, CInt(ch_Teki1_1_Py(j2) - 10 - 28 + 56 - 5.6 * ch_Teki1_1_Rt1_3(j2) + 6 - 8 * ch_Teki1_1_BkfCnt1_1(j2))), New Size(32, 8 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(32, 66)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2), CInt(ch_Teki1_1_Py(j2) - 10 - 28 + 56 - 5.6 * ch_Teki1_1_Rt1_3(j2)), 50, 50)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Mbs0_0_Bkf02o.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 9, CInt(ch_Teki1_1_Py(j2) - 10 - 28 + 56 - 5.6 * ch_Teki1_1_Rt1_3(j2) + 6 - 8 * ch_Teki1_1_BkfCnt1_1(j2))), New Size(32, 8 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(32, 66)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2), CInt(ch_Teki1_1_Py(j2) - 10 - 28 + 56 - 5.6 * ch_Teki1_1_Rt1_3(j2)), 50, 50)
+                            gWork.DrawImage(PicSt2_Mbs0_0_Bkf01o.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) + 9, CInt(ch_Teki1_1_Py(j2) - 10 - 28 + 56 - 5.6 * ch_Teki1_1_Rt1_3(j2) + 6 - 8 * ch_Teki1_1_BkfCnt1_1(j2))), New Size(32, 8 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(32, 66)), GraphicsUnit.Pixel)
+                            gWork.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2), CInt(ch_Teki1_1_Py(j2) - 10 - 28 + 56 - 5.6 * ch_Teki1_1_Rt1_3(j2)), 50, 50)
+                            gWork.DrawImage(PicSt2_Mbs0_0_Bkf02o.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 9, CInt(ch_Teki1_1_Py(j2) - 10 - 28 + 56 - 5.6 * ch_Teki1_1_Rt1_3(j2) + 6 - 8 * ch_Teki1_1_BkfCnt1_1(j2))), New Size(32, 8 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(32, 66)), GraphicsUnit.Pixel)
+                            gWork.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2), CInt(ch_Teki1_1_Py(j2) - 10 - 28 + 56 - 5.6 * ch_Teki1_1_Rt1_3(j2)), 50, 50)
                         End If
                         ' Slot 55 is the largest unrotated assembly. Its draw order sets the
                         ' layering: later parts, such as the lower turrets and the 22x220
                         ' PicSt2_Mbs0_6 strips, cover earlier ones.
                         If j2 = 55 Then
                             Call Teki1_1_Kaihei2_8(j2)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Mbs0_0.Image, ch_Teki1_1_Px(j2) + 1, ch_Teki1_1_Py(j2) - 5 + 29, 28, 64)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Mbs0_0_Bkf00o.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) + 4, ch_Teki1_1_Py(j2) - 5 + 8 - 6 * ch_Teki1_1_BkfCnt1_1(j2)), New Size(22, 6 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(j2) - 5, ch_Teki1_1_Py(j2) - 5, 40, 40)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Mbs0_0_Bkf01.Image, ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) + 1 + 8, ch_Teki1_1_Py(j2) - 10 - 28 - 52 + 17 - 14 * ch_Teki1_1_BkfCnt1_1(j2), 32, 14 * ch_Teki1_1_BkfCnt1_1(j2))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Mbs0_1.Image, ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) + 1, ch_Teki1_1_Py(j2) - 10 - 28 - 52, 48, 98)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Mbs0_0_Bkf01.Image, ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 1 + 8, ch_Teki1_1_Py(j2) - 10 - 28 - 52 + 17 - 14 * ch_Teki1_1_BkfCnt1_1(j2), 32, 14 * ch_Teki1_1_BkfCnt1_1(j2))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Mbs0_1.Image, ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 1, ch_Teki1_1_Py(j2) - 10 - 28 - 52, 48, 98)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2), ch_Teki1_1_Py(j2) - 10 - 28, 50, 50)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2), ch_Teki1_1_Py(j2) - 10 - 28, 50, 50)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Mbs0_4.Image, CInt(ch_Teki1_1_Px(j2) - 23 - 38 - ch_Teki1_1_Rt1_2(j2) - 1.7 * ch_Teki1_1_Rt1_3(j2) - 2.7 * ch_Teki1_1_Rt1_4(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28 - 88, 76, 120)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Mbs0_5.Image, CInt(ch_Teki1_1_Px(j2) - 23 + 38 + ch_Teki1_1_Rt1_2(j2) + 1.7 * ch_Teki1_1_Rt1_3(j2) + 2.7 * ch_Teki1_1_Rt1_4(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28 - 88, 76, 120)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Mbs0_2.Image, CInt(ch_Teki1_1_Px(j2) - 21 - 36 - ch_Teki1_1_Rt1_2(j2) - 1.7 * ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28, 72, 104)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Mbs0_3.Image, CInt(ch_Teki1_1_Px(j2) - 21 + 36 + ch_Teki1_1_Rt1_2(j2) + 1.7 * ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28, 72, 104)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) - 1.2 * ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28 + 88, 50, 50)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 1.2 * ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28 + 88, 50, 50)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Mbs0_6.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) - 1.2 * ch_Teki1_1_Rt1_3(j2) + 14), ch_Teki1_1_Py(j2) - 10 - 28 + 28 + 88 + 25, 22, 220)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Mbs0_6.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 1.2 * ch_Teki1_1_Rt1_3(j2) + 14), ch_Teki1_1_Py(j2) - 10 - 28 + 28 + 88 + 25, 22, 220)
+                            gWork.DrawImage(PicSt2_Mbs0_0.Image, ch_Teki1_1_Px(j2) + 1, ch_Teki1_1_Py(j2) - 5 + 29, 28, 64)
+                            gWork.DrawImage(PicSt2_Mbs0_0_Bkf00o.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) + 4, ch_Teki1_1_Py(j2) - 5 + 8 - 6 * ch_Teki1_1_BkfCnt1_1(j2)), New Size(22, 6 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
+                            gWork.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(j2) - 5, ch_Teki1_1_Py(j2) - 5, 40, 40)
+                            gWork.DrawImage(PicSt2_Mbs0_0_Bkf01.Image, ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) + 1 + 8, ch_Teki1_1_Py(j2) - 10 - 28 - 52 + 17 - 14 * ch_Teki1_1_BkfCnt1_1(j2), 32, 14 * ch_Teki1_1_BkfCnt1_1(j2))
+                            gWork.DrawImage(PicSt2_Mbs0_1.Image, ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) + 1, ch_Teki1_1_Py(j2) - 10 - 28 - 52, 48, 98)
+                            gWork.DrawImage(PicSt2_Mbs0_0_Bkf01.Image, ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 1 + 8, ch_Teki1_1_Py(j2) - 10 - 28 - 52 + 17 - 14 * ch_Teki1_1_BkfCnt1_1(j2), 32, 14 * ch_Teki1_1_BkfCnt1_1(j2))
+                            gWork.DrawImage(PicSt2_Mbs0_1.Image, ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 1, ch_Teki1_1_Py(j2) - 10 - 28 - 52, 48, 98)
+                            gWork.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2), ch_Teki1_1_Py(j2) - 10 - 28, 50, 50)
+                            gWork.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2), ch_Teki1_1_Py(j2) - 10 - 28, 50, 50)
+                            gWork.DrawImage(PicSt2_Mbs0_4.Image, CInt(ch_Teki1_1_Px(j2) - 23 - 38 - ch_Teki1_1_Rt1_2(j2) - 1.7 * ch_Teki1_1_Rt1_3(j2) - 2.7 * ch_Teki1_1_Rt1_4(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28 - 88, 76, 120)
+                            gWork.DrawImage(PicSt2_Mbs0_5.Image, CInt(ch_Teki1_1_Px(j2) - 23 + 38 + ch_Teki1_1_Rt1_2(j2) + 1.7 * ch_Teki1_1_Rt1_3(j2) + 2.7 * ch_Teki1_1_Rt1_4(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28 - 88, 76, 120)
+                            gWork.DrawImage(PicSt2_Mbs0_2.Image, CInt(ch_Teki1_1_Px(j2) - 21 - 36 - ch_Teki1_1_Rt1_2(j2) - 1.7 * ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28, 72, 104)
+                            gWork.DrawImage(PicSt2_Mbs0_3.Image, CInt(ch_Teki1_1_Px(j2) - 21 + 36 + ch_Teki1_1_Rt1_2(j2) + 1.7 * ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28, 72, 104)
+                            gWork.DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) - 1.2 * ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28 + 88, 50, 50)
+                            gWork.DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 1.2 * ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28 + 88, 50, 50)
+                            gWork.DrawImage(PicSt2_Mbs0_6.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) - 1.2 * ch_Teki1_1_Rt1_3(j2) + 14), ch_Teki1_1_Py(j2) - 10 - 28 + 28 + 88 + 25, 22, 220)
+                            gWork.DrawImage(PicSt2_Mbs0_6.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 1.2 * ch_Teki1_1_Rt1_3(j2) + 14), ch_Teki1_1_Py(j2) - 10 - 28 + 28 + 88 + 25, 22, 220)
                         End If
                         ' Slot 56 runs its update call first, then delegates all its drawing.
                         If j2 = 56 Then
@@ -371,6 +387,7 @@ Partial Public Class Form1
                 End If
             Next
         End If
+        End Using
     End Sub
 
 

@@ -9,6 +9,7 @@ Partial Public Class Form1
     ''' in each branch decides which parts show in front.
     ''' </summary>
     Sub DisplayTeki_0_56_St3(ByVal CanvasWork As Bitmap)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
         '*******************************************************
         '　敵キャラの表示
         '*******************************************************
@@ -36,7 +37,7 @@ Partial Public Class Form1
                             '             キャラクター数10   [10,19]  sfs0    鳥型　同時に9個表示  
 
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_3.Image,
+                            gWork.DrawImage(PicSt2_Hou0_3.Image,
                                                 CInt(ch_Teki1_1_Px(i) - 2 - 17 - 0.2 * ch_Teki1_1_Rt1_2(i)),
                                                 ch_Teki1_1_Py(i) - 35 + 70 - 30 + 3 * ch_Teki1_1_Rt1_2(i),
                                                 34, 94)
@@ -44,7 +45,7 @@ Partial Public Class Form1
                             ' The guns of this pair sit 17 plus 0.2 * Rt1_2 pixels either side of
                             ' Px - 2. Example: Rt1_2 = 10 puts them at Px - 21 and Px + 17 on
                             ' their left edges.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_3.Image,
+                            gWork.DrawImage(PicSt2_Hou0_3.Image,
                                                 CInt(ch_Teki1_1_Px(i) - 2 + 17 + 0.2 * ch_Teki1_1_Rt1_2(i)),
                                                 ch_Teki1_1_Py(i) - 35 + 70 - 30 + 3 * ch_Teki1_1_Rt1_2(i),
                                                 34, 94)
@@ -52,11 +53,11 @@ Partial Public Class Form1
 
                             ' The side panels move 3.1 pixels per unit of Rt1_2 on each side. CInt
                             ' rounds the fractional result, sending halves to the even neighbour.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_4.Image,
+                            gWork.DrawImage(PicSt2_Hou0_4.Image,
                                                  CInt(ch_Teki1_1_Px(i) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(i)),
                                                  ch_Teki1_1_Py(i) - 35 + 30,
                                                  50, 40)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_5.Image,
+                            gWork.DrawImage(PicSt2_Hou0_5.Image,
                                                 CInt(ch_Teki1_1_Px(i) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(i)),
                                                 ch_Teki1_1_Py(i) - 35 + 30,
                                                 50, 40)
@@ -74,7 +75,7 @@ Partial Public Class Form1
 
                             ' Graphics.FromImage returns a new Graphics with an identity transform
                             ' each time. The rotation set in a With block therefore applies only
-                            ' to the draws inside it, and every separate FromImage draw is
+                            ' to the draws inside it, and every draw through gWork is
                             ' unrotated.
                             With Graphics.FromImage(CanvasWork)
                                 .Transform = znm
@@ -86,15 +87,16 @@ Partial Public Class Form1
                                 .DrawImage(PicSt2_Hou0_6_Bkf00.Image,
                                 CInt(ch_Teki1_1_Px(i) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(i) - 20 + 8),
                                 ch_Teki1_1_Py(i) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(i), 24, 12 * ch_Teki1_1_BkfCnt1_1(i))
+                                .Dispose()
                             End With
 
 
                             'A_Mr (時計回り)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_6_Bkf00.Image,
+                            gWork.DrawImage(PicSt2_Hou0_6_Bkf00.Image,
                                                    CInt(ch_Teki1_1_Px(i) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(i) - 20 + 8),
                                                    ch_Teki1_1_Py(i) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(i), 24, 12 * ch_Teki1_1_BkfCnt1_1(i))
                             'A_Mr (時計回り)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_6.Image,
+                            gWork.DrawImage(PicSt2_Hou0_6.Image,
                                                      CInt(ch_Teki1_1_Px(i) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(i) - 20),
                                                      ch_Teki1_1_Py(i) - 35 + 30 - 12, 40, 98)
 
@@ -122,6 +124,7 @@ Partial Public Class Form1
                                 ' The mount is drawn after the flame so it covers the flame's
                                 ' upper end.
                                 .DrawImage(PicSzak1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(i) - 20), ch_Teki1_1_Py(i) - 35 + 30 - 12 + 40, 40, 40)
+                                .Dispose()
                             End With
 
                             ' This mirrors the left gun. The pivot is again the flame's left edge
@@ -138,14 +141,15 @@ Partial Public Class Form1
                                 .DrawImage(PicSt2_Hou0_6_Bkf00.Image,
                                    CInt(ch_Teki1_1_Px(i) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(i) + 50 - 20 + 8),
                                    ch_Teki1_1_Py(i) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(i), 24, 12 * ch_Teki1_1_BkfCnt1_1(i))
+                                .Dispose()
                             End With
 
                             'A_Mr (時計回り)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_6_Bkf00.Image,
+                            gWork.DrawImage(PicSt2_Hou0_6_Bkf00.Image,
                                                   CInt(ch_Teki1_1_Px(i) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(i) + 50 - 20 + 8),
                                                   ch_Teki1_1_Py(i) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(i), 24, 12 * ch_Teki1_1_BkfCnt1_1(i))
                             'A_Mr (時計回り)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_6.Image,
+                            gWork.DrawImage(PicSt2_Hou0_6.Image,
                                                     CInt(ch_Teki1_1_Px(i) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(i) + 50 - 20),
                                                     ch_Teki1_1_Py(i) - 35 + 30 - 12, 40, 98)
 
@@ -164,29 +168,30 @@ Partial Public Class Form1
                                     .DrawImage(PicSt2_Hou0_7.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(i) + 50 - 20 + 13), ch_Teki1_1_Py(i) - 35 + 30 - 12 + 40 + 32, 14, 60)
                                 End If
                                 .DrawImage(PicSzak1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(i) + 50 - 20), ch_Teki1_1_Py(i) - 35 + 30 - 12 + 40, 40, 40)
+                                .Dispose()
                             End With
 
                             'A_Mrt (時計回り)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Obj0_0_1.Image,
+                            gWork.DrawImage(PicBack0_0_0_Obj0_0_1.Image,
                                             ch_Teki1_1_Px(i) - 35,
                                             ch_Teki1_1_Py(i) - 35,
                                             100, 100)
                             ' The top guns are drawn after the 100 x 100 body, so they lie over
                             ' it. Rt1_3 lifts both of them 2 pixels per unit, and each flame's
                             ' bottom stays 17 pixels below its gun's top edge.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_6_Bkf00.Image,
+                            gWork.DrawImage(PicSt2_Hou0_6_Bkf00.Image,
                                                      CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.5 * ch_Teki1_1_Rt1_2(i) + 8),
                                                      ch_Teki1_1_Py(i) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(i) + 17 - 12 * ch_Teki1_1_BkfCnt1_1(i), 24, 12 * ch_Teki1_1_BkfCnt1_1(i))
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_6.Image,
+                            gWork.DrawImage(PicSt2_Hou0_6.Image,
                                                     CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.5 * ch_Teki1_1_Rt1_2(i)),
                                                     ch_Teki1_1_Py(i) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(i), 40, 98)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_6_Bkf00.Image,
+                            gWork.DrawImage(PicSt2_Hou0_6_Bkf00.Image,
                                                      CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.5 * ch_Teki1_1_Rt1_2(i) + 8),
                                                      ch_Teki1_1_Py(i) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(i) + 17 - 12 * ch_Teki1_1_BkfCnt1_1(i), 24, 12 * ch_Teki1_1_BkfCnt1_1(i))
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_6.Image,
+                            gWork.DrawImage(PicSt2_Hou0_6.Image,
                                                     CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.5 * ch_Teki1_1_Rt1_2(i)),
                                                     ch_Teki1_1_Py(i) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(i), 40, 98)
 
@@ -215,7 +220,13 @@ Partial Public Class Form1
                                 End If
 
                                 .DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 5, 40, 40)
+                                .Dispose()
                             End With
+                            znm.Dispose()
+                            zn1m.Dispose()
+                            zn2m.Dispose()
+                            zn3m.Dispose()
+                            znm4.Dispose()
 
                         End If
                         'その1----------------------------------------
@@ -243,7 +254,9 @@ Partial Public Class Form1
                                         New Rectangle(New Point(0, 0), New Size(40, 60)), GraphicsUnit.Pixel)
                                 .DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 15, 60, 60)
 
+                                .Dispose()
                             End With
+                            znm.Dispose()
 
                         End If
                         'その2--------------------------------
@@ -293,7 +306,9 @@ Partial Public Class Form1
                             CInt(ch_Teki1_1_Py(i) - 15 - 38 + 76 - 6.6 * ch_Teki1_1_Rt1_3(i) + 14 - 10 * ch_Teki1_1_BkfCnt1_1(i)), 48, 10 * ch_Teki1_1_BkfCnt1_1(i))
                                 .DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i)),
                                                                        CInt(ch_Teki1_1_Py(i) - 15 - 38 + 76 - 6.6 * ch_Teki1_1_Rt1_3(i)), 60, 60)
+                                .Dispose()
                             End With
+                            znm.Dispose()
 
                         End If
                         'その3----------------------------------
@@ -316,15 +331,15 @@ Partial Public Class Form1
                             'スタート  ＃3（城壁（普通に動く）） ,
                             'キャラクター数7  [39,42]  sta02    鳥型　同時に4個表示  
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32 + 90, 60, 200)
+                            gWork.DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32 + 90, 60, 200)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32 + 90, 60, 200)
+                            gWork.DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32 + 90, 60, 200)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_3.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 5 - 110, 60, 120)
+                            gWork.DrawImage(PicSt3_Sfs2_3.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 5 - 110, 60, 120)
 
                             ' The 84-wide flame at Px - 27 is centred on Px + 15, and its bottom
                             ' stays at Py - 129.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_4_Bkf00.Image,
+                            gWork.DrawImage(PicSt3_Sfs2_4_Bkf00.Image,
                                     ch_Teki1_1_Px(i) - 27,
                                     ch_Teki1_1_Py(i) - 5 - 110 - 30 + 16 - 13 * ch_Teki1_1_BkfCnt1_1(i),
                                     84, 13 * ch_Teki1_1_BkfCnt1_1(i))
@@ -332,16 +347,16 @@ Partial Public Class Form1
                             ' The 120 x 60 panel spans Py - 145 to Py - 85 and is drawn after the
                             ' flame, so only 13 * BkfCnt1_1 - 16 pixels of flame show above it.
                             ' Example: BkfCnt1_1 = 2 leaves 10 pixels visible.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_4.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 5 - 110 - 30, 120, 60)
+                            gWork.DrawImage(PicSt3_Sfs2_4.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 5 - 110 - 30, 120, 60)
 
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(i) + 6 - 9 - 4, ch_Teki1_1_Py(i) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 18, 36)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(i) + 6 + 9 + 4, ch_Teki1_1_Py(i) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 18, 36)
+                            gWork.DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(i) + 6 - 9 - 4, ch_Teki1_1_Py(i) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 18, 36)
+                            gWork.DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(i) + 6 + 9 + 4, ch_Teki1_1_Py(i) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 18, 36)
 
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 5, 40, 40)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 38, 60, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 38, 60, 60)
+                            gWork.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 5, 40, 40)
+                            gWork.DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 38, 60, 60)
+                            gWork.DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 38, 60, 60)
 
                             ' The pivot is the centre of the 50 x 50 PicSzak2_0 drawn at (Px - 10,
                             ' Py - 10).
@@ -364,16 +379,17 @@ Partial Public Class Form1
                                 .DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 10, 50, 50)
 
 
+                                .Dispose()
                             End With
 
                             '======================================================================================
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32, 60, 120)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32, 60, 120)
+                            gWork.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32, 60, 120)
+                            gWork.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32, 60, 120)
 
                             ' The left and right wings are 120 wide and centred on Px - 45 and Px
                             ' + 75, mirrored about Px + 15. The Rt terms push them apart by the
                             ' same amount on each side.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i) - 4 * ch_Teki1_1_Rt1_4(i)),
+                            gWork.DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i) - 4 * ch_Teki1_1_Rt1_4(i)),
                                                              ch_Teki1_1_Py(i) - 15 - 38 - 32 - 24, 120, 60)
 
                             ' The pivot is the wing mount's left edge plus 25 across and its top
@@ -395,9 +411,10 @@ Partial Public Class Form1
                                 End If
                                 .DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i) - 4 * ch_Teki1_1_Rt1_4(i) + 35),
                                                                   ch_Teki1_1_Py(i) - 15 - 38 - 32 - 24 + 26, 50, 50)
+                                .Dispose()
                             End With
                             '=====================================================================================
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i) + 4 * ch_Teki1_1_Rt1_4(i)),
+                            gWork.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i) + 4 * ch_Teki1_1_Rt1_4(i)),
                                                              ch_Teki1_1_Py(i) - 15 - 38 - 32 - 24, 120, 60)
 
                             Dim zn2m As New System.Drawing.Drawing2D.Matrix()
@@ -417,7 +434,11 @@ Partial Public Class Form1
                                 End If
                                 .DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i) + 4 * ch_Teki1_1_Rt1_4(i) + 35),
                                                                   ch_Teki1_1_Py(i) - 15 - 38 - 32 - 24 + 26, 50, 50)
+                                .Dispose()
                             End With
+                            znm4.Dispose()
+                            znm.Dispose()
+                            zn2m.Dispose()
                         End If
                         'その5--------------------------------
 
@@ -428,63 +449,63 @@ Partial Public Class Form1
                             'スタート  ＃3（城壁（普通に動く）） ,
                             'キャラクター数7  [39,42]  sta02    鳥型　同時に4個表示  
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32 + 90, 60, 200)
+                            gWork.DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32 + 90, 60, 200)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32 + 90, 60, 200)
+                            gWork.DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32 + 90, 60, 200)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_3.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 5 - 110, 60, 120)
+                            gWork.DrawImage(PicSt3_Sfs2_3.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 5 - 110, 60, 120)
 
                             ' The 16-wide flame at Px + 7 is centred on Px + 15, with its bottom
                             ' at Py - 138. The panel drawn next begins at Py - 145, so 9 *
                             ' BkfCnt1_1 - 7 pixels stay visible.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_4_BKf00.Image,
+                            gWork.DrawImage(PicSt3_Sfs3_4_BKf00.Image,
                                    ch_Teki1_1_Px(i) + 7,
                                    ch_Teki1_1_Py(i) - 5 - 110 - 30 + 7 - 9 * ch_Teki1_1_BkfCnt1_1(i),
                                    16, 9 * ch_Teki1_1_BkfCnt1_1(i))
 
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_4.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 5 - 110 - 30, 120, 60)
+                            gWork.DrawImage(PicSt3_Sfs2_4.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 5 - 110 - 30, 120, 60)
 
                             ' The 22-wide flame at the arm's left edge plus 19 is centred on the
                             ' 60-wide arm drawn next, and its bottom sits 22 pixels below the
                             ' arm's top. Rt1_2 moves these outer arms 2.4 pixels per unit on each
                             ' side.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_9_BKf00.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 2.4 * ch_Teki1_1_Rt1_2(i) + 19),
+                            gWork.DrawImage(PicSt3_Sfs3_9_BKf00.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 2.4 * ch_Teki1_1_Rt1_2(i) + 19),
                                                                    ch_Teki1_1_Py(i) - 5 - 110 - 30 - 132 + 20 - 2 * ch_Teki1_1_Rt1_3(i) + 22 - 12 * ch_Teki1_1_BkfCnt1_1(i), 22, 12 * ch_Teki1_1_BkfCnt1_1(i))
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 2.4 * ch_Teki1_1_Rt1_2(i)),
+                            gWork.DrawImage(PicSt3_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 2.4 * ch_Teki1_1_Rt1_2(i)),
                                                              ch_Teki1_1_Py(i) - 5 - 110 - 30 - 132 + 20 - 2 * ch_Teki1_1_Rt1_3(i), 60, 200)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_9_BKf00.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 2.4 * ch_Teki1_1_Rt1_2(i) + 19),
+                            gWork.DrawImage(PicSt3_Sfs3_9_BKf00.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 2.4 * ch_Teki1_1_Rt1_2(i) + 19),
                                                                    ch_Teki1_1_Py(i) - 5 - 110 - 30 - 132 + 20 - 2 * ch_Teki1_1_Rt1_3(i) + 22 - 12 * ch_Teki1_1_BkfCnt1_1(i), 22, 12 * ch_Teki1_1_BkfCnt1_1(i))
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 2.4 * ch_Teki1_1_Rt1_2(i)),
+                            gWork.DrawImage(PicSt3_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 2.4 * ch_Teki1_1_Rt1_2(i)),
                                                              ch_Teki1_1_Py(i) - 5 - 110 - 30 - 132 + 20 - 2 * ch_Teki1_1_Rt1_3(i), 60, 200)
 
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(i) + 6 - 9 - 4, ch_Teki1_1_Py(i) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 18, 36)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(i) + 6 + 9 + 4, ch_Teki1_1_Py(i) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 18, 36)
+                            gWork.DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(i) + 6 - 9 - 4, ch_Teki1_1_Py(i) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 18, 36)
+                            gWork.DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(i) + 6 + 9 + 4, ch_Teki1_1_Py(i) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 18, 36)
 
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 5, 40, 40)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 38, 60, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 38, 60, 60)
+                            gWork.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 5, 40, 40)
+                            gWork.DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 38, 60, 60)
+                            gWork.DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 38, 60, 60)
 
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i) - 3.4 * ch_Teki1_1_Rt1_4(i)),
+                            gWork.DrawImage(PicSt3_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i) - 3.4 * ch_Teki1_1_Rt1_4(i)),
                                                              ch_Teki1_1_Py(i) - 15 - 38 - 32 + 8, 60, 200)
 
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i) + 3.4 * ch_Teki1_1_Rt1_4(i)),
+                            gWork.DrawImage(PicSt3_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i) + 3.4 * ch_Teki1_1_Rt1_4(i)),
                                                              ch_Teki1_1_Py(i) - 15 - 38 - 32 + 8, 60, 200)
 
 
                             'PicSt3_Sfs2_3を別の座標に移動
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i)),
+                            gWork.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i)),
                                                                       ch_Teki1_1_Py(i) - 15 - 38 - 32, 60, 120)
 
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i)),
+                            gWork.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i)),
                                                                       ch_Teki1_1_Py(i) - 15 - 38 - 32, 60, 120)
 
                             ' The pivot is the centre of the 60 x 60 body drawn at (Px - 15, Py -
@@ -506,9 +527,10 @@ Partial Public Class Form1
 
                                 .DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 15, 60, 60)
 
+                                .Dispose()
                             End With
                             '======================================================================================
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i) - 4 * ch_Teki1_1_Rt1_4(i)),
+                            gWork.DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i) - 4 * ch_Teki1_1_Rt1_4(i)),
                                                              ch_Teki1_1_Py(i) - 15 - 38 - 32 - 24, 120, 60)
 
                             ' The pivot is the wing mount's left edge and top plus 30 each, the
@@ -535,11 +557,12 @@ Partial Public Class Form1
                                            CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i) - 4 * ch_Teki1_1_Rt1_4(i) + 30),
                                            ch_Teki1_1_Py(i) - 15 - 38 - 32 - 24 + 26, 60, 60)
 
+                                .Dispose()
                             End With
 
 
                             '=====================================================================================
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i) + 4 * ch_Teki1_1_Rt1_4(i)),
+                            gWork.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i) + 4 * ch_Teki1_1_Rt1_4(i)),
                                                              ch_Teki1_1_Py(i) - 15 - 38 - 32 - 24, 120, 60)
 
                             Dim zn2m As New System.Drawing.Drawing2D.Matrix()
@@ -560,7 +583,11 @@ Partial Public Class Form1
                                 End If
                                 .DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i) + 4 * ch_Teki1_1_Rt1_4(i) + 30),
                                            ch_Teki1_1_Py(i) - 15 - 38 - 32 - 24 + 26, 60, 60)
+                                .Dispose()
                             End With
+                            znm.Dispose()
+                            znm2.Dispose()
+                            zn2m.Dispose()
                         End If
                         'その5--------------------------------
 
@@ -621,5 +648,6 @@ Partial Public Class Form1
             Next i
         End If
 
+        End Using
     End Sub
 End Class

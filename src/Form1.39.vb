@@ -51,6 +51,8 @@ Partial Public Class Form1
                             If ch_Teki1_1_CLR_V10_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_CLR_V10_Val0_0_0_stf(i, j) = 0
                             End If
+                            myGraphics2.Dispose()
+                            myMatrix2.Dispose()
                         End If
                     End If
                 Next

@@ -58,6 +58,8 @@ Partial Public Class Form1
                             g.Transform = ImageMatrix
 
                             g.DrawImage(PicSt1_Fbs0_3_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) - 6, ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) - 19), New Size(12, 38)), New Rectangle(New Point(0, 0), New Size(12, 38)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            ImageMatrix.Dispose()
 
                         End If
 
@@ -106,6 +108,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicSt2_Sfs4_9_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) - 8, ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) - 21), New Size(16, 42)), New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
 
                             End If
+                            g.Dispose()
+                            ImageMatrix.Dispose()
 
                         End If
 
@@ -132,6 +136,8 @@ Partial Public Class Form1
                             g.Transform = ImageMatrix
 
                             g.DrawImage(PicSt2_Fbs2_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) - 7, ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) - 21), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            ImageMatrix.Dispose()
 
                         End If
 
@@ -162,6 +168,8 @@ Partial Public Class Form1
                             g.Transform = ImageMatrix
 
                             g.DrawImage(PicSt3_Fbs0_14_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) - 9, ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) - 22), New Size(18, 44)), New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            ImageMatrix.Dispose()
 
                         End If
 
@@ -192,6 +200,8 @@ Partial Public Class Form1
                             g.Transform = ImageMatrix
 
                             g.DrawImage(PicSt4_Fbs0_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) - 6, ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) - 22), New Size(12, 44)), New Rectangle(New Point(0, 0), New Size(12, 44)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            ImageMatrix.Dispose()
 
                         End If
 
@@ -584,6 +594,8 @@ Partial Public Class Form1
                             ' A 16 by 46 sprite, offset by half its size so it is centred on the
                             ' bullet.
                             g.DrawImage(PicSt3_Fbs0_15_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val1_0_0_x(Kazu0, Kazu1) - 8, ch_Teki1_1_V18_108_En_Val1_0_0_y(Kazu0, Kazu1) - 23), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            ImageMatrix.Dispose()
 
                         End If
 
@@ -617,6 +629,8 @@ Partial Public Class Form1
                             ' Stage 4 uses the same sprite and centring as the other bullet group
                             ' on that stage.
                             g.DrawImage(PicSt4_Fbs0_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val1_0_0_x(Kazu0, Kazu1) - 6, ch_Teki1_1_V18_108_En_Val1_0_0_y(Kazu0, Kazu1) - 22), New Size(12, 44)), New Rectangle(New Point(0, 0), New Size(12, 44)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            ImageMatrix.Dispose()
 
                         End If
 

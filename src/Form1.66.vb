@@ -236,6 +236,7 @@ Partial Public Class Form1
             ch_img_h = 5 * (ch_GameOver_Scnt - 41)
             Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork)
             Gra1.DrawImage(Img, New Rectangle(New Point(ch_img_x, ch_img_y), New Size(ch_img_w, ch_img_h)), New Rectangle(New Point(ch_img_px, ch_img_py), New Size(ch_img_pw, ch_img_ph)), GraphicsUnit.Pixel)
+            Gra1.Dispose()
         End If
         '-----------------------*** ＃Ｉｍｇ１．
         If ch_GameOver_Scnt >= 81 And ch_GameOver_Scnt <= 140 Then
@@ -250,6 +251,7 @@ Partial Public Class Form1
             ch_img_h = 200
             Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork)
             Gra1.DrawImage(Img, New Rectangle(New Point(ch_img_x, ch_img_y), New Size(ch_img_w, ch_img_h)), New Rectangle(New Point(ch_img_px, ch_img_py), New Size(ch_img_pw, ch_img_ph)), GraphicsUnit.Pixel)
+            Gra1.Dispose()
         End If
         '-----------------------*** ＃Ｉｍｇ１．
         If ch_GameOver_Scnt >= 141 And ch_GameOver_Scnt <= 180 Then
@@ -266,6 +268,7 @@ Partial Public Class Form1
             ch_img_h = 200 - 5 * (ch_GameOver_Scnt - 141)
             Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork)
             Gra1.DrawImage(Img, New Rectangle(New Point(ch_img_x, ch_img_y), New Size(ch_img_w, ch_img_h)), New Rectangle(New Point(ch_img_px, ch_img_py), New Size(ch_img_pw, ch_img_ph)), GraphicsUnit.Pixel)
+            Gra1.Dispose()
         End If
         ' Once the shrink ends, this reset clears the count, sets the active state back to 1 and
         ' gives 10 lives. That ends the sequence, because DisplayGameOver1_1_1 only counts while
@@ -305,15 +308,18 @@ Partial Public Class Form1
                 ' phases centre on B270 and B480 instead, so the grow phase lines up with them
                 ' only when B270 is 640 and B480 is 720.
                 Gra1.DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point(320 + WG - 3 * (m_GameTime - 461), 360 - (m_GameTime - 461)), New Size(6 * (m_GameTime - 461), 2 * (m_GameTime - 461))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+                Gra1.Dispose()
             End If
             If m_GameTime >= 501 And m_GameTime <= 570 Then
                 Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork)
                 Gra1.DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + WG, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+                Gra1.Dispose()
             End If
             If m_GameTime >= 571 And m_GameTime <= 610 Then
                 Dim Gra1 As Graphics = Graphics.FromImage(CanvasWork)
                 ' The banner shrinks 6 by 2 per tick towards its centre and is 6 x 2 at tick 610.
                 Gra1.DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + WG + 3 * (m_GameTime - 571), (B480 - 80) / 2 + (m_GameTime - 571)), New Size(240 - 6 * (m_GameTime - 571), 80 - 2 * (m_GameTime - 571))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+                Gra1.Dispose()
             End If
 
         End If
