@@ -10,7 +10,7 @@ Partial Public Class Form1
     ''' counted as a kill.
     ''' </summary>
     Public Sub DisplayTeki_0_56_St2(ByVal CanvasWork As Bitmap)
-        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
+        Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
         '★敵の描写_0_56_ステージ２
         If m_Back_No = 2 Then
             ' The slot index decides which enemy type is drawn. Moving a slot across a range
@@ -19,9 +19,7 @@ Partial Public Class Form1
                 If ch_Teki1_1_Active(j2) = 1 Then
                     If ch_Teki1_1_BonBon(j2) = 0 Then
                         If (j2 >= 0 And j2 <= 4) Or (j2 >= 10 And j2 <= 14) Then
-                            Using grHull As Graphics = Graphics.FromImage(CanvasWork)
-                                grHull.DrawImage(PicBack0_0_0_Obj0_0_0.Image, ch_Teki1_1_Px(j2) - 35, ch_Teki1_1_Py(j2) - 35, 100, 100)
-                            End Using
+                            gCanvas.DrawImage(PicBack0_0_0_Obj0_0_0.Image, ch_Teki1_1_Px(j2) - 35, ch_Teki1_1_Py(j2) - 35, 100, 100)
                             Dim gr1 As Graphics
                             Dim mx1 As New Matrix()
                             ' The pivot (Px + 15, Py + 15) is the centre shared by the 40x40
@@ -31,7 +29,7 @@ Partial Public Class Form1
                             mx1.RotateAt(0 + ch_Teki1_1_Mr1_1(j2), New Point(ch_Teki1_1_Px(j2) + 15, ch_Teki1_1_Py(j2) + 15))
                             ' Each rotated group gets its own Graphics, so its Transform cannot
                             ' leak into the unrotated draws. Those draws go through the
-                            ' untransformed gWork. Don't reuse gr1 for them.
+                            ' untransformed gCanvas. Don't reuse gr1 for them.
                             gr1 = Graphics.FromImage(CanvasWork)
                             gr1.Transform = mx1
                             ' The flame's height is 5 * BkfCnt1_1 and its top is Py + 5 minus that
@@ -48,10 +46,10 @@ Partial Public Class Form1
                             ' The paired parts are mirrored about Px - 2, starting 34 px apart and
                             ' spreading by 0.4 * Rt1_2. Their top is at Py + 5 + 3 * Rt1_2, since
                             ' -35 + 70 - 30 = 5.
-                            gWork.DrawImage(PicSt2_Hou0_3.Image, CInt(ch_Teki1_1_Px(j2) - 2 - 17 - 0.2 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 + 70 - 30 + 3 * ch_Teki1_1_Rt1_2(j2), 34, 94)
-                            gWork.DrawImage(PicSt2_Hou0_3.Image, CInt(ch_Teki1_1_Px(j2) - 2 + 17 + 0.2 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 + 70 - 30 + 3 * ch_Teki1_1_Rt1_2(j2), 34, 94)
-                            gWork.DrawImage(PicSt2_Hou0_4.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 + 30, 50, 40)
-                            gWork.DrawImage(PicSt2_Hou0_5.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 + 30, 50, 40)
+                            gCanvas.DrawImage(PicSt2_Hou0_3.Image, CInt(ch_Teki1_1_Px(j2) - 2 - 17 - 0.2 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 + 70 - 30 + 3 * ch_Teki1_1_Rt1_2(j2), 34, 94)
+                            gCanvas.DrawImage(PicSt2_Hou0_3.Image, CInt(ch_Teki1_1_Px(j2) - 2 + 17 + 0.2 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 + 70 - 30 + 3 * ch_Teki1_1_Rt1_2(j2), 34, 94)
+                            gCanvas.DrawImage(PicSt2_Hou0_4.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 + 30, 50, 40)
+                            gCanvas.DrawImage(PicSt2_Hou0_5.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 + 30, 50, 40)
                             Dim gr2 As Graphics
                             Dim mx2 As New Matrix()
                             ' The pivot is the bottom centre of the left launcher's flame. The
@@ -62,29 +60,29 @@ Partial Public Class Form1
                             gr2 = Graphics.FromImage(CanvasWork)
                             gr2.Transform = mx2
                             gr2.DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(j2) - 20 + 8), ch_Teki1_1_Py(j2) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
-                            gWork.DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(j2) - 20 + 8), ch_Teki1_1_Py(j2) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
+                            gCanvas.DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(j2) - 20 + 8), ch_Teki1_1_Py(j2) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
                             ' The launcher is 40 wide at the arm x - 20, so it is centred on the
                             ' flame's pivot. It is drawn after the flame, so its body covers the
                             ' flame's base.
-                            gWork.DrawImage(PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(j2) - 20), ch_Teki1_1_Py(j2) - 35 + 30 - 12, 40, 98)
+                            gCanvas.DrawImage(PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(j2) - 20), ch_Teki1_1_Py(j2) - 35 + 30 - 12, 40, 98)
                             Dim gr3 As Graphics
                             Dim mx3 As New Matrix()
                             mx3.RotateAt(24, New Point(CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(j2) + 50 - 20 + 8 + 12), ch_Teki1_1_Py(j2) - 35 + 30 - 12 + 17))
                             gr3 = Graphics.FromImage(CanvasWork)
                             gr3.Transform = mx3
                             gr3.DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(j2) + 50 - 20 + 8), ch_Teki1_1_Py(j2) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
-                            gWork.DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(j2) + 50 - 20 + 8), ch_Teki1_1_Py(j2) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
-                            gWork.DrawImage(PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(j2) + 50 - 20), ch_Teki1_1_Py(j2) - 35 + 30 - 12, 40, 98)
+                            gCanvas.DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(j2) + 50 - 20 + 8), ch_Teki1_1_Py(j2) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
+                            gCanvas.DrawImage(PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(j2) + 50 - 20), ch_Teki1_1_Py(j2) - 35 + 30 - 12, 40, 98)
                             ' The hull is drawn after the side arms and launchers, so it overlaps
                             ' their inner ends.
-                            gWork.DrawImage(PicBack0_0_0_Obj0_0_0.Image, ch_Teki1_1_Px(j2) - 35, ch_Teki1_1_Py(j2) - 35, 100, 100)
+                            gCanvas.DrawImage(PicBack0_0_0_Obj0_0_0.Image, ch_Teki1_1_Px(j2) - 35, ch_Teki1_1_Py(j2) - 35, 100, 100)
                             ' The upper launchers are centred on Px - 5 - 0.5 * Rt1_2 and Px + 35
                             ' + 0.5 * Rt1_2, which is symmetric about Px + 15. They rise by 2 *
                             ' Rt1_3.
-                            gWork.DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 5 - 20 - 0.5 * ch_Teki1_1_Rt1_2(j2) + 8), ch_Teki1_1_Py(j2) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(j2) + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
-                            gWork.DrawImage(PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(j2) - 5 - 20 - 0.5 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(j2), 40, 98)
-                            gWork.DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 5 + 20 + 0.5 * ch_Teki1_1_Rt1_2(j2) + 8), ch_Teki1_1_Py(j2) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(j2) + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
-                            gWork.DrawImage(PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(j2) - 5 + 20 + 0.5 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(j2), 40, 98)
+                            gCanvas.DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 5 - 20 - 0.5 * ch_Teki1_1_Rt1_2(j2) + 8), ch_Teki1_1_Py(j2) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(j2) + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
+                            gCanvas.DrawImage(PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(j2) - 5 - 20 - 0.5 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(j2), 40, 98)
+                            gCanvas.DrawImage(PicSt2_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(j2) - 5 + 20 + 0.5 * ch_Teki1_1_Rt1_2(j2) + 8), ch_Teki1_1_Py(j2) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(j2) + 17 - 12 * ch_Teki1_1_BkfCnt1_1(j2), 24, 12 * ch_Teki1_1_BkfCnt1_1(j2))
+                            gCanvas.DrawImage(PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(j2) - 5 + 20 + 0.5 * ch_Teki1_1_Rt1_2(j2)), ch_Teki1_1_Py(j2) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(j2), 40, 98)
                             Dim gr4 As Graphics
                             Dim mx4 As New Matrix()
                             ' Same pivot and angle as gr1, so the turret's flame, barrel and top
@@ -143,8 +141,8 @@ Partial Public Class Form1
                         ' hull at Px - 10 are both centred on Px + 15, and the flame's bottom edge
                         ' stays at Py - 5.
                         If j2 >= 24 And j2 <= 29 Then
-                            gWork.DrawImage(PicSzak2_0_BKf00.Image, ch_Teki1_1_Px(j2) - 10 + 8, ch_Teki1_1_Py(j2) - 10 + 5 - 7 * ch_Teki1_1_BkfCnt1_1(j2), 34, 7 * ch_Teki1_1_BkfCnt1_1(j2))
-                            gWork.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10, ch_Teki1_1_Py(j2) - 10, 50, 50)
+                            gCanvas.DrawImage(PicSzak2_0_BKf00.Image, ch_Teki1_1_Px(j2) - 10 + 8, ch_Teki1_1_Py(j2) - 10 + 5 - 7 * ch_Teki1_1_BkfCnt1_1(j2), 34, 7 * ch_Teki1_1_BkfCnt1_1(j2))
+                            gCanvas.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10, ch_Teki1_1_Py(j2) - 10, 50, 50)
                         End If
                         ' Slots 30 to 35 share one routine; the two ranges call it the same way.
                         If j2 >= 30 And j2 <= 32 Then
@@ -168,18 +166,18 @@ Partial Public Class Form1
                                 ' Called after Teki1_1_Kaihei2_8 and only for slots 48 to 52,
                                 ' ahead of every draw that reads Rt1_10.
                                 Call Teki1_1_Kaihei9_10(j2)
-                                gWork.DrawImage(PicSt1_Tfs5_7.Image, ch_Teki1_1_Px(j2) + 5, ch_Teki1_1_Py(j2) - 15 - 60 + 64, 20, 30)
-                                gWork.DrawImage(PicSt1_Tfs5_7.Image, ch_Teki1_1_Px(j2) + 5, ch_Teki1_1_Py(j2) - 15 - 60 + 32, 20, 30)
-                                gWork.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 0.1 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60, 20, 30)
-                                gWork.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 0.3 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 32, 20, 30)
-                                gWork.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 0.7 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 64, 20, 30)
-                                gWork.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 1.3 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 96, 20, 30)
-                                gWork.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 2.1 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 128, 20, 30)
-                                gWork.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 3.1 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 160, 20, 30)
-                                gWork.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 4.3 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 192, 20, 30)
+                                gCanvas.DrawImage(PicSt1_Tfs5_7.Image, ch_Teki1_1_Px(j2) + 5, ch_Teki1_1_Py(j2) - 15 - 60 + 64, 20, 30)
+                                gCanvas.DrawImage(PicSt1_Tfs5_7.Image, ch_Teki1_1_Px(j2) + 5, ch_Teki1_1_Py(j2) - 15 - 60 + 32, 20, 30)
+                                gCanvas.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 0.1 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60, 20, 30)
+                                gCanvas.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 0.3 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 32, 20, 30)
+                                gCanvas.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 0.7 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 64, 20, 30)
+                                gCanvas.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 1.3 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 96, 20, 30)
+                                gCanvas.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 2.1 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 128, 20, 30)
+                                gCanvas.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 3.1 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 160, 20, 30)
+                                gCanvas.DrawImage(PicSt1_Tfs5_7.Image, CInt(ch_Teki1_1_Px(j2) + 5 + 4.3 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 192, 20, 30)
                                 ' The head is 40 wide at +4.6 * Rt1_10 - 5. That centres it on Px
                                 ' + 15 + 4.6 * Rt1_10, just past the top segment's centre at +4.3.
-                                gWork.DrawImage(PicSzak1_0.Image, CInt(ch_Teki1_1_Px(j2) - 5 + 4.6 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 192, 40, 40)
+                                gCanvas.DrawImage(PicSzak1_0.Image, CInt(ch_Teki1_1_Px(j2) - 5 + 4.6 * ch_Teki1_1_Rt1_10(j2)), ch_Teki1_1_Py(j2) - 15 - 60 - 192, 40, 40)
                             End If
                             Dim gr6 As Graphics
                             Dim mx6 As New Matrix()
@@ -296,39 +294,39 @@ Partial Public Class Form1
                         ' 5.6 * Rt1_3 and spread by Rt1_2.
                         If j2 = 53 Or j2 = 54 Then
                             Call Teki1_1_Kaihei2_6(j2)
-                            gWork.DrawImage(PicSt2_Mbs0_0_Bkf00o.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) + 4, ch_Teki1_1_Py(j2) - 5 + 8 - 6 * ch_Teki1_1_BkfCnt1_1(j2)), New Size(22, 6 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
-                            gWork.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(j2) - 5, ch_Teki1_1_Py(j2) - 5, 40, 40)
+                            gCanvas.DrawImage(PicSt2_Mbs0_0_Bkf00o.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) + 4, ch_Teki1_1_Py(j2) - 5 + 8 - 6 * ch_Teki1_1_BkfCnt1_1(j2)), New Size(22, 6 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
+                            gCanvas.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(j2) - 5, ch_Teki1_1_Py(j2) - 5, 40, 40)
                             ' The fractional factor 5.6 makes the Y expression a Double, so CInt
                             ' is needed before Point can take it. For example, Rt1_3 = 3 gives
                             ' 16.8, which rounds to 17. X has no fractional term and stays
                             ' Integer.
-                            gWork.DrawImage(PicSt2_Mbs0_0_Bkf01o.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) + 9, CInt(ch_Teki1_1_Py(j2) - 10 - 28 + 56 - 5.6 * ch_Teki1_1_Rt1_3(j2) + 6 - 8 * ch_Teki1_1_BkfCnt1_1(j2))), New Size(32, 8 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(32, 66)), GraphicsUnit.Pixel)
-                            gWork.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2), CInt(ch_Teki1_1_Py(j2) - 10 - 28 + 56 - 5.6 * ch_Teki1_1_Rt1_3(j2)), 50, 50)
-                            gWork.DrawImage(PicSt2_Mbs0_0_Bkf02o.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 9, CInt(ch_Teki1_1_Py(j2) - 10 - 28 + 56 - 5.6 * ch_Teki1_1_Rt1_3(j2) + 6 - 8 * ch_Teki1_1_BkfCnt1_1(j2))), New Size(32, 8 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(32, 66)), GraphicsUnit.Pixel)
-                            gWork.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2), CInt(ch_Teki1_1_Py(j2) - 10 - 28 + 56 - 5.6 * ch_Teki1_1_Rt1_3(j2)), 50, 50)
+                            gCanvas.DrawImage(PicSt2_Mbs0_0_Bkf01o.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) + 9, CInt(ch_Teki1_1_Py(j2) - 10 - 28 + 56 - 5.6 * ch_Teki1_1_Rt1_3(j2) + 6 - 8 * ch_Teki1_1_BkfCnt1_1(j2))), New Size(32, 8 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(32, 66)), GraphicsUnit.Pixel)
+                            gCanvas.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2), CInt(ch_Teki1_1_Py(j2) - 10 - 28 + 56 - 5.6 * ch_Teki1_1_Rt1_3(j2)), 50, 50)
+                            gCanvas.DrawImage(PicSt2_Mbs0_0_Bkf02o.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 9, CInt(ch_Teki1_1_Py(j2) - 10 - 28 + 56 - 5.6 * ch_Teki1_1_Rt1_3(j2) + 6 - 8 * ch_Teki1_1_BkfCnt1_1(j2))), New Size(32, 8 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(32, 66)), GraphicsUnit.Pixel)
+                            gCanvas.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2), CInt(ch_Teki1_1_Py(j2) - 10 - 28 + 56 - 5.6 * ch_Teki1_1_Rt1_3(j2)), 50, 50)
                         End If
                         ' Slot 55 is the largest unrotated assembly. Its draw order sets the
                         ' layering: later parts, such as the lower turrets and the 22x220
                         ' PicSt2_Mbs0_6 strips, cover earlier ones.
                         If j2 = 55 Then
                             Call Teki1_1_Kaihei2_8(j2)
-                            gWork.DrawImage(PicSt2_Mbs0_0.Image, ch_Teki1_1_Px(j2) + 1, ch_Teki1_1_Py(j2) - 5 + 29, 28, 64)
-                            gWork.DrawImage(PicSt2_Mbs0_0_Bkf00o.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) + 4, ch_Teki1_1_Py(j2) - 5 + 8 - 6 * ch_Teki1_1_BkfCnt1_1(j2)), New Size(22, 6 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
-                            gWork.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(j2) - 5, ch_Teki1_1_Py(j2) - 5, 40, 40)
-                            gWork.DrawImage(PicSt2_Mbs0_0_Bkf01.Image, ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) + 1 + 8, ch_Teki1_1_Py(j2) - 10 - 28 - 52 + 17 - 14 * ch_Teki1_1_BkfCnt1_1(j2), 32, 14 * ch_Teki1_1_BkfCnt1_1(j2))
-                            gWork.DrawImage(PicSt2_Mbs0_1.Image, ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) + 1, ch_Teki1_1_Py(j2) - 10 - 28 - 52, 48, 98)
-                            gWork.DrawImage(PicSt2_Mbs0_0_Bkf01.Image, ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 1 + 8, ch_Teki1_1_Py(j2) - 10 - 28 - 52 + 17 - 14 * ch_Teki1_1_BkfCnt1_1(j2), 32, 14 * ch_Teki1_1_BkfCnt1_1(j2))
-                            gWork.DrawImage(PicSt2_Mbs0_1.Image, ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 1, ch_Teki1_1_Py(j2) - 10 - 28 - 52, 48, 98)
-                            gWork.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2), ch_Teki1_1_Py(j2) - 10 - 28, 50, 50)
-                            gWork.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2), ch_Teki1_1_Py(j2) - 10 - 28, 50, 50)
-                            gWork.DrawImage(PicSt2_Mbs0_4.Image, CInt(ch_Teki1_1_Px(j2) - 23 - 38 - ch_Teki1_1_Rt1_2(j2) - 1.7 * ch_Teki1_1_Rt1_3(j2) - 2.7 * ch_Teki1_1_Rt1_4(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28 - 88, 76, 120)
-                            gWork.DrawImage(PicSt2_Mbs0_5.Image, CInt(ch_Teki1_1_Px(j2) - 23 + 38 + ch_Teki1_1_Rt1_2(j2) + 1.7 * ch_Teki1_1_Rt1_3(j2) + 2.7 * ch_Teki1_1_Rt1_4(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28 - 88, 76, 120)
-                            gWork.DrawImage(PicSt2_Mbs0_2.Image, CInt(ch_Teki1_1_Px(j2) - 21 - 36 - ch_Teki1_1_Rt1_2(j2) - 1.7 * ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28, 72, 104)
-                            gWork.DrawImage(PicSt2_Mbs0_3.Image, CInt(ch_Teki1_1_Px(j2) - 21 + 36 + ch_Teki1_1_Rt1_2(j2) + 1.7 * ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28, 72, 104)
-                            gWork.DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) - 1.2 * ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28 + 88, 50, 50)
-                            gWork.DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 1.2 * ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28 + 88, 50, 50)
-                            gWork.DrawImage(PicSt2_Mbs0_6.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) - 1.2 * ch_Teki1_1_Rt1_3(j2) + 14), ch_Teki1_1_Py(j2) - 10 - 28 + 28 + 88 + 25, 22, 220)
-                            gWork.DrawImage(PicSt2_Mbs0_6.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 1.2 * ch_Teki1_1_Rt1_3(j2) + 14), ch_Teki1_1_Py(j2) - 10 - 28 + 28 + 88 + 25, 22, 220)
+                            gCanvas.DrawImage(PicSt2_Mbs0_0.Image, ch_Teki1_1_Px(j2) + 1, ch_Teki1_1_Py(j2) - 5 + 29, 28, 64)
+                            gCanvas.DrawImage(PicSt2_Mbs0_0_Bkf00o.Image, New Rectangle(New Point(ch_Teki1_1_Px(j2) + 4, ch_Teki1_1_Py(j2) - 5 + 8 - 6 * ch_Teki1_1_BkfCnt1_1(j2)), New Size(22, 6 * ch_Teki1_1_BkfCnt1_1(j2))), New Rectangle(New Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
+                            gCanvas.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(j2) - 5, ch_Teki1_1_Py(j2) - 5, 40, 40)
+                            gCanvas.DrawImage(PicSt2_Mbs0_0_Bkf01.Image, ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) + 1 + 8, ch_Teki1_1_Py(j2) - 10 - 28 - 52 + 17 - 14 * ch_Teki1_1_BkfCnt1_1(j2), 32, 14 * ch_Teki1_1_BkfCnt1_1(j2))
+                            gCanvas.DrawImage(PicSt2_Mbs0_1.Image, ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) + 1, ch_Teki1_1_Py(j2) - 10 - 28 - 52, 48, 98)
+                            gCanvas.DrawImage(PicSt2_Mbs0_0_Bkf01.Image, ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 1 + 8, ch_Teki1_1_Py(j2) - 10 - 28 - 52 + 17 - 14 * ch_Teki1_1_BkfCnt1_1(j2), 32, 14 * ch_Teki1_1_BkfCnt1_1(j2))
+                            gCanvas.DrawImage(PicSt2_Mbs0_1.Image, ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 1, ch_Teki1_1_Py(j2) - 10 - 28 - 52, 48, 98)
+                            gCanvas.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2), ch_Teki1_1_Py(j2) - 10 - 28, 50, 50)
+                            gCanvas.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2), ch_Teki1_1_Py(j2) - 10 - 28, 50, 50)
+                            gCanvas.DrawImage(PicSt2_Mbs0_4.Image, CInt(ch_Teki1_1_Px(j2) - 23 - 38 - ch_Teki1_1_Rt1_2(j2) - 1.7 * ch_Teki1_1_Rt1_3(j2) - 2.7 * ch_Teki1_1_Rt1_4(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28 - 88, 76, 120)
+                            gCanvas.DrawImage(PicSt2_Mbs0_5.Image, CInt(ch_Teki1_1_Px(j2) - 23 + 38 + ch_Teki1_1_Rt1_2(j2) + 1.7 * ch_Teki1_1_Rt1_3(j2) + 2.7 * ch_Teki1_1_Rt1_4(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28 - 88, 76, 120)
+                            gCanvas.DrawImage(PicSt2_Mbs0_2.Image, CInt(ch_Teki1_1_Px(j2) - 21 - 36 - ch_Teki1_1_Rt1_2(j2) - 1.7 * ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28, 72, 104)
+                            gCanvas.DrawImage(PicSt2_Mbs0_3.Image, CInt(ch_Teki1_1_Px(j2) - 21 + 36 + ch_Teki1_1_Rt1_2(j2) + 1.7 * ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28, 72, 104)
+                            gCanvas.DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) - 1.2 * ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28 + 88, 50, 50)
+                            gCanvas.DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 1.2 * ch_Teki1_1_Rt1_3(j2)), ch_Teki1_1_Py(j2) - 10 - 28 + 28 + 88, 50, 50)
+                            gCanvas.DrawImage(PicSt2_Mbs0_6.Image, CInt(ch_Teki1_1_Px(j2) - 10 - 25 - ch_Teki1_1_Rt1_2(j2) - 1.2 * ch_Teki1_1_Rt1_3(j2) + 14), ch_Teki1_1_Py(j2) - 10 - 28 + 28 + 88 + 25, 22, 220)
+                            gCanvas.DrawImage(PicSt2_Mbs0_6.Image, CInt(ch_Teki1_1_Px(j2) - 10 + 25 + ch_Teki1_1_Rt1_2(j2) + 1.2 * ch_Teki1_1_Rt1_3(j2) + 14), ch_Teki1_1_Py(j2) - 10 - 28 + 28 + 88 + 25, 22, 220)
                         End If
                         ' Slot 56 runs its update call first, then delegates all its drawing.
                         If j2 = 56 Then

@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' in each branch decides which parts show in front.
     ''' </summary>
     Sub DisplayTeki_0_56_St3(ByVal CanvasWork As Bitmap)
-        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
+        Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
         '*******************************************************
         '　敵キャラの表示
         '*******************************************************
@@ -37,7 +37,7 @@ Partial Public Class Form1
                             '             キャラクター数10   [10,19]  sfs0    鳥型　同時に9個表示  
 
 
-                            gWork.DrawImage(PicSt2_Hou0_3.Image,
+                            gCanvas.DrawImage(PicSt2_Hou0_3.Image,
                                                 CInt(ch_Teki1_1_Px(i) - 2 - 17 - 0.2 * ch_Teki1_1_Rt1_2(i)),
                                                 ch_Teki1_1_Py(i) - 35 + 70 - 30 + 3 * ch_Teki1_1_Rt1_2(i),
                                                 34, 94)
@@ -45,7 +45,7 @@ Partial Public Class Form1
                             ' The guns of this pair sit 17 plus 0.2 * Rt1_2 pixels either side of
                             ' Px - 2. Example: Rt1_2 = 10 puts them at Px - 21 and Px + 17 on
                             ' their left edges.
-                            gWork.DrawImage(PicSt2_Hou0_3.Image,
+                            gCanvas.DrawImage(PicSt2_Hou0_3.Image,
                                                 CInt(ch_Teki1_1_Px(i) - 2 + 17 + 0.2 * ch_Teki1_1_Rt1_2(i)),
                                                 ch_Teki1_1_Py(i) - 35 + 70 - 30 + 3 * ch_Teki1_1_Rt1_2(i),
                                                 34, 94)
@@ -53,11 +53,11 @@ Partial Public Class Form1
 
                             ' The side panels move 3.1 pixels per unit of Rt1_2 on each side. CInt
                             ' rounds the fractional result, sending halves to the even neighbour.
-                            gWork.DrawImage(PicSt2_Hou0_4.Image,
+                            gCanvas.DrawImage(PicSt2_Hou0_4.Image,
                                                  CInt(ch_Teki1_1_Px(i) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(i)),
                                                  ch_Teki1_1_Py(i) - 35 + 30,
                                                  50, 40)
-                            gWork.DrawImage(PicSt2_Hou0_5.Image,
+                            gCanvas.DrawImage(PicSt2_Hou0_5.Image,
                                                 CInt(ch_Teki1_1_Px(i) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(i)),
                                                 ch_Teki1_1_Py(i) - 35 + 30,
                                                 50, 40)
@@ -75,7 +75,7 @@ Partial Public Class Form1
 
                             ' Graphics.FromImage returns a new Graphics with an identity transform
                             ' each time. The rotation set in a With block therefore applies only
-                            ' to the draws inside it, and every draw through gWork is
+                            ' to the draws inside it, and every draw through gCanvas is
                             ' unrotated.
                             With Graphics.FromImage(CanvasWork)
                                 .Transform = znm
@@ -92,11 +92,11 @@ Partial Public Class Form1
 
 
                             'A_Mr (時計回り)
-                            gWork.DrawImage(PicSt2_Hou0_6_Bkf00.Image,
+                            gCanvas.DrawImage(PicSt2_Hou0_6_Bkf00.Image,
                                                    CInt(ch_Teki1_1_Px(i) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(i) - 20 + 8),
                                                    ch_Teki1_1_Py(i) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(i), 24, 12 * ch_Teki1_1_BkfCnt1_1(i))
                             'A_Mr (時計回り)
-                            gWork.DrawImage(PicSt2_Hou0_6.Image,
+                            gCanvas.DrawImage(PicSt2_Hou0_6.Image,
                                                      CInt(ch_Teki1_1_Px(i) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(i) - 20),
                                                      ch_Teki1_1_Py(i) - 35 + 30 - 12, 40, 98)
 
@@ -145,11 +145,11 @@ Partial Public Class Form1
                             End With
 
                             'A_Mr (時計回り)
-                            gWork.DrawImage(PicSt2_Hou0_6_Bkf00.Image,
+                            gCanvas.DrawImage(PicSt2_Hou0_6_Bkf00.Image,
                                                   CInt(ch_Teki1_1_Px(i) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(i) + 50 - 20 + 8),
                                                   ch_Teki1_1_Py(i) - 35 + 30 - 12 + 17 - 12 * ch_Teki1_1_BkfCnt1_1(i), 24, 12 * ch_Teki1_1_BkfCnt1_1(i))
                             'A_Mr (時計回り)
-                            gWork.DrawImage(PicSt2_Hou0_6.Image,
+                            gCanvas.DrawImage(PicSt2_Hou0_6.Image,
                                                     CInt(ch_Teki1_1_Px(i) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(i) + 50 - 20),
                                                     ch_Teki1_1_Py(i) - 35 + 30 - 12, 40, 98)
 
@@ -172,26 +172,26 @@ Partial Public Class Form1
                             End With
 
                             'A_Mrt (時計回り)
-                            gWork.DrawImage(PicBack0_0_0_Obj0_0_1.Image,
+                            gCanvas.DrawImage(PicBack0_0_0_Obj0_0_1.Image,
                                             ch_Teki1_1_Px(i) - 35,
                                             ch_Teki1_1_Py(i) - 35,
                                             100, 100)
                             ' The top guns are drawn after the 100 x 100 body, so they lie over
                             ' it. Rt1_3 lifts both of them 2 pixels per unit, and each flame's
                             ' bottom stays 17 pixels below its gun's top edge.
-                            gWork.DrawImage(PicSt2_Hou0_6_Bkf00.Image,
+                            gCanvas.DrawImage(PicSt2_Hou0_6_Bkf00.Image,
                                                      CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.5 * ch_Teki1_1_Rt1_2(i) + 8),
                                                      ch_Teki1_1_Py(i) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(i) + 17 - 12 * ch_Teki1_1_BkfCnt1_1(i), 24, 12 * ch_Teki1_1_BkfCnt1_1(i))
 
-                            gWork.DrawImage(PicSt2_Hou0_6.Image,
+                            gCanvas.DrawImage(PicSt2_Hou0_6.Image,
                                                     CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.5 * ch_Teki1_1_Rt1_2(i)),
                                                     ch_Teki1_1_Py(i) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(i), 40, 98)
 
-                            gWork.DrawImage(PicSt2_Hou0_6_Bkf00.Image,
+                            gCanvas.DrawImage(PicSt2_Hou0_6_Bkf00.Image,
                                                      CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.5 * ch_Teki1_1_Rt1_2(i) + 8),
                                                      ch_Teki1_1_Py(i) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(i) + 17 - 12 * ch_Teki1_1_BkfCnt1_1(i), 24, 12 * ch_Teki1_1_BkfCnt1_1(i))
 
-                            gWork.DrawImage(PicSt2_Hou0_6.Image,
+                            gCanvas.DrawImage(PicSt2_Hou0_6.Image,
                                                     CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.5 * ch_Teki1_1_Rt1_2(i)),
                                                     ch_Teki1_1_Py(i) - 35 - 72 + 20 - 2 * ch_Teki1_1_Rt1_3(i), 40, 98)
 
@@ -331,15 +331,15 @@ Partial Public Class Form1
                             'スタート  ＃3（城壁（普通に動く）） ,
                             'キャラクター数7  [39,42]  sta02    鳥型　同時に4個表示  
 
-                            gWork.DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32 + 90, 60, 200)
+                            gCanvas.DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32 + 90, 60, 200)
 
-                            gWork.DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32 + 90, 60, 200)
+                            gCanvas.DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32 + 90, 60, 200)
 
-                            gWork.DrawImage(PicSt3_Sfs2_3.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 5 - 110, 60, 120)
+                            gCanvas.DrawImage(PicSt3_Sfs2_3.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 5 - 110, 60, 120)
 
                             ' The 84-wide flame at Px - 27 is centred on Px + 15, and its bottom
                             ' stays at Py - 129.
-                            gWork.DrawImage(PicSt3_Sfs2_4_Bkf00.Image,
+                            gCanvas.DrawImage(PicSt3_Sfs2_4_Bkf00.Image,
                                     ch_Teki1_1_Px(i) - 27,
                                     ch_Teki1_1_Py(i) - 5 - 110 - 30 + 16 - 13 * ch_Teki1_1_BkfCnt1_1(i),
                                     84, 13 * ch_Teki1_1_BkfCnt1_1(i))
@@ -347,16 +347,16 @@ Partial Public Class Form1
                             ' The 120 x 60 panel spans Py - 145 to Py - 85 and is drawn after the
                             ' flame, so only 13 * BkfCnt1_1 - 16 pixels of flame show above it.
                             ' Example: BkfCnt1_1 = 2 leaves 10 pixels visible.
-                            gWork.DrawImage(PicSt3_Sfs2_4.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 5 - 110 - 30, 120, 60)
+                            gCanvas.DrawImage(PicSt3_Sfs2_4.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 5 - 110 - 30, 120, 60)
 
 
-                            gWork.DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(i) + 6 - 9 - 4, ch_Teki1_1_Py(i) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 18, 36)
-                            gWork.DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(i) + 6 + 9 + 4, ch_Teki1_1_Py(i) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 18, 36)
+                            gCanvas.DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(i) + 6 - 9 - 4, ch_Teki1_1_Py(i) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 18, 36)
+                            gCanvas.DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(i) + 6 + 9 + 4, ch_Teki1_1_Py(i) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 18, 36)
 
 
-                            gWork.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 5, 40, 40)
-                            gWork.DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 38, 60, 60)
-                            gWork.DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 38, 60, 60)
+                            gCanvas.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 5, 40, 40)
+                            gCanvas.DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 38, 60, 60)
+                            gCanvas.DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 38, 60, 60)
 
                             ' The pivot is the centre of the 50 x 50 PicSzak2_0 drawn at (Px - 10,
                             ' Py - 10).
@@ -383,13 +383,13 @@ Partial Public Class Form1
                             End With
 
                             '======================================================================================
-                            gWork.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32, 60, 120)
-                            gWork.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32, 60, 120)
+                            gCanvas.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32, 60, 120)
+                            gCanvas.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32, 60, 120)
 
                             ' The left and right wings are 120 wide and centred on Px - 45 and Px
                             ' + 75, mirrored about Px + 15. The Rt terms push them apart by the
                             ' same amount on each side.
-                            gWork.DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i) - 4 * ch_Teki1_1_Rt1_4(i)),
+                            gCanvas.DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i) - 4 * ch_Teki1_1_Rt1_4(i)),
                                                              ch_Teki1_1_Py(i) - 15 - 38 - 32 - 24, 120, 60)
 
                             ' The pivot is the wing mount's left edge plus 25 across and its top
@@ -414,7 +414,7 @@ Partial Public Class Form1
                                 .Dispose()
                             End With
                             '=====================================================================================
-                            gWork.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i) + 4 * ch_Teki1_1_Rt1_4(i)),
+                            gCanvas.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i) + 4 * ch_Teki1_1_Rt1_4(i)),
                                                              ch_Teki1_1_Py(i) - 15 - 38 - 32 - 24, 120, 60)
 
                             Dim zn2m As New System.Drawing.Drawing2D.Matrix()
@@ -449,63 +449,63 @@ Partial Public Class Form1
                             'スタート  ＃3（城壁（普通に動く）） ,
                             'キャラクター数7  [39,42]  sta02    鳥型　同時に4個表示  
 
-                            gWork.DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32 + 90, 60, 200)
+                            gCanvas.DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32 + 90, 60, 200)
 
-                            gWork.DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32 + 90, 60, 200)
+                            gCanvas.DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 38 - 32 + 90, 60, 200)
 
-                            gWork.DrawImage(PicSt3_Sfs2_3.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 5 - 110, 60, 120)
+                            gCanvas.DrawImage(PicSt3_Sfs2_3.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 5 - 110, 60, 120)
 
                             ' The 16-wide flame at Px + 7 is centred on Px + 15, with its bottom
                             ' at Py - 138. The panel drawn next begins at Py - 145, so 9 *
                             ' BkfCnt1_1 - 7 pixels stay visible.
-                            gWork.DrawImage(PicSt3_Sfs3_4_BKf00.Image,
+                            gCanvas.DrawImage(PicSt3_Sfs3_4_BKf00.Image,
                                    ch_Teki1_1_Px(i) + 7,
                                    ch_Teki1_1_Py(i) - 5 - 110 - 30 + 7 - 9 * ch_Teki1_1_BkfCnt1_1(i),
                                    16, 9 * ch_Teki1_1_BkfCnt1_1(i))
 
 
-                            gWork.DrawImage(PicSt3_Sfs2_4.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 5 - 110 - 30, 120, 60)
+                            gCanvas.DrawImage(PicSt3_Sfs2_4.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 5 - 110 - 30, 120, 60)
 
                             ' The 22-wide flame at the arm's left edge plus 19 is centred on the
                             ' 60-wide arm drawn next, and its bottom sits 22 pixels below the
                             ' arm's top. Rt1_2 moves these outer arms 2.4 pixels per unit on each
                             ' side.
-                            gWork.DrawImage(PicSt3_Sfs3_9_BKf00.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 2.4 * ch_Teki1_1_Rt1_2(i) + 19),
+                            gCanvas.DrawImage(PicSt3_Sfs3_9_BKf00.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 2.4 * ch_Teki1_1_Rt1_2(i) + 19),
                                                                    ch_Teki1_1_Py(i) - 5 - 110 - 30 - 132 + 20 - 2 * ch_Teki1_1_Rt1_3(i) + 22 - 12 * ch_Teki1_1_BkfCnt1_1(i), 22, 12 * ch_Teki1_1_BkfCnt1_1(i))
 
-                            gWork.DrawImage(PicSt3_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 2.4 * ch_Teki1_1_Rt1_2(i)),
+                            gCanvas.DrawImage(PicSt3_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 2.4 * ch_Teki1_1_Rt1_2(i)),
                                                              ch_Teki1_1_Py(i) - 5 - 110 - 30 - 132 + 20 - 2 * ch_Teki1_1_Rt1_3(i), 60, 200)
 
-                            gWork.DrawImage(PicSt3_Sfs3_9_BKf00.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 2.4 * ch_Teki1_1_Rt1_2(i) + 19),
+                            gCanvas.DrawImage(PicSt3_Sfs3_9_BKf00.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 2.4 * ch_Teki1_1_Rt1_2(i) + 19),
                                                                    ch_Teki1_1_Py(i) - 5 - 110 - 30 - 132 + 20 - 2 * ch_Teki1_1_Rt1_3(i) + 22 - 12 * ch_Teki1_1_BkfCnt1_1(i), 22, 12 * ch_Teki1_1_BkfCnt1_1(i))
 
-                            gWork.DrawImage(PicSt3_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 2.4 * ch_Teki1_1_Rt1_2(i)),
+                            gCanvas.DrawImage(PicSt3_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 2.4 * ch_Teki1_1_Rt1_2(i)),
                                                              ch_Teki1_1_Py(i) - 5 - 110 - 30 - 132 + 20 - 2 * ch_Teki1_1_Rt1_3(i), 60, 200)
 
 
-                            gWork.DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(i) + 6 - 9 - 4, ch_Teki1_1_Py(i) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 18, 36)
-                            gWork.DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(i) + 6 + 9 + 4, ch_Teki1_1_Py(i) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 18, 36)
+                            gCanvas.DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(i) + 6 - 9 - 4, ch_Teki1_1_Py(i) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 18, 36)
+                            gCanvas.DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(i) + 6 + 9 + 4, ch_Teki1_1_Py(i) - 5 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 18, 36)
 
 
-                            gWork.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 5, 40, 40)
-                            gWork.DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 38, 60, 60)
-                            gWork.DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 38, 60, 60)
+                            gCanvas.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 5, 40, 40)
+                            gCanvas.DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 38, 60, 60)
+                            gCanvas.DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 38, 60, 60)
 
 
-                            gWork.DrawImage(PicSt3_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i) - 3.4 * ch_Teki1_1_Rt1_4(i)),
+                            gCanvas.DrawImage(PicSt3_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i) - 3.4 * ch_Teki1_1_Rt1_4(i)),
                                                              ch_Teki1_1_Py(i) - 15 - 38 - 32 + 8, 60, 200)
 
 
-                            gWork.DrawImage(PicSt3_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i) + 3.4 * ch_Teki1_1_Rt1_4(i)),
+                            gCanvas.DrawImage(PicSt3_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i) + 3.4 * ch_Teki1_1_Rt1_4(i)),
                                                              ch_Teki1_1_Py(i) - 15 - 38 - 32 + 8, 60, 200)
 
 
                             'PicSt3_Sfs2_3を別の座標に移動
-                            gWork.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i)),
+                            gCanvas.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i)),
                                                                       ch_Teki1_1_Py(i) - 15 - 38 - 32, 60, 120)
 
 
-                            gWork.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i)),
+                            gCanvas.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i)),
                                                                       ch_Teki1_1_Py(i) - 15 - 38 - 32, 60, 120)
 
                             ' The pivot is the centre of the 60 x 60 body drawn at (Px - 15, Py -
@@ -530,7 +530,7 @@ Partial Public Class Form1
                                 .Dispose()
                             End With
                             '======================================================================================
-                            gWork.DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i) - 4 * ch_Teki1_1_Rt1_4(i)),
+                            gCanvas.DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.4 * ch_Teki1_1_Rt1_2(i) - 4.8 * ch_Teki1_1_Rt1_3(i) - 4 * ch_Teki1_1_Rt1_4(i)),
                                                              ch_Teki1_1_Py(i) - 15 - 38 - 32 - 24, 120, 60)
 
                             ' The pivot is the wing mount's left edge and top plus 30 each, the
@@ -562,7 +562,7 @@ Partial Public Class Form1
 
 
                             '=====================================================================================
-                            gWork.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i) + 4 * ch_Teki1_1_Rt1_4(i)),
+                            gCanvas.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.4 * ch_Teki1_1_Rt1_2(i) + 4.8 * ch_Teki1_1_Rt1_3(i) + 4 * ch_Teki1_1_Rt1_4(i)),
                                                              ch_Teki1_1_Py(i) - 15 - 38 - 32 - 24, 120, 60)
 
                             Dim zn2m As New System.Drawing.Drawing2D.Matrix()

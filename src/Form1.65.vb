@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' is called. All lines share the single position ch_StaffRoll1_1_Px and ch_StaffRoll1_1_Py.
     ''' </summary>
     Public Sub DrawStaffRoll1_1_1(CanvasWork As Bitmap)
-        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
+        Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
 
         ' When m_Back_No is not 5 the roll neither draws nor moves, and its position keeps
         ' whatever value it last had.
@@ -60,110 +60,110 @@ Partial Public Class Form1
                         ' therefore jumps to a new spot every frame, inside a 19 by 19 pixel
                         ' square around its resting place.
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
                     Else
                         ' Outside the band the line is drawn at its exact position, so it stops
                         ' shaking as soon as it leaves 160..320.
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-                        gWork.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 160 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
-                        gWork.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 320 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
-                        gWork.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 480 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-                        gWork.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 640 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
-                        gWork.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 800 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
-                        gWork.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 960 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-                        gWork.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1120 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
-                        gWork.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1280 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1280)
-                        gWork.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1440 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-                        gWork.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1600 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
-                        gWork.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1760 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
-                        gWork.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1920 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     Else
                         ' The last line sits 1920 pixels below the title, so the list is 1920
                         ' pixels tall plus one line's height.
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-                        gWork.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     End If
                     fnt.Dispose()
                     fnt2.Dispose()
@@ -179,106 +179,106 @@ Partial Public Class Form1
 
                     If ch_StaffRoll1_1_Py >= 160 And ch_StaffRoll1_1_Py <= 320 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-                        gWork.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 160 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
-                        gWork.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 320 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
-                        gWork.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 480 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-                        gWork.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 640 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
-                        gWork.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 800 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
-                        gWork.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 960 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-                        gWork.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1120 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
-                        gWork.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1280 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1280)
-                        gWork.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1440 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-                        gWork.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1600 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
-                        gWork.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1760 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
-                        gWork.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1920 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-                        gWork.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     End If
                     fnt.Dispose()
                     fnt2.Dispose()
@@ -294,106 +294,106 @@ Partial Public Class Form1
 
                     If ch_StaffRoll1_1_Py >= 160 And ch_StaffRoll1_1_Py <= 320 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-                        gWork.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("STAFF ROLL", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 160 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
-                        gWork.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Programing   M. Sorensen", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 320 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
-                        gWork.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("CG   Marten Sorensen", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 480 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-                        gWork.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("BGM  Nova Quill", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 640 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
-                        gWork.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Produce  Orin Vale", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 800 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
-                        gWork.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Text  Pelka", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 960 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-                        gWork.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Test Play   Juno Brisk", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1120 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
-                        gWork.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  FENNEFEN GAME WORLD", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1280 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1280)
-                        gWork.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  FENNEFEN STG COM", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1440 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-                        gWork.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Hp  BEAT STAGE PORTAL", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1600 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
-                        gWork.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Blog  FENNEFEN BLOG", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1760 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
-                        gWork.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("Ci-en  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px + rand.Next(10) - rand.Next(10), ch_StaffRoll1_1_Py + 1920 + rand.Next(10) - rand.Next(10))
-                        gWork.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     Else
                         Dim OxSS2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-                        gWork.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
+                        gCanvas.DrawString("(c)2025  FENNEFEN", fnt, brs, CType(OxSS2, PointF))
                     End If
                     fnt.Dispose()
                     fnt2.Dispose()

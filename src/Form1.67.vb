@@ -2,7 +2,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Public Sub DisplayJikiSuu1_1_1(CanvasWork As Bitmap)
-        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
+        Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
 
         ' HUD parts only show on stages 1 to 5 and from frame 201, after the ship-select window of
         ' frames 1 to 200.
@@ -154,7 +154,7 @@ Partial Public Class Form1
                         ' using the same yellow, orange-red and cyan as the 1P, 2P and 3P score
                         ' columns.
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
-                            gWork.DrawString("JIKI SUU : ", gJ_Font1, gJ_brs1, gJ_P1)
+                            gCanvas.DrawString("JIKI SUU : ", gJ_Font1, gJ_brs1, gJ_P1)
                         End If
                         gJ_Font1.Dispose()
                         gJ_brs1.Dispose()
@@ -164,7 +164,7 @@ Partial Public Class Form1
                         Dim gJ_brs1 As New SolidBrush(Color.OrangeRed)
                         Dim gJ_P1 As New Point(52 + WG, 41)
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
-                            gWork.DrawString("JIKI SUU : ", gJ_Font1, gJ_brs1, gJ_P1)
+                            gCanvas.DrawString("JIKI SUU : ", gJ_Font1, gJ_brs1, gJ_P1)
                         End If
                         gJ_Font1.Dispose()
                         gJ_brs1.Dispose()
@@ -174,7 +174,7 @@ Partial Public Class Form1
                         Dim gJ_brs1 As New SolidBrush(Color.Cyan)
                         Dim gJ_P1 As New Point(52 + WG, 41)
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
-                            gWork.DrawString("JIKI SUU : ", gJ_Font1, gJ_brs1, gJ_P1)
+                            gCanvas.DrawString("JIKI SUU : ", gJ_Font1, gJ_brs1, gJ_P1)
                         End If
                         gJ_Font1.Dispose()
                         gJ_brs1.Dispose()
@@ -189,7 +189,7 @@ Partial Public Class Form1
     End Sub
 
     Public Sub DisplayScore1_1_1(CanvasWork As Bitmap)
-        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
+        Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
         '【スコア】
 
         If m_Score_On = 1 Then
@@ -204,28 +204,28 @@ Partial Public Class Form1
                     Dim gSc1_brs1 As New SolidBrush(Color.Yellow)
                     Dim gSc1_Font1 As New System.Drawing.Font("Geneva", 6, FontStyle.Bold)
                     Dim gSc1_P1 As New Point(52 + WG, 13)
-                    gWork.DrawString("1P SCORE : " + Str(m_Score_p1), gSc1_Font1, gSc1_brs1, gSc1_P1)
+                    gCanvas.DrawString("1P SCORE : " + Str(m_Score_p1), gSc1_Font1, gSc1_brs1, gSc1_P1)
                     Dim gSc2_brs1 As New SolidBrush(Color.Yellow)
                     Dim gSc2_P1 As New Point(52 + WG, 22)
-                    gWork.DrawString("1P HISCORE : " + Str(m_HiScore_p1), gSc1_Font1, gSc2_brs1, gSc2_P1)
+                    gCanvas.DrawString("1P HISCORE : " + Str(m_HiScore_p1), gSc1_Font1, gSc2_brs1, gSc2_P1)
 
 
                     Dim gSc3_brs1 As New SolidBrush(Color.OrangeRed)
                     Dim gSc3_Font1 As New Font("Geneva", 6, FontStyle.Bold)
                     Dim gSc3_P1 As New Point(52 + WG + 200, 13)
-                    gWork.DrawString("2P SCORE : " + Str(m_Score_p2), gSc3_Font1, gSc3_brs1, gSc3_P1)
+                    gCanvas.DrawString("2P SCORE : " + Str(m_Score_p2), gSc3_Font1, gSc3_brs1, gSc3_P1)
                     Dim gSc4_brs1 As New SolidBrush(Color.OrangeRed)
                     Dim gSc4_P1 As New Point(52 + WG + 200, 22)
-                    gWork.DrawString("2P HISCORE : " + Str(m_HiScore_p2), gSc3_Font1, gSc4_brs1, gSc4_P1)
+                    gCanvas.DrawString("2P HISCORE : " + Str(m_HiScore_p2), gSc3_Font1, gSc4_brs1, gSc4_P1)
 
 
                     Dim gSc5_brs1 As New SolidBrush(Color.Cyan)
                     Dim gSc5_Font1 As New Font("Geneva", 6, FontStyle.Bold)
                     Dim gSc5_P1 As New Point(52 + WG + 400, 13)
-                    gWork.DrawString("3P SCORE : " + Str(m_Score_p3), gSc5_Font1, gSc5_brs1, gSc5_P1)
+                    gCanvas.DrawString("3P SCORE : " + Str(m_Score_p3), gSc5_Font1, gSc5_brs1, gSc5_P1)
                     Dim gSc6_brs1 As New SolidBrush(Color.Cyan)
                     Dim gSc6_P1 As New Point(52 + WG + 400, 22)
-                    gWork.DrawString("3P HISCORE : " + Str(m_HiScore_p3), gSc5_Font1, gSc6_brs1, gSc6_P1)
+                    gCanvas.DrawString("3P HISCORE : " + Str(m_HiScore_p3), gSc5_Font1, gSc6_brs1, gSc6_P1)
                     gSc1_brs1.Dispose()
                     gSc1_Font1.Dispose()
                     gSc2_brs1.Dispose()
@@ -248,19 +248,19 @@ Partial Public Class Form1
     ''' = WG. A ship number outside 1 to 3 shows no panel, but the caption still runs.
     ''' </summary>
     Public Sub DisplayJikiSelect1_1_1(CanvasWork As Bitmap)
-        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
+        Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
         '【ＯＮ表示】【全てに使　”自機選択”】
 
         If m_GameTime >= 1 And m_GameTime <= 200 Then
 
             If m_Jiki_No = 1 Then
-                gWork.DrawImage(PicJikiSelect01.Image, WG, 0, B270, B480)
+                gCanvas.DrawImage(PicJikiSelect01.Image, WG, 0, B270, B480)
             End If
             If m_Jiki_No = 2 Then
-                gWork.DrawImage(PicJikiSelect02.Image, WG, 0, B270, B480)
+                gCanvas.DrawImage(PicJikiSelect02.Image, WG, 0, B270, B480)
             End If
             If m_Jiki_No = 3 Then
-                gWork.DrawImage(PicJikiSelect03.Image, WG, 0, B270, B480)
+                gCanvas.DrawImage(PicJikiSelect03.Image, WG, 0, B270, B480)
             End If
 
             ' Suu200 = 1 shifts the caption phases to frames 2 to 37 spin-in, 38 to 164 static and
@@ -277,7 +277,7 @@ Partial Public Class Form1
     ''' frames, hold, then spin-out over 37 frames, all centred on (320 + WG, 360).
     ''' </summary>
     Public Sub Draw_Text_2dCg1_1_1(CanvasWork As Bitmap, ImageCg As Image, Suu200 As Integer)
-        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
+        Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
         '【文字画像】【２Ｄ】ＣＧ（旋回有り）
 
         If m_GameTime >= 1 + Suu200 And m_GameTime <= 36 + Suu200 Then
@@ -295,7 +295,7 @@ Partial Public Class Form1
         End If
 
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
-            gWork.DrawImage(ImageCg, 200 + WG, 320, 240, 80)
+            gCanvas.DrawImage(ImageCg, 200 + WG, 320, 240, 80)
         End If
 
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
@@ -315,7 +315,7 @@ Partial Public Class Form1
     End Sub
 
     Public Sub Draw_Text_2dCg1_1_2(CanvasWork As Bitmap, ImageCg As Image, SuuY As Integer, Suu200 As Integer)
-        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
+        Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
         '【文字画像】【２Ｄ】ＣＧ（旋回有り）
 
         If m_GameTime >= 1 + Suu200 And m_GameTime <= 36 + Suu200 Then
@@ -337,7 +337,7 @@ Partial Public Class Form1
         End If
 
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
-            gWork.DrawImage(ImageCg, 200 + WG, 320 + SuuY, 240, 80)
+            gCanvas.DrawImage(ImageCg, 200 + WG, 320 + SuuY, 240, 80)
         End If
 
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
@@ -364,13 +364,13 @@ Partial Public Class Form1
     ''' throughout.
     ''' </summary>
     Public Sub DislayTitle1_1(CanvasWork As Bitmap, Img00 As Image, Img02 As Image)
-        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
+        Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
         '【レイヤージス】【0】
 
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
 
             'バックグランド「黒」で表示
-            gWork.FillRectangle(System.Drawing.Brushes.Black, 0, 0, B1280, B480)
+            gCanvas.FillRectangle(System.Drawing.Brushes.Black, 0, 0, B1280, B480)
 
         End If
 
@@ -391,14 +391,14 @@ Partial Public Class Form1
         End If
 
         If m_GameTime >= -1163 And m_GameTime <= -1100 Then
-            gWork.DrawImage(Img00, 320, 0, B270, B480)
+            gCanvas.DrawImage(Img00, 320, 0, B270, B480)
         End If
 
         If m_GameTime >= -1099 And m_GameTime <= -1050 Then
             ' s runs from 0 to 49. x grows 6.4 per frame while the width shrinks by twice that,
             ' and y and height do the same with 7.2 and 14.4, so the image shrinks about a fixed
             ' centre (320 + B270 / 2, B480 / 2). From -1049 to -1000 Img00 is no longer drawn.
-            gWork.DrawImage( _
+            gCanvas.DrawImage( _
                 Img00, CSng(320 + 6.4 * (m_GameTime + 1099)), CSng(7.2 * (m_GameTime + 1099)), _
                         CSng(B270 - 12.8 * (m_GameTime + 1099)), CSng(B480 - 14.4 * (m_GameTime + 1099)))
         End If
@@ -407,7 +407,7 @@ Partial Public Class Form1
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
             ' Img02 is drawn after Img00 on every title frame, so it always sits on top of the
             ' moving layer. Drawing it before the Img00 steps would let Img00 cover it.
-            gWork.DrawImage(Img02, 320, 0, B270, B480)
+            gCanvas.DrawImage(Img02, 320, 0, B270, B480)
         End If
 
         ' Reaching -1000 jumps the clock straight to 1, the first frame of the ship-select window,
@@ -426,14 +426,14 @@ Partial Public Class Form1
     ''' With WG = 0 both rectangles are empty and nothing is drawn.
     ''' </summary>
     Public Sub DisplayTitle00_Kabegami00(CanvasWork As Bitmap, Img00 As Image)
-        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
+        Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
         '【壁紙処理】黒【０】
 
-        gWork.DrawImage(Img00, _
+        gCanvas.DrawImage(Img00, _
                 New Rectangle(New Point(0, 0), New Size(WG, B480)), _
                 New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
 
-        gWork.DrawImage(Img00, _
+        gCanvas.DrawImage(Img00, _
                 New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), _
                 New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
         End Using

@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' sparks and ending the shot on a hit. It reads and clears Stf, Active and Stb.
     ''' </summary>
     Sub DisplayJiki1_1Shot1_1(CanvasWork As Bitmap)
-        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
+        Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
         Dim i As Integer
         ' Slots run from 0 to ch_Jiki1_1_Shot1_1_MAX inclusive, so the shot arrays need MAX + 1
         ' entries. Only slots with Active = 1 are drawn or tested.
@@ -25,7 +25,7 @@ Partial Public Class Form1
                     ' sprite centred there.
                     matrix1.RotateAt(90 + ch_Jiki1_1_Shot1_1_Dr(i) * 180 / Math.PI, New Point(ch_Jiki1_1_Shot1_1_Px(i), ch_Jiki1_1_Shot1_1_Py(i)))
                     ' This Graphics carries the shot transform. The muzzle flashes below draw
-                    ' through gWork, without it.
+                    ' through gCanvas, without it.
                     Dim g As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                     g.Transform = matrix1
 
@@ -49,7 +49,7 @@ Partial Public Class Form1
                             ' This flash has no rotation and is placed at the ship, not the shot.
                             ' \ binds before -, so x is ship x - 7 and y is ship y - 32, in a 64
                             ' by 40 box.
-                            gWork.DrawImage(PicJ1_Shot00_Stf00.Image, ch_Jiki1_1_Px - 14 \ 2, ch_Jiki1_1_Py - 64 \ 2, 64, 8 * 5)
+                            gCanvas.DrawImage(PicJ1_Shot00_Stf00.Image, ch_Jiki1_1_Px - 14 \ 2, ch_Jiki1_1_Py - 64 \ 2, 64, 8 * 5)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
@@ -61,7 +61,7 @@ Partial Public Class Form1
                             g.DrawImage(PicJ1_Shot1_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 8 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2), 8, 32)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            gWork.DrawImage(PicJ1_Shot1_0_Stf00.Image, ch_Jiki1_1_Px - 14 \ 2, ch_Jiki1_1_Py - 64 \ 2, 64, 8 * 5)
+                            gCanvas.DrawImage(PicJ1_Shot1_0_Stf00.Image, ch_Jiki1_1_Px - 14 \ 2, ch_Jiki1_1_Py - 64 \ 2, 64, 8 * 5)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
@@ -73,7 +73,7 @@ Partial Public Class Form1
                             g.DrawImage(PicJ1_Shot2_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 8 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2), 8, 32)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            gWork.DrawImage(PicJ1_Shot2_0_Stf00.Image, ch_Jiki1_1_Px - 14 \ 2, ch_Jiki1_1_Py - 64 \ 2, 64, 8 * 5)
+                            gCanvas.DrawImage(PicJ1_Shot2_0_Stf00.Image, ch_Jiki1_1_Px - 14 \ 2, ch_Jiki1_1_Py - 64 \ 2, 64, 8 * 5)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
@@ -85,7 +85,7 @@ Partial Public Class Form1
                             g.DrawImage(PicJ1_Shot3_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 8 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2), 8, 32)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            gWork.DrawImage(PicJ1_Shot3_0_Stf00.Image, ch_Jiki1_1_Px - 14 \ 2, ch_Jiki1_1_Py - 64 \ 2, 64, 8 * 5)
+                            gCanvas.DrawImage(PicJ1_Shot3_0_Stf00.Image, ch_Jiki1_1_Px - 14 \ 2, ch_Jiki1_1_Py - 64 \ 2, 64, 8 * 5)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
@@ -97,7 +97,7 @@ Partial Public Class Form1
                             g.DrawImage(PicJ1_Shot4_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 8 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 32 / 2), 8, 32)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            gWork.DrawImage(PicJ1_Shot4_0_Stf00.Image, ch_Jiki1_1_Px - 14 \ 2, ch_Jiki1_1_Py - 64 \ 2, 64, 8 * 5)
+                            gCanvas.DrawImage(PicJ1_Shot4_0_Stf00.Image, ch_Jiki1_1_Px - 14 \ 2, ch_Jiki1_1_Py - 64 \ 2, 64, 8 * 5)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
@@ -128,13 +128,13 @@ Partial Public Class Form1
                             ' The option flashes read option slots 0 and 1. Their x is option x -
                             ' 22 and option x - 12, their y is option y - 48, and each is 34 by
                             ' 40.
-                            gWork.DrawImage(PicJ2_Op0_Shot00_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 44 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 48, 17 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ2_Op0_Shot00_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 44 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 48, 17 * 2, 8 * 5)
                             ' Only levels 1 and 6 give option 1 its own image. The other levels
                             ' reuse one image for both options.
-                            gWork.DrawImage(PicJ2_Op0_Shot00_Stf01.Image, ch_Jiki1_1_Op1_1_Px(1) - 24 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 48, 17 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ2_Op0_Shot00_Stf01.Image, ch_Jiki1_1_Op1_1_Px(1) - 24 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 48, 17 * 2, 8 * 5)
                             ' The ship flash sits at ship x - 13 and ship y - 40, in a 76 by 56
                             ' box.
-                            gWork.DrawImage(PicJ2_Shot00_Stf00.Image, ch_Jiki1_1_Px - 26 \ 2, ch_Jiki1_1_Py - 40, 76, 14 * 4)
+                            gCanvas.DrawImage(PicJ2_Shot00_Stf00.Image, ch_Jiki1_1_Px - 26 \ 2, ch_Jiki1_1_Py - 40, 76, 14 * 4)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
@@ -147,9 +147,9 @@ Partial Public Class Form1
                             g.DrawImage(PicJ2_Shot1_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            gWork.DrawImage(PicJ2_Op0_Shot1_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 44 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 48, 17 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ2_Op0_Shot1_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 24 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 48, 17 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ2_Shot1_0_Stf00.Image, ch_Jiki1_1_Px - 26 \ 2, ch_Jiki1_1_Py - 40, 76, 14 * 4)
+                            gCanvas.DrawImage(PicJ2_Op0_Shot1_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 44 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 48, 17 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ2_Op0_Shot1_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 24 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 48, 17 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ2_Shot1_0_Stf00.Image, ch_Jiki1_1_Px - 26 \ 2, ch_Jiki1_1_Py - 40, 76, 14 * 4)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
@@ -162,9 +162,9 @@ Partial Public Class Form1
                             g.DrawImage(PicJ2_Shot2_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            gWork.DrawImage(PicJ2_Op0_Shot2_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 44 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 48, 17 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ2_Op0_Shot2_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 24 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 48, 17 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ2_Shot2_0_Stf00.Image, ch_Jiki1_1_Px - 26 \ 2, ch_Jiki1_1_Py - 40, 76, 14 * 4)
+                            gCanvas.DrawImage(PicJ2_Op0_Shot2_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 44 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 48, 17 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ2_Op0_Shot2_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 24 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 48, 17 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ2_Shot2_0_Stf00.Image, ch_Jiki1_1_Px - 26 \ 2, ch_Jiki1_1_Py - 40, 76, 14 * 4)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
@@ -177,9 +177,9 @@ Partial Public Class Form1
                             g.DrawImage(PicJ2_Shot3_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            gWork.DrawImage(PicJ2_Op0_Shot3_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 44 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 48, 17 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ2_Op0_Shot3_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 24 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 48, 17 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ2_Shot3_0_Stf00.Image, ch_Jiki1_1_Px - 26 \ 2, ch_Jiki1_1_Py - 40, 76, 14 * 4)
+                            gCanvas.DrawImage(PicJ2_Op0_Shot3_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 44 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 48, 17 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ2_Op0_Shot3_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 24 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 48, 17 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ2_Shot3_0_Stf00.Image, ch_Jiki1_1_Px - 26 \ 2, ch_Jiki1_1_Py - 40, 76, 14 * 4)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
@@ -192,9 +192,9 @@ Partial Public Class Form1
                             g.DrawImage(PicJ2_Shot4_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 12 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 48 / 2), 12, 48)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            gWork.DrawImage(PicJ2_Op0_Shot4_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 44 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 48, 17 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ2_Op0_Shot4_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 24 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 48, 17 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ2_Shot4_0_Stf00.Image, ch_Jiki1_1_Px - 26 \ 2, ch_Jiki1_1_Py - 40, 76, 14 * 4)
+                            gCanvas.DrawImage(PicJ2_Op0_Shot4_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 44 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 48, 17 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ2_Op0_Shot4_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 24 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 48, 17 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ2_Shot4_0_Stf00.Image, ch_Jiki1_1_Px - 26 \ 2, ch_Jiki1_1_Py - 40, 76, 14 * 4)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
@@ -226,13 +226,13 @@ Partial Public Class Form1
                             ' Four option flashes read option slots 0 to 3. Their y is option y -
                             ' 36 (40 \ 2 + 32 \ 2), their x offsets are 24, 24, 29 and 19, and
                             ' each is 48 by 40.
-                            gWork.DrawImage(PicJ3_Op0_Shot00_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Op0_Shot00_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Op0_Shot00_Stf00.Image, ch_Jiki1_1_Op1_1_Px(2) - 58 \ 2, ch_Jiki1_1_Op1_1_Py(2) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Op0_Shot00_Stf00.Image, ch_Jiki1_1_Op1_1_Px(3) - 38 \ 2, ch_Jiki1_1_Op1_1_Py(3) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot00_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot00_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot00_Stf00.Image, ch_Jiki1_1_Op1_1_Px(2) - 58 \ 2, ch_Jiki1_1_Op1_1_Py(2) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot00_Stf00.Image, ch_Jiki1_1_Op1_1_Px(3) - 38 \ 2, ch_Jiki1_1_Op1_1_Py(3) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
                             ' The ship flash sits at ship x - 10 and ship y - 27 (20 + 7), in a 70
                             ' by 38 box.
-                            gWork.DrawImage(PicJ3_Shot00_Stf00.Image, ch_Jiki1_1_Px - 20 \ 2, ch_Jiki1_1_Py - 40 \ 2 - 14 \ 2, 70, 19 * 2)
+                            gCanvas.DrawImage(PicJ3_Shot00_Stf00.Image, ch_Jiki1_1_Px - 20 \ 2, ch_Jiki1_1_Py - 40 \ 2 - 14 \ 2, 70, 19 * 2)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
@@ -247,11 +247,11 @@ Partial Public Class Form1
                             g.DrawImage(PicJ3_Shot1_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2), 18, 40)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            gWork.DrawImage(PicJ3_Op0_Shot1_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Op0_Shot1_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Op0_Shot1_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(2) - 58 \ 2, ch_Jiki1_1_Op1_1_Py(2) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Op0_Shot1_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(3) - 38 \ 2, ch_Jiki1_1_Op1_1_Py(3) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Shot1_0_Stf00.Image, ch_Jiki1_1_Px - 20 \ 2, ch_Jiki1_1_Py - 40 \ 2 - 14 \ 2, 70, 19 * 2)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot1_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot1_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot1_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(2) - 58 \ 2, ch_Jiki1_1_Op1_1_Py(2) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot1_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(3) - 38 \ 2, ch_Jiki1_1_Op1_1_Py(3) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Shot1_0_Stf00.Image, ch_Jiki1_1_Px - 20 \ 2, ch_Jiki1_1_Py - 40 \ 2 - 14 \ 2, 70, 19 * 2)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
@@ -266,11 +266,11 @@ Partial Public Class Form1
                             g.DrawImage(PicJ3_Shot2_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2), 18, 40)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            gWork.DrawImage(PicJ3_Op0_Shot2_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Op0_Shot2_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Op0_Shot2_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(2) - 58 \ 2, ch_Jiki1_1_Op1_1_Py(2) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Op0_Shot2_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(3) - 38 \ 2, ch_Jiki1_1_Op1_1_Py(3) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Shot2_0_Stf00.Image, ch_Jiki1_1_Px - 20 \ 2, ch_Jiki1_1_Py - 40 \ 2 - 14 \ 2, 70, 19 * 2)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot2_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot2_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot2_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(2) - 58 \ 2, ch_Jiki1_1_Op1_1_Py(2) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot2_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(3) - 38 \ 2, ch_Jiki1_1_Op1_1_Py(3) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Shot2_0_Stf00.Image, ch_Jiki1_1_Px - 20 \ 2, ch_Jiki1_1_Py - 40 \ 2 - 14 \ 2, 70, 19 * 2)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
@@ -285,11 +285,11 @@ Partial Public Class Form1
                             g.DrawImage(PicJ3_Shot3_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2), 18, 40)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            gWork.DrawImage(PicJ3_Op0_Shot3_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Op0_Shot3_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Op0_Shot3_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(2) - 58 \ 2, ch_Jiki1_1_Op1_1_Py(2) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Op0_Shot3_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(3) - 38 \ 2, ch_Jiki1_1_Op1_1_Py(3) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Shot3_0_Stf00.Image, ch_Jiki1_1_Px - 20 \ 2, ch_Jiki1_1_Py - 40 \ 2 - 14 \ 2, 70, 19 * 2)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot3_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot3_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot3_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(2) - 58 \ 2, ch_Jiki1_1_Op1_1_Py(2) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot3_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(3) - 38 \ 2, ch_Jiki1_1_Op1_1_Py(3) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Shot3_0_Stf00.Image, ch_Jiki1_1_Px - 20 \ 2, ch_Jiki1_1_Py - 40 \ 2 - 14 \ 2, 70, 19 * 2)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
@@ -304,11 +304,11 @@ Partial Public Class Form1
                             g.DrawImage(PicJ3_Shot4_1.Image, CSng(ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2), CSng(ch_Jiki1_1_Shot1_1_Py(i) - 40 / 2), 18, 40)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            gWork.DrawImage(PicJ3_Op0_Shot4_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Op0_Shot4_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Op0_Shot4_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(2) - 58 \ 2, ch_Jiki1_1_Op1_1_Py(2) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Op0_Shot4_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(3) - 38 \ 2, ch_Jiki1_1_Op1_1_Py(3) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
-                            gWork.DrawImage(PicJ3_Shot4_0_Stf00.Image, ch_Jiki1_1_Px - 20 \ 2, ch_Jiki1_1_Py - 40 \ 2 - 14 \ 2, 70, 19 * 2)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot4_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(0) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot4_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 48 \ 2, ch_Jiki1_1_Op1_1_Py(1) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot4_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(2) - 58 \ 2, ch_Jiki1_1_Op1_1_Py(2) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Op0_Shot4_0_Stf00.Image, ch_Jiki1_1_Op1_1_Px(3) - 38 \ 2, ch_Jiki1_1_Op1_1_Py(3) - 40 \ 2 - 32 \ 2, 24 * 2, 8 * 5)
+                            gCanvas.DrawImage(PicJ3_Shot4_0_Stf00.Image, ch_Jiki1_1_Px - 20 \ 2, ch_Jiki1_1_Py - 40 \ 2 - 14 \ 2, 70, 19 * 2)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
